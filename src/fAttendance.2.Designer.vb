@@ -1,0 +1,56 @@
+Partial Class fAttendance
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents butClose As System.Windows.Forms.Button
+    Friend WithEvents butAttendanceDelete As System.Windows.Forms.Button
+    Friend WithEvents butAttendanceEdit As System.Windows.Forms.Button
+    Friend WithEvents lstDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents butNextDay As System.Windows.Forms.Button
+    Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents panFind As System.Windows.Forms.Panel
+    Friend WithEvents butPreviousDay As System.Windows.Forms.Button
+    Friend WithEvents butYesterday As System.Windows.Forms.Button
+    Friend WithEvents butToday As System.Windows.Forms.Button
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents grdEmployees As System.Windows.Forms.DataGridView
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents grdAttendance As System.Windows.Forms.DataGridView
+    Friend WithEvents butAttendanceAdd As System.Windows.Forms.Button
+    Friend WithEvents splitAttendance As System.Windows.Forms.SplitContainer
+    Friend WithEvents panEmployees As System.Windows.Forms.Panel
+    Friend WithEvents panAttendance As System.Windows.Forms.Panel
+    Friend WithEvents txtOvertimeMultiplier As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents txtWeighting As System.Windows.Forms.TextBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents txtPaidHours As System.Windows.Forms.TextBox
+    Friend WithEvents butAttendanceSave As Button
+    Friend WithEvents Label19 As Label
+    Friend WithEvents butAttendanceCancel As Button
+    Friend WithEvents txtRequiredHours As TextBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label18 As Label
+    Friend WithEvents Label2 As Label
+    Friend WithEvents txtRosteredHours As TextBox
+    Friend WithEvents lstAbsentReason As ComboBox
+    Friend WithEvents txtUnpaidHours As TextBox
+    Friend WithEvents numRegularHours As NumericUpDown
+    Friend WithEvents Label13 As Label
+    Friend WithEvents Label14 As Label
+    Friend WithEvents numOvertimeHours As NumericUpDown
+    Friend WithEvents lblMultiSelect As Label
+    Friend WithEvents tabMain As TabControl
+    Friend WithEvents tabAttendance As TabPage
+    Friend WithEvents butAttendanceImport As Button
+    Friend WithEvents Label1 As Label
+    Friend WithEvents tabRounding As TabPage
+    Friend WithEvents Label4 As Label
+    Friend WithEvents numInRoundMins As NumericUpDown
+    Friend WithEvents Label37 As Label
+    Friend WithEvents txtRoundingRuleName As TextBox
+    Friend WithEvents Label38 As Label
+    Friend WithEvents grdRoundingEmployees As DataGridView
+    Friend WithEvents grdRoundingRules As DataGridView
+    Friend WithEvents Label22 As Label
+End Class

@@ -1,0 +1,50 @@
+Partial Class fBoard
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tmrClosePopup As System.Windows.Forms.Timer
+    Friend WithEvents picArrow As System.Windows.Forms.PictureBox
+    Friend WithEvents ReadyForPickupMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShowPreviewPhotosMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TaskMenuDividerDetails As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents StackTasksAfterThisTaskMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StackTasksBeforeThisTaskMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DockMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DockThisTaskMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DockAllTasksForThisDayMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DockAllTasksForThisJobMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents panSelDate As System.Windows.Forms.Panel
+    Friend WithEvents lblSelDaysDiff As System.Windows.Forms.Label
+    Friend WithEvents lblSelDate As System.Windows.Forms.Label
+    Friend WithEvents tmrRefreshBoard As System.Windows.Forms.Timer
+    Friend WithEvents panPlannerTop As System.Windows.Forms.Panel
+    Friend WithEvents panFindDate As System.Windows.Forms.Panel
+    Friend WithEvents lstDTTo As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents lstDTFrom As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents SendSMSMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents chkInWorkshop As System.Windows.Forms.CheckBox
+    Friend WithEvents InWorkshopMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NCTaskMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClockoffNCTaskMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents butTabDock As PPControls.MetroButton
+    Friend WithEvents butTabJobs As PPControls.MetroButton
+    Friend WithEvents butTabTracker As PPControls.MetroButton
+    Friend WithEvents tmrCloseTooltip As System.Windows.Forms.Timer
+    Friend WithEvents panStats As System.Windows.Forms.Panel
+    Friend WithEvents grdStats As System.Windows.Forms.DataGridView
+    Friend WithEvents lblStatsClickToClose As System.Windows.Forms.Label
+    Friend WithEvents panButtonTable As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents JobMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JobOverviewMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JobStatusReportMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JobNotesMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JobDetailsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReportsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents FlagMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FlagTopMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FlagBottomMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents butBackDay As PPControls.MetroButton
+    Friend WithEvents butNextDay As PPControls.MetroButton
+End Class

@@ -1,0 +1,54 @@
+Partial Class fBoard
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents butJobDetails As PPControls.MetroButton
+    Friend WithEvents Label8 As Label
+    Friend WithEvents lblJobInfoDateOut As Label
+    Friend WithEvents lblJobInfoIsIn As Label
+    Friend WithEvents lblJobInfoDateIn As Label
+    Friend WithEvents picThumb5 As PictureBox
+    Friend WithEvents butJobPhotos As PPControls.MetroButton
+    Friend WithEvents butJobStatusReport As PPControls.MetroButton
+    Friend WithEvents butJobNotes As PPControls.MetroButton
+    Friend WithEvents ShowJobInfoPanelMenuItem As ToolStripMenuItem
+    Friend WithEvents panJobInfoTop As Panel
+    Friend WithEvents panJobInfoPhotos As Panel
+    Friend WithEvents panJobInfoTabContent As Panel
+    Friend WithEvents panJobInfoButtons As Panel
+    Friend WithEvents JobTasks As PPControls.JobBoard
+    Friend WithEvents lblLoading As Label
+    Friend WithEvents lblJobInfoRego As Label
+    Friend WithEvents lblJobInfoVehicle As Label
+    Friend WithEvents lblJobInfoCustomer As Label
+    Friend WithEvents panRight As Panel
+    Friend WithEvents panSearchResults As Panel
+    Friend WithEvents picJobInfoMask As PictureBox
+    Friend WithEvents lblJobInfoDateOut2 As Label
+    Friend WithEvents lblInfoDateOut2 As Label
+    Friend WithEvents butJobFiles As PPControls.MetroButton
+    Friend WithEvents Label6 As Label
+    Friend WithEvents Label9 As Label
+    Friend WithEvents picJobInfoAlert As PictureBox
+    Friend WithEvents picJobInfoLoanCar As PictureBox
+    Friend WithEvents butLoanCars As PPControls.MetroButton
+    Friend WithEvents picInfoLoanCar As PictureBox
+    Friend WithEvents HideTaskMenuItem As ToolStripMenuItem
+    Friend WithEvents HideSelectedTasksMenuItem As ToolStripMenuItem
+    Friend WithEvents HideTasksForThisJobMenuItem As ToolStripMenuItem
+    Friend WithEvents DeleteTaskMenu As ToolStripMenuItem
+    Friend WithEvents DeleteTaskMenuItem As ToolStripMenuItem
+    Friend WithEvents DeleteSelectedTasksMenuItem As ToolStripMenuItem
+    Friend WithEvents DeleteTasksForThisJobMenuItem As ToolStripMenuItem
+    Friend WithEvents DeleteTasksForThisDayMenuItem As ToolStripMenuItem
+    Friend WithEvents TaskMenuDividerDelete1 As ToolStripSeparator
+    Friend WithEvents DeleteAdminTasksForThisJobMenuItem As ToolStripMenuItem
+    Friend WithEvents DeleteProductionTasksForThisJobMenuItem As ToolStripMenuItem
+    Friend WithEvents TaskMenuDividerDelete2 As ToolStripSeparator
+    Friend WithEvents AttendanceNotesMenuItem As ToolStripMenuItem
+    Friend WithEvents ViewMenu As ContextMenuStrip
+    Friend WithEvents View1DayMenuItem As ToolStripMenuItem
+    Friend WithEvents View2DaysMenuItem As ToolStripMenuItem
+    Friend WithEvents View3DaysMenuItem As ToolStripMenuItem
+    Friend WithEvents View1WMenuItem As ToolStripMenuItem
+    Friend WithEvents View2WMenuItem As ToolStripMenuItem
+End Class

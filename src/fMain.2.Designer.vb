@@ -1,0 +1,53 @@
+Partial Class fMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PictureBox1 As Windows.Forms.PictureBox
+    Friend WithEvents MenuStrip As System.Windows.Forms.MenuStrip
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents panFind As System.Windows.Forms.Panel
+    Friend WithEvents lstFind As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtFind As System.Windows.Forms.TextBox
+    Friend WithEvents grdJobs As System.Windows.Forms.DataGridView
+    Friend WithEvents EmployeesDepartmentsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblCount As Windows.Forms.Label
+    Friend WithEvents HelpToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tmrSync As Windows.Forms.Timer
+    Friend WithEvents barStatus As Windows.Forms.StatusStrip
+    Friend WithEvents StatusLabelAppVersion As Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents StatusLabelLastSync As Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel1 As Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel2 As Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabel3 As Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents StatusLabelDBVersion As Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents panLogin As Windows.Forms.Panel
+    Friend WithEvents Label2 As Windows.Forms.Label
+    Friend WithEvents txtPassword As Windows.Forms.TextBox
+    Friend WithEvents Label3 As Windows.Forms.Label
+    Friend WithEvents lstUsername As Windows.Forms.ComboBox
+    Friend WithEvents ToolStripStatusLabel4 As Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents StatusLabelUsername As Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents UsersToolStripMenuItem As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripStatusLabel5 As Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents StatusLabelActiveUsers As Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents DuplicateJobSeparator As ToolStripSeparator
+    Friend WithEvents JobDetailsMenuItem As ToolStripMenuItem
+    Friend WithEvents DeleteJobMenuItem As ToolStripMenuItem
+    Friend WithEvents JobStatusReportMenuItem As ToolStripMenuItem
+    Friend WithEvents JobNotesMenuItem As ToolStripMenuItem
+    Friend WithEvents DeleteAllDataToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ResetActiveUsersToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As ToolStripSeparator
+    Friend WithEvents BackupDatabaseMenuItem As ToolStripMenuItem
+    Friend WithEvents RestoreDatabaseMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As ToolStripSeparator
+    Friend WithEvents ActiveUsersToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ChangeLogToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents MessagingToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SynchroniseMenuItem As ToolStripMenuItem
+End Class

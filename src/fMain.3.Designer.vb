@@ -1,0 +1,49 @@
+Partial Class fMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LogoutToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents tmrChecker As Timer
+    Friend WithEvents ToolStripMenuItem4 As ToolStripSeparator
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents panTabs As System.Windows.Forms.Panel
+    Friend WithEvents butTabAll As PPControls.MetroButton
+    Friend WithEvents butTabCompleted As PPControls.MetroButton
+    Friend WithEvents butTabOpen As PPControls.MetroButton
+    Friend WithEvents butTabOnHold As PPControls.MetroButton
+    Friend WithEvents butJobAdd As PPControls.MetroButton
+    Friend WithEvents panBottom As System.Windows.Forms.Panel
+    Friend WithEvents butJobEdit As PPControls.MetroButton
+    Friend WithEvents butJobDelete As PPControls.MetroButton
+    Friend WithEvents butJobStatusReport As PPControls.MetroButton
+    Friend WithEvents butLogin As PPControls.MetroButton
+    Friend WithEvents butFind As PPControls.MetroButton
+    Friend WithEvents butReset As PPControls.MetroButton
+    Friend WithEvents ToolTip1 As ToolTip
+    Public WithEvents popMenuJob As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents UpdateAvailableMenuItem As ToolStripMenuItem
+    Friend WithEvents SyncOpenJobsMenuItem As ToolStripMenuItem
+    Friend WithEvents SyncAllJobsMenuItem As ToolStripMenuItem
+    Friend WithEvents tmrStatusChecker As Timer
+    Friend WithEvents TasksFlagsMenuItem As ToolStripMenuItem
+    Friend WithEvents Label4 As Label
+    Friend WithEvents JobPhotosMenuItem As ToolStripMenuItem
+    Friend WithEvents tmrRefreshSettings As Timer
+    Friend WithEvents DuplicateJobMenuItem As ToolStripMenuItem
+    Friend WithEvents DuplicateJobOnlyMenuItem As ToolStripMenuItem
+    Friend WithEvents DuplicateJobNotesMenuItem As ToolStripMenuItem
+    Friend WithEvents DuplicateJobFiguresMenuItem As ToolStripMenuItem
+    Friend WithEvents DuplicateJobNotesFiguresMenuItem As ToolStripMenuItem
+    Friend WithEvents DeleteJobSeparator As ToolStripSeparator
+    Friend WithEvents VideoTutorialsMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As ToolStripSeparator
+    Friend WithEvents FlowMenuTop As FlowLayoutPanel
+    Friend WithEvents butSendSMS As PPControls.MetroButton
+    Friend WithEvents butTimeLog As PPControls.MetroButton
+    Friend WithEvents butAttendance As PPControls.MetroButton
+    Friend WithEvents butBudgetCalc As PPControls.MetroButton
+    Friend WithEvents butTimeClock As PPControls.MetroButton
+    Friend WithEvents butReports As PPControls.MetroButton
+    Friend WithEvents butInOut As PPControls.MetroButton
+    Friend WithEvents butBoard As PPControls.MetroButton
+    Friend WithEvents butLoanCars As PPControls.MetroButton
+End Class

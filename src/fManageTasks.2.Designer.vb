@@ -1,0 +1,57 @@
+Partial Class fManageTasks
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TabsManage As System.Windows.Forms.TabControl
+    Friend WithEvents tabTasks As System.Windows.Forms.TabPage
+    Friend WithEvents butTaskDown As System.Windows.Forms.Button
+    Friend WithEvents butTaskUp As System.Windows.Forms.Button
+    Friend WithEvents grdTasks As System.Windows.Forms.DataGridView
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents lstTaskDepartment As System.Windows.Forms.ComboBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents butTaskCancel As System.Windows.Forms.Button
+    Friend WithEvents butTaskSave As System.Windows.Forms.Button
+    Friend WithEvents butTaskEdit As System.Windows.Forms.Button
+    Friend WithEvents tabSubTasks As System.Windows.Forms.TabPage
+    Friend WithEvents picSubTaskColor As System.Windows.Forms.PictureBox
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents numSubTaskPercentage As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents txtSubTaskName As System.Windows.Forms.TextBox
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents grdSubTasks As System.Windows.Forms.DataGridView
+    Friend WithEvents grdTasks2 As System.Windows.Forms.DataGridView
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents butSubTaskCancel As System.Windows.Forms.Button
+    Friend WithEvents butSubTaskSave As System.Windows.Forms.Button
+    Friend WithEvents butSubTaskDelete As System.Windows.Forms.Button
+    Friend WithEvents butSubTaskEdit As System.Windows.Forms.Button
+    Friend WithEvents butSubTaskAdd As System.Windows.Forms.Button
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents butClose As System.Windows.Forms.Button
+    Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents ColorDialog As System.Windows.Forms.ColorDialog
+    Friend WithEvents chkSubTaskPlannable As System.Windows.Forms.CheckBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents tabTasksOrder As System.Windows.Forms.TabPage
+    Friend WithEvents grdOrder As System.Windows.Forms.DataGridView
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents butOrderDown As System.Windows.Forms.Button
+    Friend WithEvents butOrderUp As System.Windows.Forms.Button
+    Friend WithEvents butTaskDelete As System.Windows.Forms.Button
+    Friend WithEvents butTaskAdd As System.Windows.Forms.Button
+    Friend WithEvents txtTaskName As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents txtTaskCode As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents tabNCTasks As System.Windows.Forms.TabPage
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents picNCTaskColor As System.Windows.Forms.PictureBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtNCTaskName As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents grdNCTasks As System.Windows.Forms.DataGridView
+    Friend WithEvents butNCTaskCancel As System.Windows.Forms.Button
+End Class
