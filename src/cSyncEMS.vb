@@ -1,4 +1,4 @@
-Imports CyvezaConverter.cConverter
+Imports XsysConverter.cConverter
 
 ''' <summary>
 ''' Imports jobs, notes and task figures from the local estimating database. SetFieldList must run

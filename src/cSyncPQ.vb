@@ -1,6 +1,6 @@
 Imports System.Data.OleDb
 Imports Newtonsoft.Json.Linq
-Imports CyvezaConverter.cConverter
+Imports XsysConverter.cConverter
 
 ''' <summary>
 ''' Downloads quotes from the quoting service and stages each kind of data in SyncTemp before

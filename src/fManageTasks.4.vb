@@ -1,4 +1,4 @@
-Imports CyvezaConverter
+Imports XsysConverter
 
 Partial Public Class fManageTasks
     Inherits System.Windows.Forms.Form

@@ -528,7 +528,7 @@ Public Class fMessaging
         DBM("EmailUsername", Nothing, Nothing) = EmailUsername
         ' Only the stored copy is encrypted. EmailPassword keeps the plain text for use in this
         ' session.
-        DBM("EmailPassword", Nothing, Nothing) = Encrypt(EmailPassword, "<encryption-key>")
+        DBM("EmailPassword", Nothing, Nothing) = Encrypt(EmailPassword, CryptKey)
 
         Return True
 

@@ -1,4 +1,4 @@
-Imports CyvezaConverter.cConverter
+Imports XsysConverter.cConverter
 Imports System
 Imports System.Drawing.Printing
 

@@ -51,7 +51,7 @@ Public Class fSQLSettings
         Dim data As Dictionary(Of String, String) = DictionaryFromStructure(GetType(SQLVariables), SQL)
         ' Only the saved copy of the password is encrypted. SQL.Password stays as typed, so the
         ' running program keeps the plain value.
-        data("Password") = Encrypt(SQL.Password, "ENCRYPTION_KEY_PLACEHOLDER")
+        data("Password") = Encrypt(SQL.Password, CryptKey)
         WriteXMLFile(SQLConnectionFile, "SQLSERVER", data)
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
