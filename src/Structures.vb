@@ -49,6 +49,7 @@ End Enum
 ''' Starts at 1 like NotificationTypes, so 0 means no log type was chosen.
 ''' </summary>
 Public Enum TimeLogTypes As Integer
+	None = 0
 	Attendance = 1
 	Tasks = 2
 End Enum

@@ -1475,7 +1475,7 @@ ErrorHandler:
             fBoardJobs.RefreshJobRow(, lJobID)
             If lJobID = PB.OverviewJobID Then fBoardJobOverview.RefreshCurrentView()
         ElseIf PB.PanelOpened And PB.PanelForm Is fBoardDock Then
-            fBoardDock.RefreshJobRow(, , lJobID)
+            fBoardDock.RefreshJobRow(0, , lJobID)
         End If
         If lJobID = PB.JobInfoJobID Then PB.SetJobInfo()
         PB.BoardChanged(dDayDate)

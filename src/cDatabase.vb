@@ -73,7 +73,7 @@ Public Sub UpdateConnectionString()
     End If
 End Sub
 
-Default Public Property ConfigValue(ByVal sName As String, Optional ByVal oDefaultValue As Object = Nothing, Optional ByVal rConfigTable As DataTable = Nothing) As String
+Default Public Property Field(ByVal sName As String, Optional ByVal oDefaultValue As Object = Nothing, Optional ByVal rConfigTable As DataTable = Nothing) As String
     Get
         Dim sValue As String = ""
         If IsOpen() Then

@@ -630,8 +630,8 @@ PROC_ERR:
             End If
         End If
         'CHECK WITHIN WORKING HOURS
-        If Not IsInWorkingHours(dtPickupDateTime, , IIf(lTaskID = 1, "Pickup", "Start Time"), bShowMsg) Then Return False
-        If Not IsInWorkingHours(dtReturnDateTime, , IIf(lTaskID = 1, "Return", "End Time"), bShowMsg) Then Return False
+        If Not IsInWorkingHours(dtPickupDateTime, True, IIf(lTaskID = 1, "Pickup", "Start Time"), bShowMsg) Then Return False
+        If Not IsInWorkingHours(dtReturnDateTime, True, IIf(lTaskID = 1, "Return", "End Time"), bShowMsg) Then Return False
         '
         Dim sPickupDateTime As String = ToDateStr(dtPickupDateTime, "yyyy-MM-dd HH:mm:ss")
         Dim sReturnDateTime As String = ToDateStr(dtReturnDateTime, "yyyy-MM-dd HH:mm:ss")

@@ -119,7 +119,7 @@ Err_:
         Dim sDate As Date
 
         'Retrieve the last sync date
-        LastSync = DBM.Item("LastSync")
+        LastSync = DBM.Field("LastSync")
         If IsDate(LastSync) Then
             sDate = ToDate(LastSync, "yyyy-MM-dd")
 

@@ -97,7 +97,7 @@ Partial Public Class fBoard
         splitMain.Panel2Collapsed = True
         splitMain.Location = New Point(0, panTop.Height)
         splitMain.Size = New Size(ClientRectangle.Width, ClientRectangle.Height - panTop.Height)
-        mData.FillList(lstFind, JobSearchFields)
+        mData.FillList(lstFind, JobSearchFields, "Value", "Key")
         ' FillList must yield at least one entry, or index 0 raises and control jumps to
         ' ErrorHandler.
         lstFind.SelectedIndex = 0
@@ -133,7 +133,7 @@ Partial Public Class fBoard
         panRight.Height = splitMain.Height - Legend.Height
         picJobInfoMask.Location = panSearchResults.Location
         picJobInfoMask.Size = panSearchResults.Size
-        mData.FillList(lstSearchField, JobSearchFields)
+        mData.FillList(lstSearchField, JobSearchFields, "Value", "Key")
         lstSearchField.SelectedIndex = 0
 
         butJobDetails.Enabled = (UA.Jobs <> "N")

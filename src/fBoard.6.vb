@@ -267,13 +267,13 @@ Partial Public Class fBoard
 
     ' This cycles through departments by ID, ordered ascending, and wraps to "All" after the last
     ' one. For example, with departments 3 and 7, the steps are 0 to 3, 3 to 7, then 7 back to 0.
-    Dim Row = DBM.SelectFirstRow(Depts, "ID>" & DailyStatsDeptID, "")
+    Dim Row = DBM.SelectFirstRow(Depts, "ID>" & FO.DailyStatsDeptID, "")
 
     If Row Is Nothing Then
-      DailyStatsDeptID = 0
+      FO.DailyStatsDeptID = 0
       lblStatsDeptName.Text = "All"
     Else
-      DailyStatsDeptID = ToLng(Row("ID"))
+      FO.DailyStatsDeptID = ToLng(Row("ID"))
       lblStatsDeptName.Text = ToStr(Row("Label"))
     End If
 

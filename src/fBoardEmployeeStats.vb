@@ -586,7 +586,7 @@ L0:
 
         Dim lID As Long
         lID = cConverter.ToLng(grdTLAttendance.SelectedRows(0).Cells("ID").Value)
-        lID = fTimeLogEdit.Edit(TimeLogTypes.TimeLogAttendance, lID, Me)
+        lID = fTimeLogEdit.Edit(TimeLogTypes.Attendance, lID, Me)
         ' The grid reloads only when the editor returns a positive ID.
         If lID > 0 Then UpdateTimeLogAttendanceGrid(lID)
 
@@ -631,7 +631,7 @@ L0:
 
         Dim lID As Long
         lID = cConverter.ToLng(grdTLTasks.SelectedRows(0).Cells("ID").Value)
-        lID = fTimeLogEdit.Edit(TimeLogTypes.TimeLogTasks, lID, Me)
+        lID = fTimeLogEdit.Edit(TimeLogTypes.Tasks, lID, Me)
         If lID > 0 Then UpdateTimeLogTasksGrid(lID)
 
     End Sub

@@ -126,7 +126,7 @@ Public Class fBoardTaskDetails
     End Sub
 
     Private Sub UpdateAutoComplete()
-        SetAutoCompleteField(txtQuickText, "ShortText", "Library", "[Type]=" & LibraryTypes.Quick,
+        SetAutoCompleteField(txtQuickText, "ShortText", "Library", "[Type]=" & LIBRARY_TaskNote,
                          "ShortText", AutoCompleteMode.SuggestAppend)
     End Sub
 
@@ -211,7 +211,7 @@ Public Class fBoardTaskDetails
 
         Dim lID As Long = cConverter.ToLng(grdTLTasks.SelectedRows.Item(0).Cells("ID").Value)
 
-        lID = fTimeLogEdit.Edit(TimeLogTypes.Board, lID, Me)
+        lID = fTimeLogEdit.Edit(TimeLogTypes.Tasks, lID, Me)
 
         ' A positive ID means the entry was saved, and the grid reloads with that row selected.
         If lID > 0 Then UpdateTimeLogTasksGrid(lID)
@@ -245,7 +245,7 @@ Public Class fBoardTaskDetails
                 ' Quotes are doubled for the SQL literal. LIKE still treats % and _ in the text as
                 ' wildcards.
                 Dim sText As String = txtQuickText.Text.Replace("'", "''")
-                Dim lCheck As Long = cConverter.ToLng(DBM.GetFieldValue("ID", "Library", "[Type]=" & LibraryTypes.Quick & " AND ShortText LIKE '" & sText & "'", ""))
+                Dim lCheck As Long = cConverter.ToLng(DBM.GetFieldValue("ID", "Library", "[Type]=" & LIBRARY_TaskNote & " AND ShortText LIKE '" & sText & "'", ""))
 
                 If lCheck > 0 Then
                     If Msg(Translate("Delete this entry from the Quick Text Library?") &
@@ -278,7 +278,7 @@ Public Class fBoardTaskDetails
 
         ' Empty text is never saved to the library.
         If chkSaveToLibrary.Checked And txtQuickText.Text <> "" Then
-            SaveToLibrary(LibraryTypes.Quick, txtQuickText.Text, "")
+            SaveToLibrary(LIBRARY_TaskNote, txtQuickText.Text, "")
             chkSaveToLibrary.Checked = False
             UpdateAutoComplete()
         End If

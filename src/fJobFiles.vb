@@ -107,7 +107,7 @@ Public Class fJobFiles
         ' is reselected only when a path is passed in.
         If sSelFilePath = "" And oGrid Is grdFiles Then sSelFilePath = SelFile
 
-        Dim oTable As New DataTable, vFiles() As String = GetFileList(sFilePath)
+        Dim oTable As New DataTable, vFiles() As String = GetFileList(sFilePath, "*", False)
         Dim oRow As DataRow, dCreatedOn As Date, dModifiedOn As Date
 
         With oTable

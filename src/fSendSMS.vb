@@ -66,7 +66,7 @@ Public Class fSendSMS
         panJobResults.Location = New Point(txtJobSearch.Left, txtJobSearch.Bottom)
 
         ' Load templates
-        FillList(lstTemplate, DBM.OpenTable("Message", "MessageTemplates", "MessageType=" & MessageType.SMS, ""), "Message", "", True)
+        FillList(lstTemplate, DBM.OpenTable("Message", "MessageTemplates", "MessageType=" & MSG_SMS, ""), "Message", "", True)
     End Sub
 
     Private Sub butCancel_Click(sender As Object, e As EventArgs) Handles butCancel.Click
@@ -182,7 +182,7 @@ Public Class fSendSMS
             ' Save current message as template
             ' Create data pairs
             Dim DataPairs As New Dictionary(Of String, String)
-            DataPairs("MessageType") = MessageType.SMS
+            DataPairs("MessageType") = MSG_SMS
             DataPairs("Message") = Replace(txtMessage.Text, "'", "''")
             ' Update / Add record in database
             DBM.UpdateRSRow("ID=0", "MessageTemplates", DataPairs, False, True)

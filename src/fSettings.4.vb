@@ -117,7 +117,7 @@ Partial Public Class fSettings
 		End With
 
 		' Entries are full paths, so FilesToIgnore is matched against the lower-cased full path.
-		Dim aFilesList = GetFileList(FilesPath)
+		Dim aFilesList = GetFileList(FilesPath, "*", False)
 		Dim iRow As DataGridViewRow = Nothing
 		' An empty list has UBound of -1, so no rows are added.
 		For iFileCount As Integer = 0 To UBound(aFilesList)

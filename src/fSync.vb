@@ -139,7 +139,7 @@ Public Class fSync
         'Show the timestamp of the sync and put it to our local db
         If lResult <> -1 And lImageResult <> -1 Then
             LastSync = cConverter.ToDateStr(Now, "yyyy-MM-dd HH:mm:ss", "", Nothing)
-            DBM.Item("LastSync", Nothing, Nothing) = LastSync
+            DBM.Field("LastSync", Nothing, Nothing) = LastSync
             fMain.RefreshLastSync()
         End If
 

@@ -18,6 +18,9 @@ Module mEvents
     Public MsgTimer As Timer
 
     Public RegisteredMessage As String
+    ' An empty message makes BroadcastMessage clear the queue of the rows it targets, so sending it
+    ' to this workstation's own RegisteredID clears the messages once they have been read.
+    Public Const MessagesBroadcastHereCmd As String = ""
     Public SoftwareUpdateThread As Thread
     Public UpdateAvailable As Boolean
     Enum MsgBoxActions
@@ -316,7 +319,7 @@ Badcode:
         End Select
         Return True
     End Function
-    Public Sub UpdateJobEventStatus(lJobID As Long, bUpdateEvents As Boolean, bUpdateCommunication As Boolean, Optional ByRef rJob As DataRow = Nothing)
+    Public Sub UpdateJobEventStatus(lJobID As Long, bUpdateEvents As Boolean, Optional bUpdateCommunication As Boolean = False, Optional ByRef rJob As DataRow = Nothing)
         If lJobID = 0 Then Exit Sub
         ' A caller-supplied row must contain these five columns. Because rJob is ByRef, a row
         ' loaded here is passed back to the caller.
@@ -446,20 +449,20 @@ Badcode:
 
         If bUpdateCommunication Then
             'Get track my car stats
-            Dim sTrackMyCar As String = DBM.GetFieldValue("MAX(DateTimeSentReceived)", "CommLog", "JobID=" & lJobID & " AND Event='TMC_Access' AND MessageType=" & MsgType.SMS, "")
+            Dim sTrackMyCar As String = DBM.GetFieldValue("MAX(DateTimeSentReceived)", "CommLog", "JobID=" & lJobID & " AND Event='TMC_Access' AND MessageType=" & MSG_SMS, "")
             dData("TrackMyCarSMS") = IIf(sTrackMyCar <> "", "1", "0")
             dData("TrackMyCarSMSDate") = IIf(sTrackMyCar <> "", ToDateStr(sTrackMyCar, "yyyy-MM-dd HH:mm:ss", "", Nothing), "NULL")
 
             ' Each flag is "1" when at least one matching CommLog entry exists, whatever its
             ' outcome.
-            dData("StartSentSMS") = IIf(DBM.RecordCount("CommLog", "JobID=" & lJobID & " And Event='Start' AND MessageType=" & MsgType.SMS, True) > 0, "1", "0")
-            dData("StartSentEmail") = IIf(DBM.RecordCount("CommLog", "JobID=" & lJobID & " AND Event='Start' AND MessageType=" & MsgType.Email, True) > 0, "1", "0")
-            dData("RepairSentSMS") = IIf(DBM.RecordCount("CommLog", "JobID=" & lJobID & " AND Event='Repair' AND MessageType=" & MsgType.SMS, True) > 0, "1", "0")
-            dData("RepairSentEmail") = IIf(DBM.RecordCount("CommLog", "JobID=" & lJobID & " AND Event='Repair' AND MessageType=" & MsgType.Email, True) > 0, "1", "0")
-            dData("RefinishSentSMS") = IIf(DBM.RecordCount("CommLog", "JobID=" & lJobID & " AND Event='Refinish' AND MessageType=" & MsgType.SMS, True) > 0, "1", "0")
-            dData("RefinishSentEmail") = IIf(DBM.RecordCount("CommLog", "JobID=" & lJobID & " AND Event='Refinish' AND MessageType=" & MsgType.Email, True) > 0, "1", "0")
-            dData("PickupSentSMS") = IIf(DBM.RecordCount("CommLog", "JobID=" & lJobID & " AND Event='Pickup' AND MessageType=" & MsgType.SMS, True) > 0, "1", "0")
-            dData("PickupSentEmail") = IIf(DBM.RecordCount("CommLog", "JobID=" & lJobID & " AND Event='Pickup' AND MessageType=" & MsgType.Email, True) > 0, "1", "0")
+            dData("StartSentSMS") = IIf(DBM.RecordCount("CommLog", "JobID=" & lJobID & " And Event='Start' AND MessageType=" & MSG_SMS, True) > 0, "1", "0")
+            dData("StartSentEmail") = IIf(DBM.RecordCount("CommLog", "JobID=" & lJobID & " AND Event='Start' AND MessageType=" & MSG_Email, True) > 0, "1", "0")
+            dData("RepairSentSMS") = IIf(DBM.RecordCount("CommLog", "JobID=" & lJobID & " AND Event='Repair' AND MessageType=" & MSG_SMS, True) > 0, "1", "0")
+            dData("RepairSentEmail") = IIf(DBM.RecordCount("CommLog", "JobID=" & lJobID & " AND Event='Repair' AND MessageType=" & MSG_Email, True) > 0, "1", "0")
+            dData("RefinishSentSMS") = IIf(DBM.RecordCount("CommLog", "JobID=" & lJobID & " AND Event='Refinish' AND MessageType=" & MSG_SMS, True) > 0, "1", "0")
+            dData("RefinishSentEmail") = IIf(DBM.RecordCount("CommLog", "JobID=" & lJobID & " AND Event='Refinish' AND MessageType=" & MSG_Email, True) > 0, "1", "0")
+            dData("PickupSentSMS") = IIf(DBM.RecordCount("CommLog", "JobID=" & lJobID & " AND Event='Pickup' AND MessageType=" & MSG_SMS, True) > 0, "1", "0")
+            dData("PickupSentEmail") = IIf(DBM.RecordCount("CommLog", "JobID=" & lJobID & " AND Event='Pickup' AND MessageType=" & MSG_Email, True) > 0, "1", "0")
         End If
 
         ' These names are both EventStatus columns and the event names passed to TriggerEvent, so

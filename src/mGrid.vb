@@ -5,6 +5,7 @@ Module mGrid
     ''' Rebinds the grid to rTable, then formats, sorts and selects a row. A sort already on the
     ''' grid takes the place of oSortCol and oSort.
     ''' </summary>
+    <System.Runtime.CompilerServices.Extension()>
     Public Sub LoadDataGrid(ByRef oGrid As DataGridView, ByRef rTable As DataTable, Optional bFormatData As Boolean = True, Optional oSortCol As Int32 = -1, Optional oSort As System.Windows.Forms.SortOrder = Windows.Forms.SortOrder.Ascending, Optional sSelCheckField As String = "", Optional oSelValue As Object = Nothing, Optional bHideIDColumn As Boolean = True, Optional bDisableSorting As Boolean = False)
         On Error GoTo L0
         ' The data source and columns are cleared first so that columns left from the last table
@@ -138,27 +139,28 @@ L0:
     ''' <summary>
     ''' "NONE", "--", NotSet and -1 mean "leave unchanged", so those exact values can't be applied.
     ''' </summary>
-    Public Sub FormatColumn(ByRef oColumn As DataGridViewColumn, Optional iWidth As Int32 = -2, Optional sFormat As String = "NONE", Optional oAlignment As DataGridViewContentAlignment = DataGridViewContentAlignment.NotSet, Optional iNewIndex As Int32 = -1, Optional sHeaderText As String = "--")
-        'iWidth -2 to avoid auto size, -1 for Fill, 0,1,2,3.. for minimum width
+    <System.Runtime.CompilerServices.Extension()>
+    Public Sub FormatColumn(ByRef oColumn As DataGridViewColumn, Optional width As Int32 = -2, Optional format As String = "NONE", Optional alignment As DataGridViewContentAlignment = DataGridViewContentAlignment.NotSet, Optional iNewIndex As Int32 = -1, Optional title As String = "--")
+        'width -2 to avoid auto size, -1 for Fill, 0,1,2,3.. for minimum width
         On Error Resume Next
 
         With oColumn
-            If iWidth = -1 Then
+            If width = -1 Then
                 .AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
-            ElseIf iWidth > -1 Then
+            ElseIf width > -1 Then
                 .AutoSizeMode = DataGridViewAutoSizeColumnMode.None
                 ' The width is scaled for display DPI: 60 at a DPIScale of 1.5 gives 90 pixels.
                 ' The conversion rounds half to even, so 62.5 becomes 62.
-                .Width = CType(iWidth * DPIScale, Int32)
+                .Width = CType(width * DPIScale, Int32)
             End If
-            If sFormat <> "NONE" Then .DefaultCellStyle.Format = sFormat
-            If oAlignment <> DataGridViewContentAlignment.NotSet Then
+            If format <> "NONE" Then .DefaultCellStyle.Format = format
+            If alignment <> DataGridViewContentAlignment.NotSet Then
                 ' The header and the cells get the same alignment.
-                .HeaderCell.Style.Alignment = oAlignment
-                .DefaultCellStyle.Alignment = oAlignment
+                .HeaderCell.Style.Alignment = alignment
+                .DefaultCellStyle.Alignment = alignment
             End If
             If iNewIndex > -1 Then .DisplayIndex = iNewIndex
-            If sHeaderText <> "--" Then .HeaderText = sHeaderText
+            If title <> "--" Then .HeaderText = title
         End With
         Err.Clear()
     End Sub

@@ -7,7 +7,7 @@ Module mSubscription
     ''' Loads Client from the Config table. Pass rConfig to reuse a table already read.
     ''' </summary>
     Public Sub SetSubscriptionVariables(Optional ByVal rConfig As DataTable = Nothing)
-        If rConfig Is Nothing Then rConfig = DBM.OpenTable(, "Config")
+        If rConfig Is Nothing Then rConfig = DBM.OpenTable("*", "Config")
         With Client
             .SubscriptionKey = DBM("SubscriptionKey", , rConfig)
             .SubscriptionPlan = DBM("SubscriptionPlan", , rConfig)
