@@ -1,0 +1,104 @@
+Imports System.IO
+Imports System.Runtime.CompilerServices
+
+''' <summary>
+''' The program as fSplash starts it, once for all tests: a folder holding sql.xml and a new
+''' database made from src/Database/schema.sql with the README's command, then mGlobal.SetVariables,
+''' OpenConnection, which upgrades the database to 2.65 and then stops on the licence details
+''' that a new database lacks. Tests that need the main window begin behind the check (LogIn).
+''' </summary>
+Public Class ProgramFixture
+    Implements IDisposable
+
+    Public ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "bririfen-test-" & Guid.NewGuid.ToString("N"))
+    Public ReadOnly OpenResult As String
+    ''' <summary>Texts of the message boxes the start showed (closed by the fixture).</summary>
+    Public ReadOnly Boxes As New List(Of String)
+
+    Public Sub New()
+        Directory.CreateDirectory(Path.Combine(Folder, "Data"))
+        MakeDatabase(Path.Combine(Folder, "Data", "BririFen.db"))
+        WriteSettings(Path.Combine(Folder, "Data"))
+
+        ' As fSplash_Load sets them.
+        Dim v As Version = GetType(cDatabase).Assembly.GetName().Version
+        mGlobal.AppVersion = CDec(v.Major & "." & v.Minor.ToString.PadLeft(2, "0"c) & If(v.Build > 0, v.Build.ToString, ""))
+        mGlobal.AppPath = Folder & Path.DirectorySeparatorChar
+        mGlobal.KillFile = mGlobal.AppPath & "kill"
+
+        OpenResult = WithBoxesClosed(Function()
+                                         Dim sError As String = mGlobal.SetVariables()
+                                         If sError = "" Then sError = mGlobal.OpenConnection(False)
+                                         Return sError
+                                     End Function)
+    End Sub
+
+    ''' <summary>sqlite3 file &lt; src/Database/schema.sql</summary>
+    Public Shared Sub MakeDatabase(ByVal sFile As String)
+        Dim psi As New ProcessStartInfo("sqlite3", """" & sFile & """") With {.RedirectStandardInput = True, .UseShellExecute = False}
+        Using p As Process = Process.Start(psi)
+            p.StandardInput.Write(File.ReadAllText(Path.Combine(RepoRoot(), "src", "Database", "schema.sql")))
+            p.StandardInput.Close()
+            p.WaitForExit()
+        End Using
+    End Sub
+
+    ''' <summary>sql.xml beside the program, as fSQLSettings writes it.</summary>
+    Public Sub WriteSettings(ByVal sAddress As String)
+        File.WriteAllText(Path.Combine(Folder, "sql.xml"), "<SQLSERVER><Client>SQLOLEDB</Client><Address>" & sAddress & "</Address><Database>BririFen</Database></SQLSERVER>")
+    End Sub
+
+    ''' <summary>Runs work while a timer closes the modal boxes it shows, and notes their texts.</summary>
+    Public Function WithBoxesClosed(Of T)(ByVal work As Func(Of T)) As T
+        Dim closer As New Timer With {.Interval = 200}
+        AddHandler closer.Tick, Sub()
+                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                        If f.Modal Then
+                                            Boxes.Add(f.Text & ": " & String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)))
+                                            f.Close()
+                                        End If
+                                    Next
+                                End Sub
+        closer.Start()
+        Try
+            Return work()
+        Finally
+            closer.Stop()
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Behind the licence check: the test sets what a passed check leaves (the client's Config rows
+    ''' and Client's fields), the start goes on as fSplash's load timer does, the main window is
+    ''' shown as fSplash.GoFinish shows it and admin logs in.
+    ''' </summary>
+    Public Function LogIn() As fMain
+        Dim main As fMain = Global.BririFen.My.MyProject.Forms.fMain
+        If mGlobal.LoggedIn Then Return main
+        mGlobal.DBM("SubscriptionKey") = "TEST-KEY" : mGlobal.DBM("ClientCode") = "TEST"
+        Assert.Equal("", mGlobal.SetDBVariables())
+        mGlobal.SetVariablesAfterConnection()
+        With mGlobal.Client
+            .Name = "Test Workshop" : .BN = "1" : .Country = "AU" : .Workstations = 5
+        End With
+        mGlobal.AppLoaded = True
+        main.Show()
+        main.Login("admin", "admin123")
+        Application.DoEvents()
+        Return main
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        mGlobal.DBM.Disconnect()
+        Directory.Delete(Folder, True)
+    End Sub
+
+    Private Shared Function RepoRoot(<CallerFilePath> Optional sourceFile As String = "") As String
+        Return Path.GetFullPath(Path.Combine(Path.GetDirectoryName(sourceFile), "..", ".."))
+    End Function
+End Class
+
+<CollectionDefinition("Program")>
+Public Class ProgramCollection
+    Implements ICollectionFixture(Of ProgramFixture)
+End Class
