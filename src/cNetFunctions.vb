@@ -93,7 +93,9 @@ Public Class cNetFunctions
         Catch ex As System.Net.WebException
             hrResponse = Nothing
             ' An HTTP error status arrives as a WebException that carries the server's
-            ' response. Its body is returned as text instead of being thrown.
+            ' response. Its body is returned as text instead of being thrown; with no response
+            ' (the server can't be reached) the exception goes on to the caller.
+            If ex.Response Is Nothing Then Throw
             sResponse = New System.IO.StreamReader(ex.Response.GetResponseStream)
         End Try
         Dim ReturnValue = Trim(sResponse.ReadToEnd)

@@ -1923,7 +1923,7 @@ Partial Class fSettings
         Me.Label54.Location = New System.Drawing.Point(265, 60)
         Me.Label54.Name = "Label54"
         Me.Label54.TabIndex = 4
-        Me.Label54.Text = "minutes"
+        Me.Label54.Text = "seconds"
         '
         'Label66
         '

@@ -66,8 +66,10 @@ Module mSubscription
         End If
 ' Reached only through the error jump, because every normal path returns first.
 L0:     If Err.Number <> 0 Then
+            ' The error is read before ShowError and Translate, which clears Err.
+            sMsg = Err.Number & ", " & Err.Description
             ShowError(Err, "GetSubscriptionDetails")
-            GetSubscriptionDetails = Translate("Subscription check failed") & ": " & Err.Number & ", " & Err.Description
+            GetSubscriptionDetails = Translate("Subscription check failed") & ": " & sMsg
         End If
     End Function
 
@@ -106,7 +108,7 @@ L0:     If Err.Number <> 0 Then
 
     Public Function DeRegisterComputer() As Boolean
         On Error GoTo L0
-        Dim bItWasRegistered As Boolean = DBM.DeleteRSRow("LoggedOn", "ID=" & RegisteredID) : If bItWasRegistered Then BroadcastMessage("RefreshUsers")
+        Dim bItWasRegistered As Boolean = DBM.DeleteRSRow("LoggedOn", "ID=" & RegisteredID, False) : If bItWasRegistered Then BroadcastMessage("RefreshUsers")
         Return bItWasRegistered
 L0:     ShowError(Err, "DeRegisterComputer")
     End Function

@@ -229,7 +229,7 @@ INSERT INTO [Config] ([Name], [Data]) VALUES
   ('WorkFrom', 'Mon=08:00,Tue=08:00,Wed=08:00,Thu=08:00,Fri=08:00,Sat=08:00,Sun=08:00'),
   ('WorkTo', 'Mon=16:30,Tue=16:30,Wed=16:30,Thu=16:30,Fri=16:30,Sat=12:00,Sun=12:00'),
   ('AutoSizeTask', 'False'),
-  ('JobDisplayLimit', '500'),
+  ('JobDisplayLimit', '20'),
   ('Message', ''),
   ('StatusCheck', ''),
   ('LicenseKey', '');

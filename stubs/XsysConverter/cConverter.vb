@@ -329,7 +329,8 @@ Namespace XsysConverter
         ''' <summary>Tells the user about the error held in oErr (Err when left out) and where it happened.</summary>
         Public Sub ShowError(Optional ByVal oErr As ErrObject = Nothing, Optional ByVal sWhere As String = "")
             If oErr Is Nothing Then oErr = Information.Err()
-            If oErr.Number = 0 Then Exit Sub
+            ' A thread that ends itself with Abort (as CheckForUpdate does) has not failed.
+            If oErr.Number = 0 OrElse TypeOf oErr.GetException() Is Threading.ThreadAbortException Then Exit Sub
             Dim sMessage As String = "An error occurred" & If(String.IsNullOrEmpty(sWhere), "", " in " & sWhere) & "." & vbCrLf & vbCrLf &
                 "Error " & oErr.Number & ": " & oErr.Description
             If oErr.Erl > 0 Then sMessage &= vbCrLf & "Line: " & oErr.Erl

@@ -54,7 +54,7 @@ Public Class ProgramFixture
         AddHandler closer.Tick, Sub()
                                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
                                         If f.Modal Then
-                                            Boxes.Add(f.Text & ": " & String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)))
+                                            Boxes.Add(f.Text & ": " & Texts(f))
                                             f.Close()
                                         End If
                                     Next
@@ -76,16 +76,26 @@ Public Class ProgramFixture
         Dim main As fMain = Global.BririFen.My.MyProject.Forms.fMain
         If mGlobal.LoggedIn Then Return main
         mGlobal.DBM("SubscriptionKey") = "TEST-KEY" : mGlobal.DBM("ClientCode") = "TEST"
-        Assert.Equal("", mGlobal.SetDBVariables())
+        ' The load runs again, as after the splash's Options; the update check is taken as done today.
+        Assert.Equal("", mGlobal.SetVariables())
+        Assert.Equal("", mGlobal.OpenConnection(False))
         mGlobal.SetVariablesAfterConnection()
         With mGlobal.Client
             .Name = "Test Workshop" : .BN = "1" : .Country = "AU" : .Workstations = 5
         End With
         mGlobal.AppLoaded = True
-        main.Show()
-        main.Login("admin", "admin123")
-        Application.DoEvents()
-        Return main
+        mSystem.WriteReg("LastUpdateCheck", Now.ToString("yyyy-MM-dd HH:mm:ss"), "Software\BririFen 2", RegistryRootTypes.HKCU)
+        ' Here the outside services can't be reached, and the boxes that tell of it are closed.
+        Return WithBoxesClosed(Function()
+                                   main.Show()
+                                   main.Login("admin", "admin123")
+                                   Application.DoEvents()
+                                   Return main
+                               End Function)
+    End Function
+
+    Private Shared Function Texts(ByVal c As Control) As String
+        Return String.Join(" ", c.Controls.Cast(Of Control).Select(Function(x) (x.Text & " " & Texts(x)).Trim()))
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose

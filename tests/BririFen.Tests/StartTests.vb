@@ -26,7 +26,33 @@ Public Class StartTests
         Finally
             Fx.WriteSettings(IO.Path.Combine(Fx.Folder, "Data"))
             mGlobal.SetVariables()
-            Assert.Equal(Fx.OpenResult, mGlobal.OpenConnection(False))
+            mGlobal.OpenConnection(False)
+            Assert.True(mGlobal.DBM.ConnectedOk)
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub SQLSettingsOkWritesAPasswordTheStartReadsBack()
+        Try
+            Dim f As New fSQLSettings
+            f.Show()
+            f.txtPassword.Text = "p&w<1>"
+            Fx.WithBoxesClosed(Function()
+                                   f.butOk.PerformClick()
+                                   Return 0
+                               End Function)
+            mGlobal.SQL.Password = ""
+            mGlobal.SetVariables()
+            Assert.Equal("p&w<1>", mGlobal.SQL.Password)
+        Finally
+            Fx.WriteSettings(IO.Path.Combine(Fx.Folder, "Data"))
+            mGlobal.SetVariables()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AServerThatDoesNotAnswerGivesItsOwnError()
+        ' GetSubscriptionDetails shows this error and returns it as its refusal.
+        Assert.Throws(Of Net.WebException)(Function() mGlobal.NetFunctions.GetResponseFromURL("http://localhost:1/", True))
     End Sub
 End Class
