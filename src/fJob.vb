@@ -55,7 +55,7 @@ Public Class fJob
         Me.ShowDialog(fOwner)
 
         ' The result is JobID if a save succeeded here or Edited was set, and 0 otherwise. A new
-        ' job saved with Save returns its new ID.
+        ' job saved with Save or Save & Close returns its new ID.
         If Edited = True And ReturnID = 0 Then
             ReturnID = JobID
         End If
@@ -299,6 +299,7 @@ eh:
         ' The window closes only when the save succeeds.
         If Saved > 0 Then
             ReturnID = Saved
+            JobID = Saved
             Me.Close()
         End If
     End Sub

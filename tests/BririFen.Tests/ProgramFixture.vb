@@ -68,21 +68,21 @@ Public Class ProgramFixture
     End Function
 
     ''' <summary>
-    ''' Behind the licence check: the test sets what a passed check leaves (the client's Config rows
-    ''' and Client's fields), the start goes on as fSplash's load timer does, the main window is
+    ''' Behind the licence check: the test sets what a passed check leaves (the client's Config rows,
+    ''' which fill Client's fields), the start goes on as fSplash's load timer does, the main window is
     ''' shown as fSplash.GoFinish shows it and admin logs in.
     ''' </summary>
     Public Function LogIn() As fMain
         Dim main As fMain = Global.BririFen.My.MyProject.Forms.fMain
         If mGlobal.LoggedIn Then Return main
-        mGlobal.DBM("SubscriptionKey") = "TEST-KEY" : mGlobal.DBM("ClientCode") = "TEST"
+        ' The Config rows that GetSubscriptionDetails writes when the licence server accepts a key.
+        Dim db As cDatabase = mGlobal.DBM
+        db("ClientCode") = "TEST" : db("SubscriptionKey") = "TEST-KEY" : db("ClientName") = "Test Workshop" : db("ClientBN") = "1" : db("ClientCountry") = "AU"
+        db("ClientWorkstations") = mGlobal.Encrypt("5", "KEY_PREFIX_PLACEHOLDER" & "TEST") : db("Features") = mGlobal.Encrypt("{}", "KEY_PREFIX_PLACEHOLDER" & "TEST")
         ' The load runs again, as after the splash's Options; the update check is taken as done today.
         Assert.Equal("", mGlobal.SetVariables())
         Assert.Equal("", mGlobal.OpenConnection(False))
         mGlobal.SetVariablesAfterConnection()
-        With mGlobal.Client
-            .Name = "Test Workshop" : .BN = "1" : .Country = "AU" : .Workstations = 5
-        End With
         mGlobal.AppLoaded = True
         mSystem.WriteReg("LastUpdateCheck", Now.ToString("yyyy-MM-dd HH:mm:ss"), "Software\BririFen 2", RegistryRootTypes.HKCU)
         ' Here the outside services can't be reached, and the boxes that tell of it are closed.
