@@ -25,6 +25,9 @@ Public Class ProgramFixture
         mGlobal.AppVersion = CDec(v.Major & "." & v.Minor.ToString.PadLeft(2, "0"c) & If(v.Build > 0, v.Build.ToString, ""))
         mGlobal.AppPath = Folder & Path.DirectorySeparatorChar
         mGlobal.KillFile = mGlobal.AppPath & "kill"
+        Using g As Drawing.Graphics = Drawing.Graphics.FromHwnd(IntPtr.Zero)
+            mGlobal.DPIScale = g.DpiX / 96
+        End Using
 
         OpenResult = WithBoxesClosed(Function()
                                          Dim sError As String = mGlobal.SetVariables()

@@ -1,0 +1,199 @@
+''' <summary>The workshop's time jobs behind the licence check: the time clock, the time log, attendance and percentage pay.</summary>
+<Collection("Program")>
+Public Class TimeTests
+    Private ReadOnly Fx As ProgramFixture
+
+    Public Sub New(ByVal fixture As ProgramFixture)
+        Fx = fixture
+        If Not mGlobal.LoggedIn Then mSubscription.RegisterComputer()
+        Fx.LogIn()
+    End Sub
+
+    ''' <summary>An employee rostered 8:00 to 16:30 (8 hours) every day, saved as fEmployee saves one.</summary>
+    Private Shared Function AddEmployee(ByVal sName As String, ByVal sPayType As String) As Long
+        Dim d As New Dictionary(Of String, String) From {{"Label", sName}, {"Initials", "T"}, {"DeptID", "0"}, {"WorkingDays", "Mon,Tue,Wed,Thu,Fri,Sat,Sun"}, {"IsDock", "0"},
+            {"PayType", sPayType}, {"HourlyRate", "30"}, {"PayPercentage", "40"}, {"IsPlannable", "1"}}
+        For Each sDay In {"Mon", "Tue", "Wed", "Thu", "Fri", "Sat", "Sun"}
+            d(sDay & "StartTime") = "1900-01-01 08:00:00" : d(sDay & "EndTime") = "1900-01-01 16:30:00" : d(sDay & "Hrs") = "8"
+        Next
+        Return DBM.UpdateRSRow("ID=0", "Employees", d, False, True)
+    End Function
+
+    ''' <summary>fTimeClock with the employee's row selected, as a click on it leaves it.</summary>
+    Private Function OpenTimeClock(ByVal lEmployeeID As Long) As fTimeClock
+        Dim f As New fTimeClock
+        f.Show()
+        For Each r As DataGridViewRow In f.grdAttendance.Rows
+            r.Selected = (CLng(r.Cells("ID").Value) = lEmployeeID)
+        Next
+        Application.DoEvents()
+        Return f
+    End Function
+
+    ''' <summary>Moves an open log's start back, as if it had been clocked on that long ago.</summary>
+    Private Shared Sub StartedAgo(ByVal sTable As String, ByVal lEmployeeID As Long, ByVal ts As TimeSpan)
+        Dim s As String = Now.Subtract(ts).ToString("yyyy-MM-dd HH:mm:ss")
+        DBM.ExecuteNonQuery("UPDATE " & sTable & " SET DateStart='" & s.Substring(0, 10) & "',DateTimeStart='" & s & "'" &
+                            If(sTable = "TimeLogAttendance", ",RoundedDateTimeStart='" & s & "'", "") & " WHERE EmployeeID=" & lEmployeeID & " AND DateEnd IS NULL")
+    End Sub
+
+    <Fact>
+    Public Sub ClockOnThenOffWritesOneAttendanceLogWithItsHours()
+        Dim lEmp As Long = AddEmployee("Clock Attendance", "H")
+        Fx.WithBoxesClosed(Function()
+                               Dim f As fTimeClock = OpenTimeClock(lEmp)
+                               f.butClockOnAttendance.PerformClick()
+                               StartedAgo("TimeLogAttendance", lEmp, TimeSpan.FromHours(2))
+                               f.butClockOffAttendance.PerformClick()
+                               f.Close()
+                               Return 0
+                           End Function)
+        Dim t As DataTable = DBM.OpenTable("*", "TimeLogAttendance", "EmployeeID=" & lEmp)
+        Assert.Equal(1, t.Rows.Count)
+        Dim r As DataRow = t.Rows(0)
+        Dim tsLogged As TimeSpan = CDate(r("DateTimeEnd")) - CDate(r("DateTimeStart"))
+        Assert.InRange(tsLogged.TotalHours, 1.98, 2.02)
+        Assert.Equal(Math.Round(tsLogged.TotalHours, 2), CDbl(r("Hours")))
+        Assert.Equal(CDate(r("DateTimeEnd")).Date, CDate(r("DateEnd")))
+    End Sub
+
+    <Fact>
+    Public Sub TaskClockOnThenOffWritesOneTaskLog()
+        Dim lEmp As Long = AddEmployee("Clock Task", "H")
+        Dim lTask As Long = DBM.UpdateRSRow("ID=0", "NCTasks", New Dictionary(Of String, String) From {{"Label", "Workshop cleaning"}, {"Color", "#FF0000"}}, False, True)
+        Fx.WithBoxesClosed(Function()
+                               Dim f As fTimeClock = OpenTimeClock(lEmp)
+                               For Each r As DataGridViewRow In f.grdTasks.Rows
+                                   r.Selected = (CLng(r.Cells("ID").Value) = lTask)
+                               Next
+                               f.butClockOnTask.PerformClick()
+                               StartedAgo("TimeLogTasks", lEmp, TimeSpan.FromMinutes(90))
+                               f.butClockOffTask.PerformClick()
+                               f.Close()
+                               Return 0
+                           End Function)
+        Dim t As DataTable = DBM.OpenTable("*", "TimeLogTasks", "EmployeeID=" & lEmp)
+        Assert.Equal(1, t.Rows.Count)
+        Assert.Equal(lTask, CLng(t.Rows(0)("TaskID")))
+        Assert.True(IsDBNull(t.Rows(0)("BoardID")))
+        Assert.InRange(CDbl(t.Rows(0)("Minutes")), 89.0, 91.0)
+    End Sub
+
+    ''' <summary>
+    ''' fMain counts an attendance log left open for two days as invalid; its link opens fTimeLog on
+    ''' the invalid records, where the log is edited to a clock off at the rostered 16:30.
+    ''' </summary>
+    <Fact>
+    Public Sub InvalidLogIsCountedAndClosedInTheTimeLog()
+        mGlobal.TimeLogEnabled = True
+        Dim lEmp As Long = AddEmployee("Clock Invalid", "H")
+        Dim sDay As String = Today.AddDays(-2).ToString("yyyy-MM-dd")
+        Dim lLog As Long = DBM.UpdateRSRow("ID=0", "TimeLogAttendance", New Dictionary(Of String, String) From {
+            {"EmployeeID", lEmp}, {"DateStart", sDay}, {"DateTimeStart", sDay & " 08:00:00"}, {"RoundedDateTimeStart", sDay & " 08:00:00"}}, False, True)
+        Dim main As fMain = Global.BririFen.My.MyProject.Forms.fMain
+        Dim InvalidCount = Function() As Integer
+                               main.RefreshInvalidLogButtons()
+                               Return If(main.lnkInvalidAttendanceLogs.Visible, CInt(main.lnkInvalidAttendanceLogs.Text.Split(" "c)(0)), 0)
+                           End Function
+        Dim iBefore As Integer = InvalidCount()
+        Assert.True(iBefore >= 1)
+
+        ' fTimeLog and fTimeLogEdit are dialogs: each is worked once it shows, after its tick returns.
+        Dim done As New HashSet(Of Form)
+        Dim worker As New Timer With {.Interval = 200}
+        AddHandler worker.Tick, Sub()
+                                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                        If done.Add(f) Then
+                                            If TypeOf f Is fTimeLog Then
+                                                Dim tl As fTimeLog = f
+                                                tl.BeginInvoke(Sub()
+                                                                   For Each r As DataGridViewRow In tl.grdTimeLog.Rows
+                                                                       r.Selected = (CLng(r.Cells("ID").Value) = lLog)
+                                                                   Next
+                                                                   tl.butTimeLogEdit.PerformClick()
+                                                                   tl.Close()
+                                                               End Sub)
+                                            ElseIf TypeOf f Is fTimeLogEdit Then
+                                                Dim te As fTimeLogEdit = f
+                                                te.BeginInvoke(Sub()
+                                                                   ' Mono's ComboBox does not match the Long the form sets
+                                                                   ' with the list's Integer IDs: the user picks the employee.
+                                                                   te.lstEmployees.SelectedValue = CInt(lEmp)
+                                                                   te.chkClockedOff.Checked = True
+                                                                   te.butOK.PerformClick()
+                                                               End Sub)
+                                            ElseIf f.Modal Then
+                                                Fx.Boxes.Add(f.Text) : f.Close()
+                                            End If
+                                        End If
+                                    Next
+                                End Sub
+        worker.Start()
+        Try
+            GetType(fMain).GetMethod("lnkInvalidAttendanceLogs_LinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(main, {Nothing, Nothing})
+        Finally
+            worker.Stop()
+        End Try
+
+        Dim r0 As DataRow = DBM.OpenTable("*", "TimeLogAttendance", "ID=" & lLog).Rows(0)
+        Assert.Equal(CDate(sDay & " 16:30:00"), CDate(r0("DateTimeEnd")))
+        Assert.Equal(8.5, CDbl(r0("Hours")))
+        Assert.Equal(iBefore - 1, InvalidCount())
+    End Sub
+
+    ''' <summary>fAttendance's import turns a day's clocked hours into the employee's attendance and pay.</summary>
+    <Fact>
+    Public Sub AttendanceImportRegistersTheClockedHours()
+        Dim lEmp As Long = AddEmployee("Clock Import", "H")
+        Dim dDay As Date = Today.AddDays(-9)
+        Dim s As String = dDay.ToString("yyyy-MM-dd")
+        DBM.UpdateRSRow("ID=0", "TimeLogAttendance", New Dictionary(Of String, String) From {
+            {"EmployeeID", lEmp}, {"DateStart", s}, {"DateTimeStart", s & " 08:00:00"}, {"RoundedDateTimeStart", s & " 08:00:00"},
+            {"DateEnd", s}, {"DateTimeEnd", s & " 15:30:00"}, {"RoundedDateTimeEnd", s & " 15:30:00"}, {"Hours", "7.5"}, {"RoundedHours", "7.5"}}, False, True)
+        Fx.WithBoxesClosed(Function()
+                               Dim f As New fAttendance
+                               f.Show()
+                               f.lstDate.Value = dDay
+                               f.butAttendanceImport.PerformClick()
+                               f.Close()
+                               Return 0
+                           End Function)
+        Dim r As DataRow = DBM.OpenTable("*", "Attendance", "EmployeeID=" & lEmp).Rows(0)
+        Assert.Equal(dDay, CDate(r("DateEntry")))
+        Assert.Equal(7.5, CDbl(r("RegularHours")))
+        Assert.Equal(225.0, CDbl(r("PaidAmount")))
+        Assert.Equal(0.5, CDbl(r("UnpaidHours")))
+        Assert.True(CBool(DBM.GetFieldValue("IsImported", "TimeLogAttendance", "EmployeeID=" & lEmp)))
+    End Sub
+
+    ''' <summary>
+    ''' fPayrollPercentage pays 40% of this week's claimable labour: 2 of the task's 10 hours worth
+    ''' 500 give 100 claimed; the employee holds all the task's entitled hours so 400 more is
+    ''' claimable on the invoiced job: 40% of 500 is 200.
+    ''' </summary>
+    <Fact>
+    Public Sub PercentagePayRegistersTheClaimedLabour()
+        Dim lEmp As Long = AddEmployee("Clock Percentage", "P")
+        Dim sToday As String = Today.ToString("yyyy-MM-dd")
+        Dim lJob As Long = DBM.UpdateRSRow("ID=0", "Jobs", New Dictionary(Of String, String) From {{"JobNum", "CLK1"}, {"EstNum", "CLK1"}, {"Status", "C"}, {"Customer", "C"}, {"PayrollFinalised", "0"}, {"DateInvoiced", sToday}}, False, True)
+        Dim lTask As Long = DBM.UpdateRSRow("ID=0", "Tasks", New Dictionary(Of String, String) From {{"Code", "CLK"}, {"Label", "Clock"}}, False, True)
+        DBM.ExecuteNonQuery("INSERT INTO TaskValues (JobID,TaskID,TaskCode,Amount,Hours,SyncAmount) VALUES (" & lJob & "," & lTask & ",'CLK',500,10,0)")
+        Dim lBoard As Long = DBM.UpdateRSRow("ID=0", "Board", New Dictionary(Of String, String) From {{"JobID", lJob}, {"TaskID", lTask}, {"SubTaskID", "0"}, {"EmployeeID", lEmp},
+            {"DateEntry", sToday}, {"ChargedHours", "2"}, {"EntitledHours", "2"}, {"IsCompleted", "1"}, {"PayrollID", "0"}}, False, True)
+        Fx.WithBoxesClosed(Function()
+                               Dim f As New fPayrollPercentage
+                               f.Show()
+                               For Each r As DataGridViewRow In f.grdStaff.Rows
+                                   r.Cells("Check").Value = (CLng(r.Cells("ID").Value) = lEmp)
+                               Next
+                               f.butPayrollAdd.PerformClick()
+                               f.Close()
+                               Return 0
+                           End Function)
+        Dim p As DataRow = DBM.OpenTable("*", "PayrollPercentage", "EmployeeID=" & lEmp).Rows(0)
+        Assert.Equal(100.0, CDbl(p("LabourClaimed")))
+        Assert.Equal(400.0, CDbl(p("LabourAdjustment")))
+        Assert.Equal(200.0, CDbl(p("PaidAmount")))
+        Assert.Equal(CLng(p("ID")), CLng(DBM.GetFieldValue("PayrollID", "Board", "ID=" & lBoard)))
+    End Sub
+End Class
