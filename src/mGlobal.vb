@@ -583,7 +583,6 @@ L0:     ShowError(Err, "DictionaryFromStructure")
             If bUpdateRecord Then
                 If sValue <> "" Then
                     If Not lMaxLength <= 0 And Len(sValue) > lMaxLength Then sValue = Mid(sValue, 1, lMaxLength)
-                    If bSqlMode Then sValue = Replace(sValue, "'", "''")
                 End If
             End If
             dData(sKey) = sValue

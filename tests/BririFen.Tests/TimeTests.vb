@@ -5,7 +5,6 @@ Public Class TimeTests
 
     Public Sub New(ByVal fixture As ProgramFixture)
         Fx = fixture
-        If Not mGlobal.LoggedIn Then mSubscription.RegisterComputer()
         Fx.LogIn()
     End Sub
 
