@@ -139,8 +139,7 @@ ErrorHandler:
         dict("SenderID") = UserID
         dict("SenderDeviceName") = ComputerName
         dict("RecipientID") = lRecipientUserID
-        ' Single quotes are doubled so the text fits inside a single-quoted SQL literal.
-        dict("Message") = Replace(sMessage, "'", "''")
+        dict("Message") = sMessage
         dict("IsUnread") = 1
         dict("IsImportant") = IIf(isImportant, 1, 0)
         dict("IsSMS") = IIf(isSMS, 1, 0)
@@ -161,9 +160,9 @@ ErrorHandler:
         ' An empty event and a related ID of 0 are stored as NULL rather than as "" or 0. An ID of
         ' 0 means no relation.
         dict("Event") = IIf(sEvent = "", "NULL", sEvent)
-        dict("Sender") = sSender.Replace("'", "''")
-        dict("Receiver") = sReceiver.Replace("'", "''")
-        dict("Message") = sMessage.Replace("'", "''")
+        dict("Sender") = sSender
+        dict("Receiver") = sReceiver
+        dict("Message") = sMessage
         dict("UserID") = UserID
         dict("JobID") = IIf(lRelatedJobID = 0, "NULL", lRelatedJobID)
         dict("SmsID") = IIf(lRelatedSmsID = 0, "NULL", lRelatedSmsID)

@@ -95,7 +95,7 @@ Public Class fJobNotes
         SQLSelect = "ID, Created, Details, ForCustomer, IsLocked As [Sync]"
 
         ' lSelID reselects that row after reloading; 0 selects no particular row.
-        LoadDataGrid(grdJobNotes, DBM.OpenTable(SQLSelect, "Notes", "JobID=" & JobID, "Created"), True, 1, , , lSelID)
+        LoadDataGrid(grdJobNotes, DBM.OpenTable(SQLSelect, "Notes", "JobID=" & JobID, "Created"), True, 1, , "ID", lSelID)
 
         Working = True
 
@@ -299,7 +299,7 @@ Public Class fJobNotes
         On Error GoTo L0
         ' LEFT JOINs keep board entries that have no subtask or employee, with blank labels.
         SQLSelect = "B.ID,B.DateEntry,E.Label [EmployeeName],E.Initials [EmployeeInitials],T.Label [Task],T.Color,B.Notes"
-        LoadDataGrid(grdTaskNotes, DBM.OpenTable(SQLSelect, "Board [B] LEFT JOIN SubTasks [T] On B.SubTaskID=T.ID LEFT JOIN Employees [E] On B.EmployeeID=E.ID", "B.JobID=" & JobID, "B.DateEntry,B.Pos"), True, , , , lSelID)
+        LoadDataGrid(grdTaskNotes, DBM.OpenTable(SQLSelect, "Board [B] LEFT JOIN SubTasks [T] On B.SubTaskID=T.ID LEFT JOIN Employees [E] On B.EmployeeID=E.ID", "B.JobID=" & JobID, "B.DateEntry,B.Pos"), True, , , "ID", lSelID)
 
         If grdTaskNotes.Columns.Count > 0 Then
             With grdTaskNotes.Columns
@@ -470,7 +470,7 @@ L0:
         SQLSelect = "ID,DateTimeSentReceived,Event,MessageType,Sender,Receiver,Message,IsInbound,IsUnread"
 
         ' Newest first; ID DESC orders entries that share a timestamp.
-        LoadDataGrid(grdJobComms, DBM.OpenTable(SQLSelect, "CommLog", "JobID=" & JobID, "DateTimeSentReceived DESC, ID DESC"), True, , , , lSelID)
+        LoadDataGrid(grdJobComms, DBM.OpenTable(SQLSelect, "CommLog", "JobID=" & JobID, "DateTimeSentReceived DESC, ID DESC"), True, , , "ID", lSelID)
         Working = True
         With grdJobComms.Columns
             If .Count > 0 Then

@@ -104,7 +104,7 @@ Partial Public Class fMain
     Private Sub DeleteJobs_Click(sender As Object, e As EventArgs) Handles DeleteJobMenuItem.Click, butJobDelete.Click
         'Get Selected Jobs
         Dim sIDs As String = SelRowsText(grdJobs, "ID", ",")
-        Dim sEstNums As String = SelRowsText(grdJobs, "EstNum", ",")
+        Dim sJobNums As String = SelRowsText(grdJobs, "JobNum", ",")
 
         ' Msg returns the caption of the chosen button, so it is compared with the translated
         ' "Yes"; any other result aborts the delete.
@@ -126,13 +126,13 @@ Partial Public Class fMain
 
         'Delete Folders
         Dim vJOBID As String() = Split(sIDs, ",")
-        Dim vEstNum As String() = Split(sEstNums, ",")
+        Dim vJobNum As String() = Split(sJobNums, ",")
 
-        ' IDs and estimate numbers are paired by index, so both lists must come from the same
-        ' selected rows in the same order. The folder name is EstNum-ID, e.g. EstNum 1042 and ID
-        ' 77 give ImagePath & "1042-77".
+        ' IDs and job numbers are paired by index, so both lists must come from the same
+        ' selected rows in the same order. The photo folder is JobNum-ID, as ImportPhoto makes it,
+        ' e.g. JobNum 1042 and ID 77 give ImagePath & "1042-77".
         For i As Integer = 0 To UBound(vJOBID)
-            DeleteFolder(ImagePath & vEstNum(i) & "-" & vJOBID(i))
+            DeleteFolder(ImagePath & vJobNum(i) & "-" & vJOBID(i))
         Next i
 
         ' The EMS database copies are removed only when the site is EMS compliant; CommLog and
@@ -415,8 +415,9 @@ Partial Public Class fMain
                 Dim dtNotes As DataTable = DBM.OpenTable("*", "Notes", "JobID=" & lJobID, "Created")
                 For Each drNote As DataRow In dtNotes.Rows
                     dictNew = DictionaryFromRSRow(drNote, 0, Nothing)
-                    ' SyncID and IsLocked are dropped, and each note is repointed at the new job
-                    ' and estimate number.
+                    ' ID, SyncID and IsLocked are dropped, and each note is repointed at the new
+                    ' job and estimate number.
+                    dictNew.Remove("ID")
                     dictNew.Remove("SyncID")
                     dictNew.Remove("IsLocked")
                     dictNew("EstNum") = lNewEstNum

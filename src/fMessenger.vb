@@ -686,7 +686,7 @@ Public Class fMessenger
             Else
                 Dim dFields As New Dictionary(Of String, String)
                 dFields("MessageType") = 1
-                dFields("Message") = Replace(txtMessage.Text, "'", "''")
+                dFields("Message") = txtMessage.Text
                 DBM.UpdateRSRow("ID=0", "MessageTemplates", dFields, False, True)
                 chkSaveToLibrary.Checked = False
                 UpdateAutoComplete()

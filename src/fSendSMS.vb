@@ -183,7 +183,7 @@ Public Class fSendSMS
             ' Create data pairs
             Dim DataPairs As New Dictionary(Of String, String)
             DataPairs("MessageType") = MSG_SMS
-            DataPairs("Message") = Replace(txtMessage.Text, "'", "''")
+            DataPairs("Message") = txtMessage.Text
             ' Update / Add record in database
             DBM.UpdateRSRow("ID=0", "MessageTemplates", DataPairs, False, True)
         End If

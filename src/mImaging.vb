@@ -17,7 +17,8 @@ Module mImaging
         Dim imgImage As Image = Image.FromFile(sFilePath)
         Dim lMaximumSize As Long = 1280
         Dim imgNew As Image = ResizeImage(imgImage, lMaximumSize)
-        imgNew.Save(sNewImagePath, System.Drawing.Imaging.ImageFormat.Jpeg)
+        ' GDI+ writes to the path as given, so its separators are made the platform's own.
+        imgNew.Save(sNewImagePath.Replace("\", IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Jpeg)
         ' Image.FromFile keeps the source file locked until the image is disposed.
         imgImage.Dispose()
         imgNew.Dispose()

@@ -148,9 +148,8 @@ EH:
 
     Public Function GetFileNameOnly(sFilePath As String) As String
 
-        Dim i As Integer = sFilePath.LastIndexOf("\")
-
-        If i <= 0 Then i = sFilePath.LastIndexOf("/")
+        ' The last separator of either kind ends the folder part.
+        Dim i As Integer = Math.Max(sFilePath.LastIndexOf("\"), sFilePath.LastIndexOf("/"))
 
         ' For "C:\a\b.txt", this starts at character 6 and returns "b.txt". With no separator, it
         ' returns the whole string.

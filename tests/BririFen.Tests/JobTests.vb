@@ -1,0 +1,232 @@
+Imports System.IO
+
+''' <summary>
+''' The job window (fJob and its details, notes, photos and files tabs) and fMain's job menu: the
+''' status report, duplicate job and delete job, each run through the program's own handlers.
+''' </summary>
+<Collection("Program")>
+Public Class JobTests
+    Private ReadOnly Fx As ProgramFixture
+    Private ReadOnly Main As fMain
+    ''' <summary>The file a user picks in the next file dialog, or "" to close it.</summary>
+    Private PickFile As String = ""
+
+    Public Sub New(ByVal fixture As ProgramFixture)
+        Fx = fixture
+        Main = Fx.LogIn()
+    End Sub
+
+    Private Shared Function Find(ByVal c As Control, ByVal sName As String) As Control
+        Return If(c.Controls.Find(sName, True).FirstOrDefault, Nothing)
+    End Function
+
+    Private Shared Sub Click(ByVal c As Control, ByVal sName As String)
+        DirectCast(Find(c, sName), Object).PerformClick()
+    End Sub
+
+    Private Shared Function Tab(Of T As Form)(ByVal f As fJob) As T
+        Return Find(f, "panForm").Controls.OfType(Of T).First
+    End Function
+
+    Private Shared Function Count(ByVal sTable As String, ByVal sWhere As String) As Integer
+        Return mGlobal.DBM.RecordCount(sTable, sWhere)
+    End Function
+
+    ''' <summary>
+    ''' Runs open (which shows the job window) while timers play the user: once the window is up,
+    ''' work runs on it and the window is closed; a message box is answered with sAnswer (or closed
+    ''' when it has no such button), and a file dialog gets PickFile. Box texts go to Fx.Boxes.
+    ''' </summary>
+    Private Sub AsUser(ByVal open As Action, Optional ByVal work As Action(Of fJob) = Nothing, Optional ByVal sAnswer As String = "Yes")
+        Dim started As Boolean = False
+        Dim failure As Exception = Nothing
+        Dim jobTimer As New Timer With {.Interval = 200}
+        AddHandler jobTimer.Tick, Sub()
+                                      Dim f As fJob = Application.OpenForms.OfType(Of fJob).FirstOrDefault
+                                      ' panForm is hidden while a tab is still loading.
+                                      If f Is Nothing OrElse started OrElse work Is Nothing OrElse Not Find(f, "panForm").Visible Then Return
+                                      started = True
+                                      Try
+                                          work(f)
+                                      Catch ex As Exception
+                                          failure = ex
+                                      End Try
+                                      If Not f.IsDisposed Then f.Close()
+                                  End Sub
+        Dim boxTimer As New Timer With {.Interval = 150}
+        AddHandler boxTimer.Tick, Sub()
+                                      For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                          If Not f.Modal OrElse TypeOf f Is fJob Then Continue For
+                                          If f.GetType.Name = "DialogForm" AndAlso PickFile <> "" Then
+                                              ' Mono's file dialog: the file name box, then Open.
+                                              f.Controls.OfType(Of ComboBox).First(Function(c) c.Text = "").Text = PickFile
+                                              f.Controls.OfType(Of Button).First(Function(c) c.Text = "Open").PerformClick()
+                                              Continue For
+                                          End If
+                                          Fx.Boxes.Add(f.Text & ": " & String.Join(" ", f.Controls.Find("lblText", True).Select(Function(x) x.Text)))
+                                          Dim answer As Button = f.Controls.Find("btn" & sAnswer, True).OfType(Of Button).FirstOrDefault
+                                          If answer IsNot Nothing Then answer.PerformClick() Else f.Close()
+                                      Next
+                                  End Sub
+        jobTimer.Start() : boxTimer.Start()
+        Try
+            open()
+        Finally
+            jobTimer.Stop() : boxTimer.Stop()
+        End Try
+        If failure IsNot Nothing Then Throw New Exception("In the job window: " & failure.Message, failure)
+    End Sub
+
+    ''' <summary>Rows a test starts from, put in as SQL; any box it shows fails the test.</summary>
+    Private Sub Insert(ByVal ParamArray sSql() As String)
+        Dim n As Integer = Fx.Boxes.Count
+        Fx.WithBoxesClosed(Function() sSql.Select(Function(q) mGlobal.DBM.ExecuteNonQuery(q)).ToList)
+        Assert.Equal(Of String)({}, Fx.Boxes.Skip(n))
+    End Sub
+
+    ''' <summary>A new job through butJobAdd and fJob's Save &amp; Close, as MainTests adds one; the grid then selects it.</summary>
+    Private Function NewJob(ByVal sJobNum As String, Optional ByVal sEstNum As String = "") As Long
+        Main.UpdateTabSelection(Main.butTabAll)
+        AsUser(AddressOf Main.butJobAdd.PerformClick, Sub(f)
+                                                          Find(f, "txtJobNum").Text = sJobNum : Find(f, "txtEstNum").Text = If(sEstNum = "", sJobNum, sEstNum)
+                                                          Find(f, "txtCustomer").Text = "Job Test " & sJobNum : Find(f, "txtRego").Text = "R" & sJobNum
+                                                          Find(f, "lstVehicle").Text = "Mazda"
+                                                          Click(f, "butOk")
+                                                      End Sub)
+        Dim lJob As Long = CLng(mGlobal.DBM.GetFieldValue("ID", "Jobs", "JobNum='" & sJobNum & "'"))
+        Assert.Equal(lJob, CLng(Main.grdJobs.SelectedRows(0).Cells("ID").Value))
+        Return lJob
+    End Function
+
+    <Fact>
+    Public Sub EditedDetailsAreSavedToTheJob()
+        Dim lJob As Long = NewJob("9201")
+        AsUser(AddressOf Main.butJobEdit.PerformClick, Sub(f)
+                                                           Dim d As fJobDetails = Tab(Of fJobDetails)(f)
+                                                           d.txtCustomer.Text = "Job Test Changed"
+                                                           d.lstStatus.SelectedIndex = 1
+                                                           d.chkDateOutTarget.Checked = True
+                                                           d.dtpDateOutTarget.Value = New Date(2026, 3, 4)
+                                                           d.chkIsAuthorized.Checked = True
+                                                           Click(f, "butOk")
+                                                       End Sub)
+        Dim r As DataRow = mGlobal.DBM.OpenTable("*", "Jobs", "ID=" & lJob).Rows(0)
+        Assert.Equal("Job Test Changed", r("Customer"))
+        Assert.Equal("C", r("Status"))
+        Assert.Equal(New Date(2026, 3, 4), CDate(r("DateOutTarget")).Date)
+        Assert.Equal(1, CInt(r("DateOutTargetChangeCount")))
+        Assert.Equal(Today, CDate(r("DateAuthorized")).Date)
+    End Sub
+
+    <Fact>
+    Public Sub NotesAreAddedEditedAndDeletedAgainstTheJob()
+        Dim lJob As Long = NewJob("9211")
+        AsUser(AddressOf Main.JobNotesMenuItem.PerformClick, Sub(f)
+                                                                 Dim n As fJobNotes = Tab(Of fJobNotes)(f)
+                                                                 For Each sNote As String In {"Parts ordered", "Customer rang"}
+                                                                     n.butNoteAdd.PerformClick()
+                                                                     n.txtJobNote.Text = sNote
+                                                                     n.butNoteEditSave.PerformClick()
+                                                                 Next
+                                                                 ' The saved note stays selected: edit it, then delete it.
+                                                                 n.butNoteEditSave.PerformClick()
+                                                                 n.txtJobNote.Text = "Customer rang back"
+                                                                 n.butNoteEditSave.PerformClick()
+                                                                 Assert.Equal(1, Count("Notes", "JobID=" & lJob & " AND Details='Customer rang back'"))
+                                                                 n.butNoteDeleteCancel.PerformClick()
+                                                             End Sub)
+        Assert.Equal({"Parts ordered"}, mGlobal.DBM.OpenTable("Details", "Notes", "JobID=" & lJob).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToArray)
+    End Sub
+
+    <Fact>
+    Public Sub CommLogEntryIsStoredAgainstTheJob()
+        Dim lJob As Long = NewJob("9216")
+        AsUser(AddressOf Main.JobNotesMenuItem.PerformClick, Sub(f)
+                                                                 Dim n As fJobNotes = Tab(Of fJobNotes)(f)
+                                                                 n.butCommAdd.PerformClick()
+                                                                 n.txtCommNote.Text = "Rang the insurer"
+                                                                 n.butCommEditSave.PerformClick()
+                                                                 Assert.Equal(1, n.grdJobComms.Rows.Count)
+                                                             End Sub)
+        Assert.Equal(1, Count("CommLog", "JobID=" & lJob & " AND MessageType=4 AND Message='Rang the insurer'"))
+    End Sub
+
+    <Fact>
+    Public Sub PhotoAddedIsStoredAndShown()
+        Dim lJob As Long = NewJob("9221")
+        Dim sPhoto As String = Path.Combine(Fx.Folder, "front.jpg")
+        Using b As New Drawing.Bitmap(64, 48)
+            b.Save(sPhoto, Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        PickFile = sPhoto
+        AsUser(AddressOf Main.JobPhotosMenuItem.PerformClick, Sub(f)
+                                                                  Tab(Of fJobPhotos)(f).butAddImages.PerformClick()
+                                                                  Assert.Equal("Photo 1 / 1", Tab(Of fJobPhotos)(f).lblPhotoPosition.Text)
+                                                              End Sub)
+        Assert.True(File.Exists(Path.Combine(Fx.Folder, "Images", "9221-" & lJob, "front.jpg")))
+    End Sub
+
+    <Fact>
+    Public Sub FileAddedIsCopiedToTheJobFolderAndListed()
+        Dim lJob As Long = NewJob("9226")
+        Dim sFile As String = Path.Combine(Fx.Folder, "quote.txt")
+        File.WriteAllText(sFile, "quote")
+        PickFile = sFile
+        AsUser(AddressOf Main.JobFilesMenuItem.PerformClick, Sub(f)
+                                                                 Dim fl As fJobFiles = Tab(Of fJobFiles)(f)
+                                                                 fl.butFileAdd.PerformClick()
+                                                                 Assert.Equal({"quote"}, fl.grdFiles.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("FileName").Value)).ToArray)
+                                                             End Sub)
+        Assert.Equal("quote", File.ReadAllText(Path.Combine(Fx.Folder, "Files", "Jobs", CStr(lJob), "quote.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub StatusReportShowsTheJobInThePreview()
+        NewJob("9231")
+        AsUser(AddressOf Main.butJobStatusReport.PerformClick, , "Ok")
+        Dim preview As fPrintPreview = Application.OpenForms.OfType(Of fPrintPreview).Last
+        Try
+            Assert.Equal("Job Status", preview.Text)
+            Dim shown = AllControls(preview).OfType(Of DataGridView).SelectMany(Function(g) g.Rows.Cast(Of DataGridViewRow)).SelectMany(Function(r) r.Cells.Cast(Of DataGridViewCell)).Select(Function(c) Convert.ToString(c.Value))
+            Assert.Contains("Job Test 9231", shown)
+        Finally
+            preview.Close()
+        End Try
+    End Sub
+
+    Private Shared Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(AllControls(x)))
+    End Function
+
+    <Fact>
+    Public Sub DuplicateWithNotesAndFiguresCopiesTheJobItsNotesAndFigures()
+        Dim lJob As Long = NewJob("9241")
+        Insert("INSERT INTO Notes (JobID,Created,Details) VALUES (" & lJob & ",GETDATE(),'Bumper scratched')",
+               "INSERT INTO TaskValues (JobID,TaskID,TaskCode,Amount,SyncAmount,Hours) VALUES (" & lJob & ",3,'PAINT',120,120,2)")
+        AsUser(AddressOf Main.DuplicateJobNotesFiguresMenuItem.PerformClick, , "Ok")
+        Dim lNew As Long = CLng(Main.grdJobs.SelectedRows(0).Cells("ID").Value)
+        Assert.NotEqual(lJob, lNew)
+        Assert.Equal("Job Test 9241", mGlobal.DBM.GetFieldValue("Customer", "Jobs", "ID=" & lNew))
+        Assert.Equal(1, Count("Notes", "JobID=" & lNew & " AND Details='Bumper scratched'"))
+        Assert.Equal(1, Count("TaskValues", "JobID=" & lNew & " AND TaskID=3 AND Amount=120"))
+        Assert.Contains(Fx.Boxes, Function(s) s.Contains("Job 9241 was duplicated including 1 notes, 1 figures"))
+    End Sub
+
+    <Fact>
+    Public Sub DeleteJobRemovesTheJobItsRowsAndPhotos()
+        Dim lJob As Long = NewJob("9251", "E9251")
+        Insert("INSERT INTO Notes (JobID,Created,Details) VALUES (" & lJob & ",GETDATE(),'Note')",
+               "INSERT INTO Board (JobID,DateEntry) VALUES (" & lJob & ",GETDATE())",
+               "INSERT INTO TaskValues (JobID,TaskID,Amount,SyncAmount) VALUES (" & lJob & ",3,50,50)",
+               "INSERT INTO CommLog (JobID,DateTimeSentReceived,DateSentReceived,MessageType,Sender,Receiver,Message) VALUES (" & lJob & ",GETDATE(),GETDATE(),4,'','','Msg')")
+        ' The photo folder as ImportPhoto makes it: ImagePath & JobNum-ID.
+        Dim sPhotos As String = Path.Combine(Fx.Folder, "Images", "9251-" & lJob)
+        Directory.CreateDirectory(sPhotos)
+        AsUser(AddressOf Main.butJobDelete.PerformClick)
+        For Each sTable As String In {"Notes", "Board", "TaskValues", "CommLog"}
+            Assert.Equal(0, Count(sTable, "JobID=" & lJob))
+        Next
+        Assert.Equal(0, Count("Jobs", "ID=" & lJob))
+        Assert.False(Directory.Exists(sPhotos))
+    End Sub
+End Class
