@@ -411,8 +411,7 @@ L0:
         Dim lID As Long
         dData("EmployeeID") = ItemID
         dData("DateEntry") = cConverter.ToDateStr(dtAttendanceNote.Value)
-        ' Single quotes are doubled for the SQL literal, so it's becomes it''s.
-        dData("Note") = txtAttendanceNote.Text.Replace("'", "''")
+        dData("Note") = txtAttendanceNote.Text
         lID = DBM.UpdateRSRow("ID=" & SelAttendanceNoteID, "AttendanceNotes", dData)
         ' The grid reloads and selects the saved row only when the update returns a positive ID.
         ' Otherwise the tab stays in edit mode.

@@ -184,9 +184,8 @@ Partial Public Class fEmployee
             For Each pair As KeyValuePair(Of String, String) In FieldList
                 RecordData(pair.Key) = ""
             Next
-            ' Single quotes are doubled for the SQL literal.
-            RecordData("Label") = txtDockLabel.Text.Replace("'", "''")
-            RecordData("Initials") = txtDockInitials.Text.Replace("'", "''")
+            RecordData("Label") = txtDockLabel.Text
+            RecordData("Initials") = txtDockInitials.Text
             RecordData("Weighting") = 1
             RecordData("DeptID") = 0
             RecordData("IsActive") = 1

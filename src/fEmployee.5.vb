@@ -185,8 +185,7 @@ PROC_ERR:
         dicValues = New Dictionary(Of String, String)
         dicValues("EmployeeID") = ItemID
         dicValues("PaidHours") = ToDbl(txtPayableHours.Text, -1)
-        ' Single quotes are doubled because the value ends up inside a quoted SQL literal.
-        dicValues("Reason") = lstLeaveReason.Text.Replace("'", "''") 'add date entry for each entry
+        dicValues("Reason") = lstLeaveReason.Text 'add date entry for each entry
 
         For Each cellItem As DataGridViewCell In grdCalendar.SelectedCells
 
