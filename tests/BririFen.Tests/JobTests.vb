@@ -16,16 +16,12 @@ Public Class JobTests
         Main = Fx.LogIn()
     End Sub
 
-    Private Shared Function Find(ByVal c As Control, ByVal sName As String) As Control
-        Return If(c.Controls.Find(sName, True).FirstOrDefault, Nothing)
-    End Function
-
     Private Shared Sub Click(ByVal c As Control, ByVal sName As String)
-        DirectCast(Find(c, sName), Object).PerformClick()
+        DirectCast(ProgramFixture.Find(c, sName), Object).PerformClick()
     End Sub
 
     Private Shared Function Tab(Of T As Form)(ByVal f As fJob) As T
-        Return Find(f, "panForm").Controls.OfType(Of T).First
+        Return ProgramFixture.Find(f, "panForm").Controls.OfType(Of T).First
     End Function
 
     Private Shared Function Count(ByVal sTable As String, ByVal sWhere As String) As Integer
@@ -44,7 +40,7 @@ Public Class JobTests
         AddHandler jobTimer.Tick, Sub()
                                       Dim f As fJob = Application.OpenForms.OfType(Of fJob).FirstOrDefault
                                       ' panForm is hidden while a tab is still loading.
-                                      If f Is Nothing OrElse started OrElse work Is Nothing OrElse Not Find(f, "panForm").Visible Then Return
+                                      If f Is Nothing OrElse started OrElse work Is Nothing OrElse Not ProgramFixture.Find(f, "panForm").Visible Then Return
                                       started = True
                                       Try
                                           work(f)
@@ -88,9 +84,9 @@ Public Class JobTests
     Private Function NewJob(ByVal sJobNum As String, Optional ByVal sEstNum As String = "") As Long
         Main.UpdateTabSelection(Main.butTabAll)
         AsUser(AddressOf Main.butJobAdd.PerformClick, Sub(f)
-                                                          Find(f, "txtJobNum").Text = sJobNum : Find(f, "txtEstNum").Text = If(sEstNum = "", sJobNum, sEstNum)
-                                                          Find(f, "txtCustomer").Text = "Job Test " & sJobNum : Find(f, "txtRego").Text = "R" & sJobNum
-                                                          Find(f, "lstVehicle").Text = "Mazda"
+                                                          ProgramFixture.Find(f, "txtJobNum").Text = sJobNum : ProgramFixture.Find(f, "txtEstNum").Text = If(sEstNum = "", sJobNum, sEstNum)
+                                                          ProgramFixture.Find(f, "txtCustomer").Text = "Job Test " & sJobNum : ProgramFixture.Find(f, "txtRego").Text = "R" & sJobNum
+                                                          ProgramFixture.Find(f, "lstVehicle").Text = "Mazda"
                                                           Click(f, "butOk")
                                                       End Sub)
         Dim lJob As Long = CLng(mGlobal.DBM.GetFieldValue("ID", "Jobs", "JobNum='" & sJobNum & "'"))

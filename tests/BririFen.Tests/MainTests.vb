@@ -9,21 +9,17 @@ Public Class MainTests
         Main = Fx.LogIn()
     End Sub
 
-    Private Shared Function Find(ByVal c As Control, ByVal sName As String) As Control
-        Return If(c.Controls.Find(sName, True).FirstOrDefault, Nothing)
-    End Function
-
     ''' <summary>butJobAdd opens fJob; a timer fills its details as a user would and clicks Save &amp; Close.</summary>
     Private Sub AddJob(ByVal sJobNum As String, ByVal sCustomer As String)
         Dim filler As New Timer With {.Interval = 200}
         AddHandler filler.Tick, Sub()
                                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
                                         If TypeOf f Is fJob Then
-                                            Find(f, "txtJobNum").Text = sJobNum : Find(f, "txtEstNum").Text = sJobNum
-                                            Find(f, "txtCustomer").Text = sCustomer : Find(f, "txtRego").Text = "R" & sJobNum
-                                            Find(f, "lstVehicle").Text = "Toyota"
-                                            DirectCast(Find(f, "lstStatus"), ComboBox).SelectedIndex = 0
-                                            DirectCast(Find(f, "butOk"), Button).PerformClick()
+                                            ProgramFixture.Find(f, "txtJobNum").Text = sJobNum : ProgramFixture.Find(f, "txtEstNum").Text = sJobNum
+                                            ProgramFixture.Find(f, "txtCustomer").Text = sCustomer : ProgramFixture.Find(f, "txtRego").Text = "R" & sJobNum
+                                            ProgramFixture.Find(f, "lstVehicle").Text = "Toyota"
+                                            DirectCast(ProgramFixture.Find(f, "lstStatus"), ComboBox).SelectedIndex = 0
+                                            DirectCast(ProgramFixture.Find(f, "butOk"), Button).PerformClick()
                                         ElseIf f.Modal Then
                                             Fx.Boxes.Add(f.Text) : f.Close()
                                         End If

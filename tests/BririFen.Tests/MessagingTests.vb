@@ -9,14 +9,6 @@ Public Class MessagingTests
         Main = Fx.LogIn()
     End Sub
 
-    Private Shared Function Find(ByVal c As Control, ByVal sName As String) As Control
-        Return c.Controls.Find(sName, True).FirstOrDefault
-    End Function
-
-    Private Shared Function Texts(ByVal c As Control) As String
-        Return String.Join(" ", c.Controls.Cast(Of Control).Select(Function(x) x.Text & " " & Texts(x)))
-    End Function
-
     Private Shared Sub Raise(ByVal c As Control, ByVal sMethod As String, ByVal e As EventArgs)
         c.GetType().GetMethod(sMethod, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {e})
     End Sub
@@ -41,7 +33,7 @@ Public Class MessagingTests
                                             If f.Visible Then nSeen += 1
                                             Dim ft As T = f : If nSeen = 2 Then f.BeginInvoke(Sub() fill(ft))
                                         ElseIf f.Modal Then
-                                            Fx.Boxes.Add(f.Text & ": " & Texts(f))
+                                            Fx.Boxes.Add(f.Text & ": " & ProgramFixture.Texts(f))
                                             f.Close()
                                         End If
                                     Next

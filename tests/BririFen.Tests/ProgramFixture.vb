@@ -97,8 +97,14 @@ Public Class ProgramFixture
                                End Function)
     End Function
 
-    Private Shared Function Texts(ByVal c As Control) As String
+    ''' <summary>The texts of a form's controls, nested ones included.</summary>
+    Public Shared Function Texts(ByVal c As Control) As String
         Return String.Join(" ", c.Controls.Cast(Of Control).Select(Function(x) (x.Text & " " & Texts(x)).Trim()))
+    End Function
+
+    ''' <summary>A control of a form by its name, at any depth; Nothing where there is none.</summary>
+    Public Shared Function Find(ByVal c As Control, ByVal sName As String) As Control
+        Return c.Controls.Find(sName, True).FirstOrDefault
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
