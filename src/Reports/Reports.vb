@@ -75,6 +75,12 @@ Public Class PaySlipReport
         MyBase.New("PaySlipReport.rpt", "Pay Slips", {"HeaderData"}, {"PayEmpHeaders", "PayslipAttendance", "PayslipProduction"})
     End Sub
 
+    Protected Overrides ReadOnly Property HiddenColumnNames As String()
+        Get
+            Return PayRateColumns(Data)
+        End Get
+    End Property
+
 End Class
 
 ''' <summary>
@@ -102,14 +108,20 @@ Public Class ProfitByDebtor
 End Class
 
 ''' <summary>
-''' DailyAttendanceReport.rpt: each employee's pay header and daily attendance (the pay slip data) (PrintDailyAttendance).
+''' DailyAttendanceReport.rpt: each employee's pay header, daily attendance and (optionally) production (the pay slip data) (PrintDailyAttendance).
 ''' </summary>
 Public Class DailyAttendanceReport
     Inherits ReportClass
 
     Public Sub New()
-        MyBase.New("DailyAttendanceReport.rpt", "Daily Attendance", {"HeaderData"}, {"PayEmpHeaders", "PayslipAttendance"})
+        MyBase.New("DailyAttendanceReport.rpt", "Daily Attendance", {"HeaderData"}, {"PayEmpHeaders", "PayslipAttendance", "PayslipProduction"})
     End Sub
+
+    Protected Overrides ReadOnly Property HiddenColumnNames As String()
+        Get
+            Return PayRateColumns(Data)
+        End Get
+    End Property
 
 End Class
 
@@ -222,3 +234,17 @@ Public Class TimeLogTasks_Employee
     End Property
 
 End Class
+
+''' <summary>
+''' "Hide pay rates" of the pay slip and daily attendance: cReports.GetPayReport sets HideRates=1 on
+''' the PayEmpHeaders rows when it is ticked, and the layouts then leave out the rate and pay columns.
+''' </summary>
+Friend Module PayReportLayout
+
+    Public Function PayRateColumns(oData As DataSet) As String()
+        If oData Is Nothing OrElse Not oData.Tables.Contains("PayEmpHeaders") OrElse Not oData.Tables("PayEmpHeaders").Columns.Contains("HideRates") Then Return Nothing
+        If oData.Tables("PayEmpHeaders").Select("HideRates=1").Length = 0 Then Return Nothing
+        Return {"HourlyRate", "BonusHourlyRate", "PaidAmount", "PaidSuper", "LabourWage", "Labour Cost"}
+    End Function
+
+End Module

@@ -161,7 +161,8 @@ Namespace CrystalDecisions.CrystalReports.Engine
 
 #Region "Read by the plain renderer and the viewer"
 
-        Friend ReadOnly Property Data As DataSet
+        ''' <summary>The data source given; a layout may read it to decide what it shows.</summary>
+        Protected Friend ReadOnly Property Data As DataSet
             Get
                 Return oData
             End Get

@@ -134,6 +134,8 @@ Namespace CrystalDecisions.Windows.Forms
             Using oDialog As New SaveFileDialog()
                 oDialog.Filter = "HTML (*.html)|*.html|CSV (*.csv)|*.csv|Tab separated text (*.tsv)|*.tsv|Text (*.txt)|*.txt"
                 oDialog.FileName = oReport.ReportTitle
+                ' A folder every machine has: Mono's dialog refuses every path while its folder is missing.
+                oDialog.InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
                 If oDialog.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
                 Dim oFormats As ExportFormatType() = {ExportFormatType.HTML40, ExportFormatType.CharacterSeparatedValues, ExportFormatType.TabSeperatedText, ExportFormatType.Text}
                 Try
