@@ -193,7 +193,7 @@ ErrorHandler:
 
         Dim sPostData As New Dictionary(Of String, String)
         sPostData("action") = "checkbalance"
-        Dim sResponse As String = NetFunctions.GetResponseFromURL("https://api.smsgateway.example/?request=SMS", False, Nothing, sPostData, Nothing)
+        Dim sResponse As String = NetFunctions.GetResponseFromURL(My.Settings.SMSGatewayURL, False, Nothing, sPostData, Nothing)
 
         Cursor.Current = Cursors.Default
         Return sResponse
@@ -221,7 +221,7 @@ ErrorHandler:
         sPostData("to") = sToMobile
         sPostData("msg") = sMsg
 
-        Dim sResult As String = NetFunctions.GetResponseFromURL("https://api.smsgateway.example/?request=SMS", False, Nothing, sPostData, Nothing)
+        Dim sResult As String = NetFunctions.GetResponseFromURL(My.Settings.SMSGatewayURL, False, Nothing, sPostData, Nothing)
 
         ' The gateway reply is pipe-separated as success|message|logID. For example, "1|Sent|123"
         ' logs each number with SmsID 123.
@@ -257,11 +257,12 @@ ErrorHandler:
 ErrorHandler:
         Cursor.Current = Cursors.Default
         ' Error 6 is reported as a timeout or empty reply. Any other error goes to ShowError and
-        ' the function returns Nothing.
+        ' the function returns its description, so the caller sees the send failed.
         If Err.Number = 6 Then
             Return Translate("An error occurred whilst sending the SMS! Request timed out or no response.")
         Else
             ShowError(Err, "SendSms")
+            Return Err.Description
         End If
     End Function
 
@@ -353,7 +354,7 @@ ErrorHandler:
     End Sub
 
     Protected Friend Function SMSAvailable() As Boolean
-        Return SMSUsername <> "" And SMSPassword <> ""
+        Return Client.Code <> "" And Client.SubscriptionKey <> ""
     End Function
 
     Protected Friend Function EmailAvailable() As Boolean

@@ -63,6 +63,15 @@ Namespace My
                 Return CType(Me("BririFen_JALDEVIKAPI_Service"),String)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://api.smsgateway.example/?request=SMS")>  _
+        Public ReadOnly Property SMSGatewayURL() As String
+            Get
+                Return CType(Me("SMSGatewayURL"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
