@@ -91,7 +91,7 @@ Public Class cSyncAQ
         End If
 
         ' SELECT INTO needs SyncTemp to be absent, so the previous copy is dropped first.
-        DBM.ExecuteNonQuery("DROP TABLE SyncTemp")
+        DBM.ExecuteNonQuery("DROP TABLE SyncTemp", False, True)
 
         Dim SelectList As String
         Dim FrameSelect As String
@@ -143,7 +143,7 @@ eh:
             Return -1
         End If
 
-        DBM.ExecuteNonQuery("DROP TABLE SyncTemp")
+        DBM.ExecuteNonQuery("DROP TABLE SyncTemp", False, True)
 
         Dim SelectList As String
         Dim FrameSelect As String
@@ -172,8 +172,8 @@ eh:
     Public Function SyncFigures(Optional ByRef lUpdated As Long = 0, Optional ByRef lInserted As Long = 0, Optional bHandleError As Boolean = True, Optional bOnlyOpenJobs As Boolean = True) As Long
 
         'FIRST - GET TOTAL BASIC VALUES
-        DBM.ExecuteNonQuery("DROP TABLE SyncTemp")
-        DBM.ExecuteNonQuery("DROP TABLE SyncTemp2")
+        DBM.ExecuteNonQuery("DROP TABLE SyncTemp", False, True)
+        DBM.ExecuteNonQuery("DROP TABLE SyncTemp2", False, True)
 
         Dim FilePath = SyncPath & "aqesttot.mdb"
         If Not FileExists(FilePath) Then

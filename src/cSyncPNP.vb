@@ -271,6 +271,8 @@ Err_Handler:
         Dim SyncTemp As DataTable = SyncTempDS.Tables("SyncTemp")
 
         For Each oDS As DataSet In QuoteList
+            ' A quote file without notes has no QuoteNotesDetail table.
+            If oDS.Tables("QuoteNotesDetail") Is Nothing Then Continue For
             For Each oRow1 As DataRow In oDS.Tables("QuoteNotesDetail").Rows
                 Dim oRow As DataRow = SyncTemp.NewRow
                 For Each oCol As DataColumn In SyncTemp.Columns
@@ -336,7 +338,9 @@ Err_Handler:
 
         For Each oDS As DataSet In QuoteList
             ' Unlike SyncJobs, there is no row-count check here. A file without a QuoteDetail row
-            ' ends in the error handler.
+            ' ends in the error handler. A quote file without item lines has no QuoteItemsDetail
+            ' table.
+            If oDS.Tables("QuoteItemsDetail") Is Nothing Then Continue For
             Dim oRow1 As DataRow = oDS.Tables("QuoteDetail").Rows(0)
             sEstNum = GetRowValue(oRow1, "EstNum")
             For Each oRow As DataRow In oDS.Tables("QuoteItemsDetail").Rows

@@ -7,7 +7,8 @@ Public Class fSync
     Dim WaitCountdown As Integer = 0
 
     Private Sub fSync_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        Me.Dispose()
+        ' Inside its own ShowDialog the form is disposed by StartSync once ShowDialog has returned.
+        If Not Me.Modal Then Me.Dispose()
     End Sub
 
     'If the user has tried to close the form and the sync has not finished, cancel the close.
@@ -22,8 +23,9 @@ Public Class fSync
     Public Sub StartSync(ByRef fOwner As Form, Optional ByVal bEnableTimers As Boolean = False, Optional ByVal bSyncOpenJobsOnly As Boolean = True)
         EnableTimer = bEnableTimers
         SyncOpenJobsOnly = bSyncOpenJobsOnly
-        ' ShowDialog blocks until the form closes, and FormShown stops a second show.
-        If FormShown = False Then Me.ShowDialog(fOwner)
+        ' ShowDialog blocks until the form closes, and FormShown stops a second show. A path the
+        ' module can't use shows no form: Mono raises Shown, and so syncs, after a Close in Load.
+        If FormShown = False AndAlso Sync.DataPathValid("", "") Then Me.ShowDialog(fOwner) : Me.Dispose()
     End Sub
 
     '(EVENT:Form - Form has loaded)

@@ -276,7 +276,7 @@ Module mGlobal
         JobSearchFields.Rows.Add("ID", Translate("ID"))
     End Sub
     Public Sub SetSyncVariables(Optional ByVal bSkipDBVariables As Boolean = False, Optional ByVal rConfig As DataTable = Nothing)
-        Dim sPrevious As String = QuotingSoftware
+        Dim sPrevious As String = QuotingSoftware & "|" & SyncPath & "|" & SyncParameter1
         If Not bSkipDBVariables Then
             QuotingSoftware = ToStr(DBM.Field("QuotingSoftware", , rConfig))
             SyncPath = ToStr(DBM.Field("SyncPath", , rConfig))
@@ -291,7 +291,7 @@ Module mGlobal
         SyncEnabled = (QuotingSoftware <> "")
         If SyncEnabled AndAlso (QuotingSoftware = "AutoQuote" Or QuotingSoftware = "PPG") Then SyncEnabled = FolderExists(SyncPath)
         If SyncEnabled Then LastSync = DBM.Field("LastSync", , rConfig) Else LastSync = ""
-        If Not (sPrevious = QuotingSoftware) Then Sync.Initialise(True)
+        If Not (sPrevious = QuotingSoftware & "|" & SyncPath & "|" & SyncParameter1) Then Sync.Initialise(True)
     End Sub
     Public Function SetDBVariables(Optional ByVal bSetSyncVariables As Boolean = True, Optional bRoutineRefresh As Boolean = False) As String
         Dim dtCfg As DataTable = DBM.OpenTable("*", "Config", "", "")

@@ -122,7 +122,7 @@ CREATE TABLE [Jobs] (
 CREATE INDEX [Jobs_IDX] ON [Jobs] ([JobNum], [EstNum], [Status]);
 
 CREATE TABLE [Notes] (
-  [JobID] int NOT NULL,
+  [JobID] int NOT NULL DEFAULT (0),
   [EstNum] nvarchar(20) NULL COLLATE NOCASE,
   [Created] datetime NULL,
   [Details] ntext NULL COLLATE NOCASE,

@@ -153,6 +153,8 @@ Namespace Global.System.Data.OleDb
                 Throw New OleDbException(ex.Message.Replace("SQLite error" & vbCrLf, "").Replace("SQLite error" & vbLf, "").Trim, ex)
             Catch ex As Exception When Not TypeOf ex Is InvalidOperationException
                 Throw New OleDbException(ex.Message, ex)
+            Finally
+                mConnection.DetachFiles()
             End Try
             If result IsNot Nothing Then result.SetRecordsAffected(affected)
             Return result

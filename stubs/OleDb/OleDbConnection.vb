@@ -4,6 +4,8 @@
 ' Database=..;Uid=..;Pwd=..") names a folder (addr; a relative one lies beside the program) that
 ' holds one SQLite file per database, <Database>.db. Provider, port, instance, user and password
 ' are kept and ignored. "master" is an empty in-memory database that serves BACKUP/RESTORE.
+' Another database (db.dbo.t, and a linked server's srv.db.dbo.t) is the file <db>.db in that
+' folder; a Jet file that OPENDATASOURCE names is an SQLite file at that same path.
 Imports System.Collections.Generic
 Imports System.Data.Common
 Imports System.IO
@@ -37,6 +39,7 @@ Namespace Global.System.Data.OleDb
         Private mTextNames As HashSet(Of String)
         Private mOtherNames As HashSet(Of String)
         Private mAttached As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
+        Private mFiles As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
 
         Public Sub New()
         End Sub
@@ -146,6 +149,7 @@ Namespace Global.System.Data.OleDb
             End Try
             Sqlite = sc
             mAttached.Clear()
+            mFiles.Clear()
             SchemaChanged()
             mState = ConnectionState.Open
             OnStateChange(New StateChangeEventArgs(ConnectionState.Closed, ConnectionState.Open))
@@ -290,6 +294,32 @@ Namespace Global.System.Data.OleDb
                 cmd.ExecuteNonQuery()
             End Using
             mAttached.Add(db)
+        End Sub
+
+        ''' <summary>A Jet file (OPENDATASOURCE ... Data Source=file): the SQLite file at that path, attached until the command ends; returns its alias.</summary>
+        Friend Function AttachFile(ByVal sFile As String) As String
+            Dim a As String = Nothing
+            If mFiles.TryGetValue(sFile, a) Then Return a
+            If Not IO.File.Exists(sFile) Then Throw New OleDbException("OLE DB provider ""Microsoft.Jet.OLEDB.4.0"" for linked server ""(null)"" reported an error. Could not find file '" & sFile & "'.")
+            a = "mdb" & mFiles.Count & "_" & Path.GetFileNameWithoutExtension(sFile)
+            Using cmd As New SqliteCommand("ATTACH DATABASE @f AS " & Tok.Bracket(a), Sqlite)
+                cmd.Parameters.AddWithValue("@f", sFile)
+                cmd.ExecuteNonQuery()
+            End Using
+            mFiles(sFile) = a
+            mAttached.Add(a)
+            Return a
+        End Function
+
+        ''' <summary>Detaches the files AttachFile attached (SQLite attaches only a few databases at once).</summary>
+        Friend Sub DetachFiles()
+            If mFiles.Count = 0 OrElse Sqlite Is Nothing Then Return
+            For Each a In mFiles.Values
+                RunSql("DETACH DATABASE " & Tok.Bracket(a))
+                mAttached.Remove(a)
+            Next
+            mFiles.Clear()
+            SchemaChanged()
         End Sub
 
     End Class

@@ -2,7 +2,9 @@
 ' Working replacement: rewrites one T-SQL statement the program sends into what SQLite runs
 ' (TOP, OUTER APPLY, FOR XML PATH, + on strings, CAST/CONVERT/DATEDIFF units, @@IDENTITY,
 ' dbo. and db.dbo. names, catalog views, UPDATE..FROM, DELETE alias FROM, SELECT..INTO,
-' TRUNCATE, and the DDL: CREATE TABLE/INDEX, ALTER TABLE, sp_rename, BACKUP/RESTORE).
+' TRUNCATE, and the DDL: CREATE TABLE/INDEX, ALTER TABLE, sp_rename, BACKUP/RESTORE). The sync
+' modules' sources: linked servers (srv.db.dbo.t, srv.db..t) are the attached <db>.db, and
+' OPENDATASOURCE('Microsoft.Jet.OLEDB.4.0','Data Source=file')...t the SQLite file at that path.
 ' Functions SQLite lacks are registered in TSqlFunctions.
 Imports System.Collections.Generic
 Imports System.IO
@@ -55,7 +57,8 @@ Namespace Global.System.Data.OleDb
                 Case "SP_RENAME"
                     Return Act(Function() SpRename(t))
                 Case "SP_ADDLINKEDSERVER", "SP_ADDLINKEDSRVLOGIN", "SP_DROPSERVER", "SP_DROPLINKEDSRVLOGIN"
-                    Throw Err("Linked servers are not available with this database (" & t(0).Text & ").")
+                    ' a linked server is the attached file of the database its four-part names give
+                    Return Nothing
                 Case "BACKUP"
                     Return Act(Function() Backup(t))
                 Case "RESTORE"
@@ -95,9 +98,11 @@ Namespace Global.System.Data.OleDb
                 FixDelete(t)
             ElseIf first = "INSERT" Then
                 FixInsert(t)
+            ElseIf first = "WITH" Then
+                FixCteDelete(t)
             End If
             NormaliseDates(t)
-            Dim p As New SqlPlan With {.Sql = Join(t), .IsDml = (first = "UPDATE" OrElse first = "DELETE" OrElse first = "INSERT")}
+            Dim p As New SqlPlan With {.Sql = Join(t), .IsDml = (first = "UPDATE" OrElse first = "DELETE" OrElse first = "INSERT" OrElse t(0).IsW("DELETE"))}
             If first = "SELECT" Then p.Hints = TypeHints(t)
             Return p
         End Function
@@ -131,10 +136,27 @@ Namespace Global.System.Data.OleDb
 
         ' ---------------------------------------------------------------- names
 
-        ''' <summary>Drops dbo. prefixes, resolves db.dbo.table and the catalog views.</summary>
+        ''' <summary>Drops dbo. prefixes, resolves db.dbo.table, srv.db.dbo.table, OPENDATASOURCE and the catalog views.</summary>
         Private Sub StripNames(ByVal t As List(Of Tok))
             Dim i As Integer = 0
             While i < t.Count
+                ' OPENDATASOURCE('Microsoft.Jet.OLEDB.4.0','Data Source=file')...table -> alias.table
+                If t(i).IsW("OPENDATASOURCE") AndAlso i + 1 < t.Count AndAlso t(i + 1).IsS("(") Then
+                    Dim cl As Integer = CloseOf(t, i + 1)
+                    Dim args = SplitTop(t, i + 2, cl)
+                    Dim sFile As String = Nothing
+                    If args.Count = 2 AndAlso args(1).Count = 1 AndAlso args(1)(0).Kind = TK.Str Then
+                        For Each part In args(1)(0).StrValue.Split(";"c)
+                            Dim eq As Integer = part.IndexOf("="c)
+                            If eq > 0 AndAlso part.Substring(0, eq).Trim.Equals("Data Source", StringComparison.OrdinalIgnoreCase) Then sFile = part.Substring(eq + 1).Trim
+                        Next
+                    End If
+                    If sFile Is Nothing OrElse cl + 3 >= t.Count OrElse Not (t(cl + 1).IsS(".") AndAlso t(cl + 2).IsS(".") AndAlso t(cl + 3).IsS(".")) Then Throw Err("OPENDATASOURCE needs 'Data Source=file' and ...table.")
+                    t.RemoveRange(i, cl + 3 - i)
+                    t.Insert(i, New Tok(TK.Ident, Tok.Bracket(Cn.AttachFile(sFile))))
+                    i += 2
+                    Continue While
+                End If
                 ' db.INFORMATION_SCHEMA.TABLES / INFORMATION_SCHEMA.TABLES
                 If t(i).IsName AndAlso t(i).Name.Equals("INFORMATION_SCHEMA", StringComparison.OrdinalIgnoreCase) AndAlso i + 2 < t.Count AndAlso t(i + 1).IsS(".") AndAlso t(i + 2).Name.Equals("TABLES", StringComparison.OrdinalIgnoreCase) Then
                     Dim start As Integer = i
@@ -160,6 +182,7 @@ Namespace Global.System.Data.OleDb
                         Else
                             Cn.AttachDatabase(db)
                             t.RemoveRange(i, 2)
+                            i -= DropServer(t, i - 2)
                         End If
                     Else
                         t.RemoveRange(i, 2)
@@ -175,12 +198,22 @@ Namespace Global.System.Data.OleDb
                     Else
                         Cn.AttachDatabase(db)
                         t.RemoveAt(i)
+                        i -= DropServer(t, i - 1)
                     End If
                     Continue While
                 End If
+                ' names such as QUOTE# or ADDIT# (SQL Server takes # in a name; SQLite wants it bracketed)
+                If t(i).Kind = TK.Word AndAlso t(i).Text.IndexOf("#"c) > 0 Then t(i) = New Tok(TK.Ident, Tok.Bracket(t(i).Text))
                 i += 1
             End While
         End Sub
+
+        ''' <summary>srv.db.table (a linked server's four-part name, dbo dropped): drops "srv." before the db at k; returns how many tokens went.</summary>
+        Private Shared Function DropServer(ByVal t As List(Of Tok), ByVal k As Integer) As Integer
+            If k < 2 OrElse Not t(k - 1).IsS(".") OrElse Not t(k - 2).IsName Then Return 0
+            t.RemoveRange(k - 2, 2)
+            Return 2
+        End Function
 
         ' ---------------------------------------------------------------- expressions
 
@@ -197,7 +230,14 @@ Namespace Global.System.Data.OleDb
                         t(i) = New Tok(TK.Word, "last_insert_rowid")
                         t.InsertRange(i + 1, {New Tok(TK.Sym, "("), New Tok(TK.Sym, ")")})
                     ElseIf nextParen AndAlso Renamed.ContainsKey(k.Text) Then
+                        Dim sType As String = If(k.IsW("ISNULL"), IsNullType(t, i + 2), Nothing)
                         t(i) = New Tok(TK.Word, Renamed(k.Text))
+                        If sType IsNot Nothing Then
+                            ' ISNULL(tbl.col, x) has col's type in T-SQL, and compares as that type: CAST gives SQLite's result that affinity
+                            t.InsertRange(CloseOf(t, i + 1) + 1, {New Tok(TK.Word, "AS"), New Tok(TK.Word, sType), New Tok(TK.Sym, ")")})
+                            t.InsertRange(i, {New Tok(TK.Word, "CAST"), New Tok(TK.Sym, "(")})
+                            i += 2
+                        End If
                     ElseIf nextParen AndAlso UnitFuncs.Contains(k.Text) AndAlso i + 2 < t.Count AndAlso t(i + 2).IsName Then
                         t(i + 2) = New Tok(TK.Str, Tok.Quote(t(i + 2).Name.ToLowerInvariant))
                     ElseIf nextParen AndAlso k.IsW("CONVERT") Then
@@ -227,6 +267,19 @@ Namespace Global.System.Data.OleDb
             Top(t)
             Concat(t)
         End Sub
+
+        ''' <summary>TEXT, INTEGER or REAL for a text, whole-number or real column tbl.col of this database at t(k) (the first argument of ISNULL), else Nothing.</summary>
+        Private Function IsNullType(ByVal t As List(Of Tok), ByVal k As Integer) As String
+            If k + 3 >= t.Count OrElse Not t(k).IsName OrElse Not t(k + 1).IsS(".") OrElse Not t(k + 2).IsName OrElse Not t(k + 3).IsS(",") Then Return Nothing
+            Dim c As ColInfo = FindCol(Cn.Columns(t(k).Name), t(k + 2).Name)
+            If c Is Nothing Then Return Nothing
+            If IsTextType(c.DeclType) Then Return "TEXT"
+            Select Case BaseType(c.DeclType)
+                Case "bit", "tinyint", "smallint", "int", "bigint" : Return "INTEGER"
+                Case "float", "real", "money", "smallmoney", "decimal", "numeric" : Return "REAL"
+            End Select
+            Return Nothing
+        End Function
 
         ''' <summary>SELECT [DISTINCT] TOP n ... -> SELECT ... LIMIT n, at the end of that SELECT.</summary>
         Private Sub Top(ByVal t As List(Of Tok))
@@ -286,6 +339,13 @@ Namespace Global.System.Data.OleDb
                 End If
                 Dim tbl As Tok = q(5)
                 Dim k As Integer = 6
+                Dim sTable As String = Tok.Bracket(tbl.Name)
+                While k + 1 < q.Count AndAlso q(k).IsS(".") AndAlso q(k + 1).IsName
+                    ' a table named through its database (an attached file)
+                    tbl = q(k + 1)
+                    sTable &= "." & Tok.Bracket(tbl.Name)
+                    k += 2
+                End While
                 Dim innerAlias As String = tbl.Name
                 If k < q.Count AndAlso q(k).IsW("AS") Then k += 1
                 If k < q.Count AndAlso q(k).IsName AndAlso Not NotAlias.Contains(q(k).Text) Then
@@ -293,7 +353,7 @@ Namespace Global.System.Data.OleDb
                     k += 1
                 End If
                 Dim rest As List(Of Tok) = q.Skip(k).ToList
-                Dim sql As String = "LEFT JOIN " & Tok.Bracket(tbl.Name) & " AS " & Tok.Bracket(outerAlias) & " ON " & Tok.Bracket(outerAlias) & ".rowid=(SELECT " & Tok.Bracket(innerAlias) & ".rowid FROM " & Tok.Bracket(tbl.Name) & " AS " & Tok.Bracket(innerAlias) & " " & Join(rest) & " LIMIT 1)"
+                Dim sql As String = "LEFT JOIN " & sTable & " AS " & Tok.Bracket(outerAlias) & " ON " & Tok.Bracket(outerAlias) & ".rowid=(SELECT " & Tok.Bracket(innerAlias) & ".rowid FROM " & sTable & " AS " & Tok.Bracket(innerAlias) & " " & Join(rest) & " LIMIT 1)"
                 t.RemoveRange(i, aliasAt - i + 1)
                 t.InsertRange(i, Tokenize(sql))
             Next
@@ -447,6 +507,7 @@ Namespace Global.System.Data.OleDb
         Private Function IsStringCall(ByVal t As List(Of Tok), ByVal f As Integer) As Boolean
             Dim name As String = t(f).Text
             If StringFuncs.Contains(name) Then Return True
+            If name.Equals("CAST", StringComparison.OrdinalIgnoreCase) AndAlso CloseOf(t, f + 1) > 1 Then Return t(CloseOf(t, f + 1) - 1).IsW("TEXT")
             If name.Equals("TSQL_CONVERT", StringComparison.OrdinalIgnoreCase) AndAlso f + 2 < t.Count AndAlso t(f + 2).Kind = TK.Str Then
                 Return IsTextType(t(f + 2).StrValue)
             End If
@@ -513,6 +574,13 @@ Namespace Global.System.Data.OleDb
             Dim tbl As String = t(k).Name
             If k + 1 >= t.Count OrElse Not t(k + 1).IsS("(") Then Return
             Dim cl As Integer = CloseOf(t, k + 1)
+            ' SQL Server takes a table's name before a listed column and ignores it: (SyncTbl.EstNum,...)
+            For j As Integer = cl - 2 To k + 3 Step -1
+                If t(j).IsS(".") AndAlso t(j - 1).IsName Then
+                    t.RemoveRange(j - 1, 2)
+                    cl -= 2
+                End If
+            Next
             Dim cols As List(Of String) = SplitTop(t, k + 2, cl).Select(Function(p) p.Last.Name).ToList
             Dim v As Integer = cl + 1
             If v >= t.Count OrElse Not t(v).IsW("VALUES") Then Return
@@ -554,9 +622,12 @@ Namespace Global.System.Data.OleDb
         Private Sub FixUpdate(ByVal t As List(Of Tok))
             ' UPDATE tbl SET a=v,... [FROM list] [WHERE ...]
             If t.Count < 4 Then Return
-            Dim tbl As String = t(1).Name
-            Dim iSet As Integer = 2
-            If Not t(iSet).IsW("SET") Then Return
+            Dim nName As Integer
+            ' the target, also named through its database (db.table)
+            Dim tbl As String = DottedName(t, 1, nName)
+            Dim sTarget As String = Join(t.Skip(1).Take(nName))
+            Dim iSet As Integer = 1 + nName
+            If iSet >= t.Count OrElse Not t(iSet).IsW("SET") Then Return
             Dim iFrom As Integer = FindTop(t, iSet + 1, t.Count, "FROM")
             Dim iWhere As Integer = FindTop(t, iSet + 1, t.Count, "WHERE")
             Dim setEnd As Integer = If(iFrom > 0, iFrom, If(iWhere > 0, iWhere, t.Count))
@@ -568,6 +639,32 @@ Namespace Global.System.Data.OleDb
                 Dim items = SplitTop(t, iFrom + 1, fromEnd)
                 Dim keep As New List(Of List(Of Tok))
                 Dim aliasOfTarget As String = Nothing
+                Dim nHead As Integer, a As Integer
+                If items.Count = 1 AndAlso DottedName(items(0), 0, nHead).Equals(tbl, StringComparison.OrdinalIgnoreCase) AndAlso items(0).Any(Function(x) x.IsW("JOIN")) Then
+                    ' FROM tbl [x] JOIN ...: SQLite joins a copy of the target there, so the copy is tied to the row updated by its rowid
+                    a = nHead
+                    If a < items(0).Count AndAlso items(0)(a).IsW("AS") Then a += 1
+                    Dim x As String = "[__target]"
+                    If a < items(0).Count AndAlso items(0)(a).IsName AndAlso Not NotAlias.Contains(items(0)(a).Text) Then
+                        x = Tok.Bracket(items(0)(a).Name)
+                    Else
+                        ' no alias: the target's name in the joins means the copy
+                        a -= 1
+                        For q As Integer = iFrom + 2 + a To fromEnd - 2
+                            If t(q).IsName AndAlso t(q).Name.Equals(tbl, StringComparison.OrdinalIgnoreCase) AndAlso t(q + 1).IsS(".") AndAlso Not t(q - 1).IsS(".") Then t(q) = New Tok(TK.Ident, x)
+                        Next
+                    End If
+                    t.RemoveRange(iFrom + 1, a + 1)
+                    t.InsertRange(iFrom + 1, Tokenize("(SELECT rowid AS [__rowid],* FROM " & sTarget & ") AS " & x))
+                    iWhere = FindTop(t, iFrom + 1, t.Count, "WHERE")
+                    If iWhere < 0 Then
+                        t.AddRange(Tokenize("WHERE " & sTarget & ".rowid=" & x & ".[__rowid]"))
+                    Else
+                        t.InsertRange(iWhere + 1, Tokenize(sTarget & ".rowid=" & x & ".[__rowid] AND ("))
+                        t.Add(New Tok(TK.Sym, ")"))
+                    End If
+                    items.Clear()
+                End If
                 For Each it In items
                     If it.Count >= 1 AndAlso it(0).IsName AndAlso it(0).Name.Equals(tbl, StringComparison.OrdinalIgnoreCase) AndAlso Not it.Any(Function(x) x.IsW("JOIN")) Then
                         aliasOfTarget = If(it.Count >= 2, it.Last.Name, tbl)
@@ -623,6 +720,41 @@ Namespace Global.System.Data.OleDb
             End While
         End Sub
 
+        ''' <summary>The dotted name (db.table) at l(k), and the number of tokens it takes.</summary>
+        Private Shared Function DottedName(ByVal l As List(Of Tok), ByVal k As Integer, ByRef n As Integer) As String
+            n = 0
+            If k >= l.Count OrElse Not l(k).IsName Then Return ""
+            Dim s As String = l(k).Name
+            n = 1
+            While k + n + 1 < l.Count AndAlso l(k + n).IsS(".") AndAlso l(k + n + 1).IsName
+                s &= "." & l(k + n + 1).Name
+                n += 2
+            End While
+            Return s
+        End Function
+
+        ''' <summary>WITH x AS (SELECT list FROM tbl [a] ...) DELETE [FROM] x [WHERE c] -> DELETE FROM tbl WHERE rowid IN (SELECT rowids of x [WHERE c]).</summary>
+        Private Sub FixCteDelete(ByVal t As List(Of Tok))
+            If t.Count < 8 OrElse Not t(2).IsW("AS") OrElse Not t(3).IsS("(") OrElse Not t(4).IsW("SELECT") Then Return
+            Dim cl As Integer = CloseOf(t, 3)
+            Dim k As Integer = cl + 1
+            If cl < 0 OrElse k >= t.Count OrElse Not t(k).IsW("DELETE") Then Return
+            k += 1
+            If k < t.Count AndAlso t(k).IsW("FROM") Then k += 1
+            If k >= t.Count OrElse Not t(k).Name.Equals(t(1).Name, StringComparison.OrdinalIgnoreCase) Then Return
+            Dim fr As Integer = FindTop(t, 5, cl, "FROM")
+            Dim n As Integer
+            If fr < 0 OrElse DottedName(t, fr + 1, n) = "" Then Return
+            Dim sTable As String = Join(t.Skip(fr + 1).Take(n))
+            Dim sRef As String = t(fr + n).Name
+            Dim a As Integer = fr + 1 + n
+            If a < cl AndAlso t(a).IsW("AS") Then a += 1
+            If a < cl AndAlso t(a).IsName AndAlso Not NotAlias.Contains(t(a).Text) Then sRef = t(a).Name
+            Dim sql As String = "DELETE FROM " & sTable & " WHERE rowid IN (SELECT [__rowid] FROM (SELECT " & Tok.Bracket(sRef) & ".rowid AS [__rowid]," & Join(t.Skip(5).Take(cl - 5)) & ") AS " & Tok.Bracket(t(1).Name) & " " & Join(t.Skip(k + 1)) & ")"
+            t.Clear()
+            t.AddRange(Tokenize(sql))
+        End Sub
+
         Private Sub FixDelete(ByVal t As List(Of Tok))
             ' DELETE tbl WHERE ... (FROM is optional in T-SQL)
             If t.Count >= 2 AndAlso t(1).IsName AndAlso Not t(1).IsW("FROM") AndAlso (t.Count = 2 OrElse t(2).IsW("WHERE")) Then t.Insert(1, New Tok(TK.Word, "FROM"))
@@ -653,11 +785,20 @@ Namespace Global.System.Data.OleDb
             Dim sel As String = Join(t)
             If Cn.Columns(newTable) IsNot Nothing Then Throw Err("There is already an object named '" & newTable & "' in the database.")
             Dim defs As New List(Of String)
+            ' SQL Server carries NOT NULL from a source column, unless its table is on the nullable side of an outer join
+            Dim outer As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
+            Dim n As Integer
+            For j As Integer = 1 To t.Count - 2
+                If t(j).IsW("JOIN") AndAlso (t(j - 1).IsW("LEFT") OrElse (j >= 2 AndAlso t(j - 1).IsW("OUTER") AndAlso t(j - 2).IsW("LEFT"))) AndAlso DottedName(t, j + 1, n) <> "" Then outer.Add(t(j + n).Name)
+            Next
+            Dim allNull As Boolean = t.Any(Function(x) x.IsW("RIGHT") OrElse x.IsW("FULL"))
             Using cmd As New SqliteCommand(sel, Cn.Sqlite)
                 Using r = cmd.ExecuteReader(CommandBehavior.SchemaOnly)
+                    Dim st As DataTable = r.GetSchemaTable()
                     For i As Integer = 0 To r.FieldCount - 1
                         Dim ci As New ColInfo With {.Name = r.GetName(i), .DeclType = If(r.GetDataTypeName(i), "")}
                         If ci.DeclType.Equals("INTEGER", StringComparison.OrdinalIgnoreCase) Then ci.DeclType = "int"
+                        ci.NotNull = Not allNull AndAlso False.Equals(st.Rows(i)("AllowDBNull")) AndAlso Not outer.Contains(Convert.ToString(st.Rows(i)("BaseTableName")))
                         defs.Add(ColumnSql(ci, False))
                     Next
                 End Using
