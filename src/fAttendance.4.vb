@@ -565,7 +565,8 @@ Partial Public Class fAttendance
     Private Sub lstDate_ValueChanged(sender As Object, e As EventArgs) Handles lstDate.ValueChanged
 
         ' SelDate and DayKey must be set before the grids reload, because the queries read them.
-        SelectedDate = ToDate(lstDate.Value)
+        ' The picker keeps the time of day (Today, Yesterday, the calendar): only the day is taken.
+        SelectedDate = ToDate(lstDate.Value, "yyyy-MM-dd")
         SelDate = ToDateStr(SelectedDate)
         ' The day name is formatted under en-AU so it always yields the English abbreviation that
         ' RegisterEmployee builds column names from, such as the StartTime, Hrs and OTHrs columns

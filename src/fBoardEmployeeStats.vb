@@ -402,7 +402,7 @@ L0:
 
         ' Each employee can have only one note per date. The ID<> test excludes the note being
         ' edited, so saving it again with its own date passes. Add sets the ID to 0 beforehand.
-        If DBM.RecordCount("AttendanceNotes", "EmployeeID=" & ItemID & " AND DateEntry='" & cConverter.ToDateStr(dtAttendanceNote.Value) & "' AND ID<>'" & SelAttendanceNoteID & "'") > 0 Then
+        If DBM.RecordCount("AttendanceNotes", "EmployeeID=" & ItemID & " AND DateEntry='" & cConverter.ToDateStr(dtAttendanceNote.Value, "yyyy-MM-dd") & "' AND ID<>'" & SelAttendanceNoteID & "'") > 0 Then
             Msg(Translate("An attendance note with this date already exists") & "!", "", MsgIcon.Exclamation)
             Exit Sub
         End If
@@ -410,7 +410,7 @@ L0:
         Dim dData As New Dictionary(Of String, String)
         Dim lID As Long
         dData("EmployeeID") = ItemID
-        dData("DateEntry") = cConverter.ToDateStr(dtAttendanceNote.Value)
+        dData("DateEntry") = cConverter.ToDateStr(dtAttendanceNote.Value, "yyyy-MM-dd")
         dData("Note") = txtAttendanceNote.Text
         lID = DBM.UpdateRSRow("ID=" & SelAttendanceNoteID, "AttendanceNotes", dData)
         ' The grid reloads and selects the saved row only when the update returns a positive ID.

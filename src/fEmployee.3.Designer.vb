@@ -1457,6 +1457,7 @@ Partial Class fEmployee
         Me.txtWorkingDays.Size = New System.Drawing.Size(60, 20)
         Me.txtWorkingDays.TabIndex = 40
         Me.txtWorkingDays.TabStop = False
+        Me.txtWorkingDays.Tag = "WorkingDays"
         '
         'Label16
         '

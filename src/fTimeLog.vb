@@ -123,7 +123,7 @@ Public Class fTimeLog
         ' still open and started more than InvalidLogHours hours before now. With a limit of 12, a
         ' record clocked on 13 hours ago and never clocked off counts as invalid.
         Dim sWhere As String = "(DateEnd<DateStart) OR ([Hours]>" & InvalidLogHours & ") OR (DateEnd IS NULL AND DATEDIFF(HOUR,DateStart,'" & cConverter.ToDateStr(Now()) & "')>" & InvalidLogHours & ")"
-        InvalidTable = DBM.OpenTable("*", SelTimeLogTable, sWhere)
+        InvalidTable = DBM.OpenTable("*", SelTimeLogTable, sWhere, "DateStart")
     End Sub
     Private Sub butInvalidRecords_Click(sender As Object, e As EventArgs) Handles butInvalidRecords.Click
 
@@ -142,8 +142,7 @@ Public Class fTimeLog
 
             'Get range
             Dim dDateFrom As Date = cConverter.ToDate(InvalidTable.Rows(0).Item("DateStart"), "yyyy-MM-dd")
-            ' The range runs from the DateStart of the first returned row to the DateStart of the
-            ' last one.
+            ' The rows are in DateStart order, so the range runs from the earliest to the latest.
             Dim dDateTo As Date = cConverter.ToDate(InvalidTable.Rows(InvalidTable.Rows.Count - 1).Item("DateStart"), "yyyy-MM-dd")
 
             'Set the range

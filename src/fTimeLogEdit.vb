@@ -116,8 +116,9 @@ Public Class fTimeLogEdit
 
             'Fill the fields
             LoadFormData(Me, Me.ItemData, "Employees")
-            ' -1 leaves no employee selected when the record has none.
-            lstEmployees.SelectedValue = IIf(lEmployeeID > 0, lEmployeeID, -1)
+            ' -1 leaves no employee selected when the record has none. The value is given in the
+            ' type of the list's ID column (Int32), since the list matches it with Equals.
+            lstEmployees.SelectedValue = IIf(lEmployeeID > 0, CInt(lEmployeeID), -1)
 
         End If
 

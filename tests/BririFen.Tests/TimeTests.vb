@@ -10,12 +10,31 @@ Public Class TimeTests
 
     ''' <summary>An employee rostered 8:00 to 16:30 (8 hours) every day, saved as fEmployee saves one.</summary>
     Private Shared Function AddEmployee(ByVal sName As String, ByVal sPayType As String) As Long
-        Dim d As New Dictionary(Of String, String) From {{"Label", sName}, {"Initials", "T"}, {"DeptID", "0"}, {"WorkingDays", "Mon,Tue,Wed,Thu,Fri,Sat,Sun"}, {"IsDock", "0"},
+        Dim d As New Dictionary(Of String, String) From {{"Label", sName}, {"Initials", "T"}, {"DeptID", "0"}, {"WorkingDays", "7"}, {"IsDock", "0"},
             {"PayType", sPayType}, {"HourlyRate", "30"}, {"PayPercentage", "40"}, {"IsPlannable", "1"}}
         For Each sDay In {"Mon", "Tue", "Wed", "Thu", "Fri", "Sat", "Sun"}
             d(sDay & "StartTime") = "1900-01-01 08:00:00" : d(sDay & "EndTime") = "1900-01-01 16:30:00" : d(sDay & "Hrs") = "8"
         Next
         Return DBM.UpdateRSRow("ID=0", "Employees", d, False, True)
+    End Function
+
+    ''' <summary>An hourly employee on the workshop's roster, saved by fEmployee's OK as Management → Employees adds one.</summary>
+    Private Function AddEmployeeInForm(ByVal sName As String) As Long
+        DBM.UpdateRSRow("ID=0", "Departments", New Dictionary(Of String, String) From {{"Label", "Clock Dept"}, {"LabourRate", "80"}}, False, True)
+        Dim fe As fEmployee = Global.BririFen.My.MyProject.Forms.fEmployee
+        Dim tmr As New Timer With {.Interval = 300}
+        AddHandler tmr.Tick, Sub()
+                                 tmr.Stop()
+                                 fe.txtEmployee.Text = sName : fe.txtInitials.Text = "T" : fe.lstDepartments.Text = "Clock Dept"
+                                 fe.numWeighting.Value = 1 : fe.CheckBox1.Checked = True : fe.rbPayHourly.Checked = True
+                                 Fx.WithBoxesClosed(Function()
+                                                        fe.butOk.PerformClick()
+                                                        If fe.Visible Then fe.Close()
+                                                        Return 0
+                                                    End Function)
+                             End Sub
+        tmr.Start()
+        Return fe.Edit(0, Fx.LogIn())
     End Function
 
     ''' <summary>fTimeClock with the employee's row selected, as a click on it leaves it.</summary>
@@ -38,7 +57,7 @@ Public Class TimeTests
 
     <Fact>
     Public Sub ClockOnThenOffWritesOneAttendanceLogWithItsHours()
-        Dim lEmp As Long = AddEmployee("Clock Attendance", "H")
+        Dim lEmp As Long = AddEmployeeInForm("Clock Attendance")
         Fx.WithBoxesClosed(Function()
                                Dim f As fTimeClock = OpenTimeClock(lEmp)
                                f.butClockOnAttendance.PerformClick()
@@ -89,6 +108,9 @@ Public Class TimeTests
         Dim sDay As String = Today.AddDays(-2).ToString("yyyy-MM-dd")
         Dim lLog As Long = DBM.UpdateRSRow("ID=0", "TimeLogAttendance", New Dictionary(Of String, String) From {
             {"EmployeeID", lEmp}, {"DateStart", sDay}, {"DateTimeStart", sDay & " 08:00:00"}, {"RoundedDateTimeStart", sDay & " 08:00:00"}}, False, True)
+        ' An older invalid log with a later ID: the link's range still starts on the earliest day.
+        Dim sOlder As String = Today.AddDays(-5).ToString("yyyy-MM-dd")
+        DBM.UpdateRSRow("ID=0", "TimeLogAttendance", New Dictionary(Of String, String) From {{"EmployeeID", lEmp}, {"DateStart", sOlder}, {"DateTimeStart", sOlder & " 08:00:00"}}, False, True)
         Dim main As fMain = Global.BririFen.My.MyProject.Forms.fMain
         Dim InvalidCount = Function() As Integer
                                main.RefreshInvalidLogButtons()
@@ -115,11 +137,9 @@ Public Class TimeTests
                                             ElseIf TypeOf f Is fTimeLogEdit Then
                                                 Dim te As fTimeLogEdit = f
                                                 te.BeginInvoke(Sub()
-                                                                   ' Mono's ComboBox does not match the Long the form sets
-                                                                   ' with the list's Integer IDs: the user picks the employee.
-                                                                   te.lstEmployees.SelectedValue = CInt(lEmp)
                                                                    te.chkClockedOff.Checked = True
                                                                    te.butOK.PerformClick()
+                                                                   If te.Visible Then te.Close()
                                                                End Sub)
                                             ElseIf f.Modal Then
                                                 Fx.Boxes.Add(f.Text) : f.Close()
@@ -140,19 +160,27 @@ Public Class TimeTests
         Assert.Equal(iBefore - 1, InvalidCount())
     End Sub
 
-    ''' <summary>fAttendance's import turns a day's clocked hours into the employee's attendance and pay.</summary>
+    ''' <summary>
+    ''' fAttendance's import, on the day picked with Yesterday (the picker keeps the time of day),
+    ''' turns the day's clocked hours into the employee's attendance and pay, and a day of leave
+    ''' into the leave's paid hours.
+    ''' </summary>
     <Fact>
     Public Sub AttendanceImportRegistersTheClockedHours()
         Dim lEmp As Long = AddEmployee("Clock Import", "H")
-        Dim dDay As Date = Today.AddDays(-9)
+        Dim lLeave As Long = AddEmployee("Clock Leave", "H")
+        Dim dDay As Date = Today.AddDays(-1)
         Dim s As String = dDay.ToString("yyyy-MM-dd")
-        DBM.UpdateRSRow("ID=0", "TimeLogAttendance", New Dictionary(Of String, String) From {
-            {"EmployeeID", lEmp}, {"DateStart", s}, {"DateTimeStart", s & " 08:00:00"}, {"RoundedDateTimeStart", s & " 08:00:00"},
-            {"DateEnd", s}, {"DateTimeEnd", s & " 15:30:00"}, {"RoundedDateTimeEnd", s & " 15:30:00"}, {"Hours", "7.5"}, {"RoundedHours", "7.5"}}, False, True)
+        For Each l In {lEmp, lLeave}
+            DBM.UpdateRSRow("ID=0", "TimeLogAttendance", New Dictionary(Of String, String) From {
+                {"EmployeeID", l}, {"DateStart", s}, {"DateTimeStart", s & " 08:00:00"}, {"RoundedDateTimeStart", s & " 08:00:00"},
+                {"DateEnd", s}, {"DateTimeEnd", s & " 15:30:00"}, {"RoundedDateTimeEnd", s & " 15:30:00"}, {"Hours", "7.5"}, {"RoundedHours", "7.5"}}, False, True)
+        Next
+        DBM.UpdateRSRow("", "EmployeeLeave", New Dictionary(Of String, String) From {{"EmployeeID", lLeave}, {"DateEntry", s}, {"PaidHours", "8"}, {"Reason", "Sick"}}, True, False)
         Fx.WithBoxesClosed(Function()
                                Dim f As New fAttendance
                                f.Show()
-                               f.lstDate.Value = dDay
+                               f.butYesterday.PerformClick()
                                f.butAttendanceImport.PerformClick()
                                f.Close()
                                Return 0
@@ -163,6 +191,45 @@ Public Class TimeTests
         Assert.Equal(225.0, CDbl(r("PaidAmount")))
         Assert.Equal(0.5, CDbl(r("UnpaidHours")))
         Assert.True(CBool(DBM.GetFieldValue("IsImported", "TimeLogAttendance", "EmployeeID=" & lEmp)))
+        Dim rLeave As DataRow = DBM.OpenTable("*", "Attendance", "EmployeeID=" & lLeave).Rows(0)
+        Assert.Equal("Sick", rLeave("AbsentReason"))
+        Assert.Equal(8.0, CDbl(rLeave("RegularHours")))
+    End Sub
+
+    ''' <summary>
+    ''' An employee's attendance notes (the board's row title → fBoardEmployeeStats) are one a day:
+    ''' the note is stored on the day, and a second one on the same day is refused.
+    ''' </summary>
+    <Fact>
+    Public Sub SecondAttendanceNoteOnTheSameDayIsRefused()
+        Dim lEmp As Long = AddEmployee("Clock Notes", "H")
+        Dim f As New fBoardEmployeeStats, sBoxes As String = ""
+        Dim actor As New Timer With {.Interval = 300}
+        AddHandler actor.Tick, Sub()
+                                   actor.Stop()
+                                   For Each sNote In {"Dentist", "Late"}
+                                       f.butAttendanceNoteAdd.PerformClick()
+                                       f.txtAttendanceNote.Text = sNote
+                                       f.butAttendanceNoteSave.PerformClick()
+                                   Next
+                                   f.Close()
+                               End Sub
+        Dim closer As New Timer With {.Interval = 100}
+        AddHandler closer.Tick, Sub()
+                                    For Each box As fMsgBox In Application.OpenForms.OfType(Of fMsgBox).ToList
+                                        sBoxes &= ProgramFixture.Texts(box) : box.Close()
+                                    Next
+                                End Sub
+        actor.Start() : closer.Start()
+        Try
+            f.Edit(lEmp, Fx.LogIn(), f.tabAttendanceNotes)
+        Finally
+            closer.Stop()
+        End Try
+        Dim t As DataTable = DBM.OpenTable("*", "AttendanceNotes", "EmployeeID=" & lEmp)
+        Assert.Equal(1, t.Rows.Count)
+        Assert.Equal(Today, CDate(t.Rows(0)("DateEntry")))
+        Assert.Contains("already exists", sBoxes)
     End Sub
 
     ''' <summary>
