@@ -1015,7 +1015,7 @@ NextItem:
 
         If sReturn = Translate("Yes") Or bShowConfirm = False Then
 
-            If DBM.DeleteRSRow("Board", "ID=" & sBoardID) Then
+            If DBM.DeleteRSRow("Board", "ID=" & sBoardID, bShowConfirm) Then
 
                 ' Time logs are offered for deletion only when the user was asked; silent removals
                 ' leave them in place.

@@ -67,7 +67,7 @@ Partial Public Class fBoard
         If Tasks.Count > 0 Then
           PB.SelectedTaskElement = Tasks(1)
         End If
-        PB.RefreshRowColumn(PB.SelectedTaskElement.Parent, True, Nothing, Nothing)
+        PB.RefreshRowColumn(DirectCast(PB.SelectedTaskElement.Parent, RowColumn), True, Nothing, Nothing)
       End If
     End If
 

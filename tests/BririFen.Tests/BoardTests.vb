@@ -1,4 +1,4 @@
-''' <summary>The planning board as fMain's Board button opens it, and the employee form's save.</summary>
+''' <summary>The planning board as fMain's Board button opens it, task details and merge, and the employee form's save.</summary>
 <Collection("Program")>
 Public Class BoardTests
     Private ReadOnly Fx As ProgramFixture
@@ -46,6 +46,105 @@ Public Class BoardTests
         Assert.NotNull(oTask)
         Assert.Equal("B100", oTask.Text1)
         Assert.Equal(3D, oTask.Hours)
+    End Sub
+
+    ''' <summary>A plannable employee and a job's task of dHours on the first day of the board opened from fMain.</summary>
+    Private Function BoardWithTask(ByVal sJobNum As String, ByVal dHours As Decimal, ByRef lEmp As Long, ByRef lBoardID As Long) As fBoard
+        Dim main As fMain = Fx.LogIn()
+        Dim lDept As Long = DBM.UpdateRSRow("ID=0", "Departments", New Dictionary(Of String, String) From {{"Label", sJobNum & " Dept"}, {"LabourRate", "80"}}, False, True)
+        Dim dEmp As New Dictionary(Of String, String) From {{"Label", sJobNum & " Tech"}, {"DeptID", lDept}, {"IsPlannable", "1"}, {"Weighting", "1"}}
+        For Each sDay As String In {"Sun", "Mon", "Tue", "Wed", "Thu", "Fri", "Sat"}
+            dEmp(sDay & "Hrs") = "8"
+        Next
+        lEmp = DBM.UpdateRSRow("ID=0", "Employees", dEmp, False, True)
+        Dim lJob As Long = DBM.UpdateRSRow("ID=0", "Jobs", New Dictionary(Of String, String) From {{"JobNum", sJobNum}, {"Vehicle", "Mazda"}, {"EstNum", ""}, {"OriginEMS", ""}}, False, True)
+        Dim lTask As Long = DBM.UpdateRSRow("ID=0", "Tasks", New Dictionary(Of String, String) From {{"Code", sJobNum}, {"Label", sJobNum & " Paint"}, {"DeptID", lDept}}, False, True)
+        Dim lSubTask As Long = DBM.UpdateRSRow("ID=0", "SubTasks", New Dictionary(Of String, String) From {{"TaskID", lTask}, {"Label", "Spray"}, {"Color", "#E08030"}}, False, True)
+        Dim board As fBoard = Fx.WithBoxesClosed(Function()
+                                                     If Application.OpenForms("fBoard") IsNot Nothing Then Application.OpenForms("fBoard").Close()
+                                                     main.butBoard.PerformClick()
+                                                     Return Global.BririFen.My.MyProject.Forms.fBoard
+                                                 End Function)
+        Dim te As PPControls.TaskElement = PBFunc.CreateTaskElementManually(0, lTask, lSubTask, lJob, dHours, dHours, 0, False, sJobNum, "Spray", Drawing.Color.Orange, False)
+        te.ParentID = lEmp : te.DayDate = board.Board.RowByID(lEmp).Column(1).DayDate
+        Dim lID As Long = Fx.WithBoxesClosed(Function() PBFunc.AddTaskToBoard(0, te, 0D))
+        lBoardID = lID
+        Fx.WithBoxesClosed(Function()
+                               board.butRefresh.PerformClick()
+                               Return 0
+                           End Function)
+        Return board
+    End Function
+
+    <Fact>
+    Public Sub TaskDetailsOkStoresTheHoursAndTheNote()
+        Dim lEmp, lBoardID As Long
+        Dim board As fBoard = BoardWithTask("B200", 3D, lEmp, lBoardID)
+        Dim tmr As New Timer With {.Interval = 300}
+        AddHandler tmr.Tick, Sub()
+                                 Dim fd As Form = Application.OpenForms("fBoardTaskDetails")
+                                 If fd Is Nothing Then Exit Sub
+                                 tmr.Stop()
+                                 ProgramFixture.Find(fd, "txtExpectedHours").Text = "5"
+                                 ProgramFixture.Find(fd, "txtCompletedHours").Text = "2"
+                                 ProgramFixture.Find(fd, "txtBoardNotes").Text = "Primer sanded"
+                                 Fx.WithBoxesClosed(Function()
+                                                        CType(ProgramFixture.Find(fd, "butOk"), Button).PerformClick()
+                                                        If Not fd.IsDisposed Then fd.Close()
+                                                        Return 0
+                                                    End Function)
+                             End Sub
+        tmr.Start()
+        ' The task is clicked and its Details item chosen, as the board's double-click does.
+        board.Board_Task_MouseDown(board.Board.RowByID(lEmp).Column(1).TaskByID(lBoardID), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        board.DetailsMenuItem.PerformClick()
+        tmr.Stop()
+
+        Dim r As DataRow = DBM.SelectFirstRow(DBM.OpenTable("*", "Board", "ID=" & lBoardID, ""))
+        Assert.Equal(5D, CDec(r("ExpectedHours")))
+        Assert.Equal(2D, CDec(r("CompletedHours")))
+        Assert.Equal("Primer sanded", r("Notes"))
+        Fx.WithBoxesClosed(Function()
+                               board.Close()
+                               Return 0
+                           End Function)
+    End Sub
+
+    <Fact>
+    Public Sub MergingTheTwoPiecesOfASplitTaskLeavesOneTaskWithTheSummedHours()
+        Dim lEmp, lBoardID As Long
+        Dim board As fBoard = BoardWithTask("B300", 6D, lEmp, lBoardID)
+        Dim lJob As Long = CLng(DBM.GetFieldValue("JobID", "Board", "ID=" & lBoardID))
+        ' The split dialog's OK takes its half-way split; the merge question is answered Yes, any
+        ' other question No.
+        Dim tmr As New Timer With {.Interval = 250}
+        AddHandler tmr.Tick, Sub()
+                                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                     If f.Name = "fBoardTaskSplit" Then CType(ProgramFixture.Find(f, "butOk"), Button).PerformClick()
+                                     If f.Name = "fMsgBox" Then CType(If(ProgramFixture.Find(f, If(ProgramFixture.Texts(f).Contains("merge these tasks"), "btnYes", "btnNo")), ProgramFixture.Find(f, "btnOk")), Button).PerformClick()
+                                 Next
+                             End Sub
+        tmr.Start()
+        board.Board_Task_MouseDown(board.Board.RowByID(lEmp).Column(1).TaskByID(lBoardID), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        board.SplitMenuItem.PerformClick()
+        Dim lPieces As List(Of Long) = DBM.OpenTable("ID", "Board", "JobID=" & lJob, "ID").Rows.Cast(Of DataRow).Select(Function(x) CLng(x(0))).ToList
+        Assert.Equal(2, lPieces.Count)
+
+        ' The second piece is dropped onto the first, as the board's drag and drop does.
+        Dim oTarget As PPControls.TaskElement = board.Board.GetTasksByID(lPieces(0))(1)
+        Dim oSource As PPControls.TaskElement = board.Board.GetTasksByID(lPieces(1))(1)
+        GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oTarget,
+            {New DragEventArgs(New DataObject(PPControls.TaskElement.DragFormat, oSource), 0, 0, 0, DragDropEffects.Move, DragDropEffects.Move)})
+        tmr.Stop()
+
+        Dim dt As DataTable = DBM.OpenTable("ID,ExpectedHours", "Board", "JobID=" & lJob, "")
+        Assert.Equal(1, dt.Rows.Count)
+        Assert.Equal(6D, CDec(dt.Rows(0)("ExpectedHours")))
+        Assert.Equal(1, board.Board.GetTasksByID(-1, lJob).Count)
+        Fx.WithBoxesClosed(Function()
+                               board.Close()
+                               Return 0
+                           End Function)
     End Sub
 
     <Fact>
