@@ -87,6 +87,8 @@ EH:
 
             .Filter = sExtensions
 
+            ' Mono's dialog refuses every path while its start folder is missing: a folder that is gone starts in the home folder.
+            If sDefaultPath = "" OrElse Not IO.Directory.Exists(sDefaultPath) Then sDefaultPath = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
             If sDefaultPath <> "" Then .InitialDirectory = sDefaultPath
 
             If sDefaultFile <> "" Then .FileName = sDefaultFile
