@@ -793,7 +793,9 @@ PROC_ERR:
                 For Each o As TaskElement In LCB.Board.GetTasksByID(.ID)
                     o.Completed = bComplete
                 Next
+                Return bComplete
             End If
+            Return .Completed
         End With
     End Function
     Public Sub RemoveTask(ByRef oTaskElement As TaskElement, Optional bShowConfirm As Boolean = True, Optional bDoRefresh As Boolean = True)

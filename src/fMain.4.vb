@@ -133,12 +133,14 @@ Partial Public Class fMain
         UsersToolStripMenuItem.Visible = (UA.Users <> "N")
         ActiveUsersToolStripMenuItem.Visible = (UA.Users <> "N")
         MessagingToolStripMenuItem.Visible = (UA.Messaging <> "N") Or (UA.SMS <> "N")
-        SettingsToolStripMenuItem.Visible = (UA.Settings <> "N")
+        ' Settings, Backup and Restore are the owner's, as other owner-only controls are decided
+        ' (UA.Settings has no column in Users: only root's defaults would set it).
+        SettingsToolStripMenuItem.Visible = (UserType = "O")
 
         ResetActiveUsersToolStripMenuItem.Visible = RootOrSupport
         DeleteAllDataToolStripMenuItem.Visible = RootOrSupport
-        BackupDatabaseMenuItem.Visible = (UA.Settings = "F")
-        RestoreDatabaseMenuItem.Visible = (UA.Settings = "F")
+        BackupDatabaseMenuItem.Visible = (UserType = "O")
+        RestoreDatabaseMenuItem.Visible = (UserType = "O")
 
     End Sub
 
@@ -159,11 +161,12 @@ Partial Public Class fMain
 #Region "UPDATES"
     ''' <summary>
     ''' Runs CheckForUpdate on its own thread, which ends itself when done. A check already running
-    ''' is left to finish.
+    ''' is left to finish. Nothing is checked when Settings' "Automatically check for program
+    ''' updates" (AutoUpdates) is off.
     ''' </summary>
     Private Sub StartUpdateCheck()
 
-        If SoftwareUpdateThread IsNot Nothing Then Exit Sub
+        If SoftwareUpdateThread IsNot Nothing Or Not AutoUpdates Then Exit Sub
 
         SoftwareUpdateThread = New Threading.Thread(AddressOf CheckForUpdate)
         SoftwareUpdateThread.IsBackground = True

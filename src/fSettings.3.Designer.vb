@@ -2174,7 +2174,6 @@ Partial Class fSettings
         'butFileSave
         '
         Me.butFileSave.Anchor = CType(System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left, System.Windows.Forms.AnchorStyles)
-        Me.butFileSave.Enabled = False
         Me.butFileSave.Location = New System.Drawing.Point(462, 474)
         Me.butFileSave.Name = "butFileSave"
         Me.butFileSave.Size = New System.Drawing.Size(80, 25)
@@ -2184,7 +2183,6 @@ Partial Class fSettings
         'butFileCancel
         '
         Me.butFileCancel.Anchor = CType(System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left, System.Windows.Forms.AnchorStyles)
-        Me.butFileCancel.Enabled = False
         Me.butFileCancel.Location = New System.Drawing.Point(548, 474)
         Me.butFileCancel.Name = "butFileCancel"
         Me.butFileCancel.Size = New System.Drawing.Size(80, 25)

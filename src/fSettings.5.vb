@@ -450,7 +450,8 @@ L0:
                     Affected = mGlobal.DBM.UpdateRSRow("", "CompanyLeave", NameValues)
                     If Affected < 1 Then mForms.Msg(mTranslate.Translate("Could not block day for") & " " & D, mTranslate.Translate("Error Blocking Day"), MsgIcon.Critical)
                 End If
-                RecsAffected += Affected
+                ' UpdateRSRow gives the new row's ID on an insert, so the days are counted.
+                If Affected > 0 Then RecsAffected += 1
             End If
         Next
         If RecsAffected > 0 Then mForms.Msg(mTranslate.Translate("Successfully blocked") & " " & RecsAffected & " " & mTranslate.Translate("day/s"), , MsgIcon.Information)

@@ -153,7 +153,9 @@ PROC_ERR:
                 ElseIf ctl.DataSource IsNot Nothing Then
                     'Select by using value member of datasource
                     '------------------------------------------
-                    ctl.SelectedValue = sValue
+                    ' The list matches the value by Equals, so it is given in the type of the
+                    ' list's value column (a String never equals an Int32 ID).
+                    ctl.SelectedValue = If(sValue = "", sValue, Convert.ChangeType(sValue, ctl.BindingContext(ctl.DataSource).GetItemProperties().Find(ctl.ValueMember, True).PropertyType))
 
                 Else
                     'This is an integer data type of combobox

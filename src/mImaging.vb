@@ -2,8 +2,8 @@ Module mImaging
 
     ''' <summary>
     ''' Saves a resized JPEG copy under ImagePath in a folder named "&lt;job number&gt;-&lt;job
-    ''' id&gt;", keeping the source file name. Returns False only when that folder cannot be
-    ''' created.
+    ''' id&gt;", under the source file's name with the .jpg extension (the photos are listed by
+    ''' *.jpg). Returns False only when that folder cannot be created.
     ''' </summary>
     Public Function ImportPhoto(lJobID As Long, sJobNum As String, sFilePath As String) As Boolean
 
@@ -12,7 +12,7 @@ Module mImaging
 
         If Not FolderExists(sImageFullPath) Then Return False
 
-        Dim sNewImagePath As String = sImageFullPath & GetFileNameOnly(sFilePath)
+        Dim sNewImagePath As String = sImageFullPath & IO.Path.ChangeExtension(GetFileNameOnly(sFilePath), ".jpg")
 
         Dim imgImage As Image = Image.FromFile(sFilePath)
         Dim lMaximumSize As Long = 1280

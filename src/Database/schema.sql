@@ -115,8 +115,8 @@ CREATE TABLE [Jobs] (
   [Colour] nvarchar(30) NULL COLLATE NOCASE,
   [LoanCar] bit NOT NULL DEFAULT (0),
   [SUP9] bit NOT NULL DEFAULT (0),
-  [PartsOrdered] bit NOT NULL DEFAULT (0),
-  [PartsReceived] bit NOT NULL DEFAULT (0),
+  [PartsOrdered] int NOT NULL DEFAULT (0),
+  [PartsReceived] int NOT NULL DEFAULT (0),
   [IsLocked] bit NOT NULL DEFAULT (0)
 );
 CREATE INDEX [Jobs_IDX] ON [Jobs] ([JobNum], [EstNum], [Status]);

@@ -115,6 +115,20 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub PartsCountsAreStoredAndReadBackAsCounts()
+        Dim lJob As Long = NewJob("9206")
+        AsUser(AddressOf Main.butJobEdit.PerformClick, Sub(f)
+                                                           Tab(Of fJobDetails)(f).numPartsOrdered.Value = 3
+                                                           Tab(Of fJobDetails)(f).numPartsReceived.Value = 2
+                                                           Click(f, "butOk")
+                                                       End Sub)
+        Dim counts() As Decimal = {}
+        AsUser(AddressOf Main.butJobEdit.PerformClick, Sub(f) counts = {Tab(Of fJobDetails)(f).numPartsOrdered.Value, Tab(Of fJobDetails)(f).numPartsReceived.Value})
+        Assert.Equal({3D, 2D}, counts)
+        Assert.Equal(3, CInt(mGlobal.DBM.GetFieldValue("PartsOrdered", "Jobs", "ID=" & lJob)))
+    End Sub
+
+    <Fact>
     Public Sub NotesAreAddedEditedAndDeletedAgainstTheJob()
         Dim lJob As Long = NewJob("9211")
         AsUser(AddressOf Main.JobNotesMenuItem.PerformClick, Sub(f)
@@ -148,11 +162,11 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub PhotoAddedIsStoredAndShown()
+    Public Sub PngPhotoAddedIsStoredAsJpgAndShown()
         Dim lJob As Long = NewJob("9221")
-        Dim sPhoto As String = Path.Combine(Fx.Folder, "front.jpg")
+        Dim sPhoto As String = Path.Combine(Fx.Folder, "front.png")
         Using b As New Drawing.Bitmap(64, 48)
-            b.Save(sPhoto, Drawing.Imaging.ImageFormat.Jpeg)
+            b.Save(sPhoto, Drawing.Imaging.ImageFormat.Png)
         End Using
         PickFile = sPhoto
         AsUser(AddressOf Main.JobPhotosMenuItem.PerformClick, Sub(f)

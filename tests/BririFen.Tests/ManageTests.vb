@@ -1,4 +1,4 @@
-''' <summary>The management forms as fMain's menu opens them: users, active users, employees, tasks, delete data.</summary>
+''' <summary>The management forms as fMain's menu opens them: users, active users, employees, tasks, delete data, loan cars.</summary>
 <Collection("Program")>
 Public Class ManageTests
     Private ReadOnly Fx As ProgramFixture
@@ -75,6 +75,47 @@ Public Class ManageTests
                                End Function)
             Assert.False(mGlobal.LoggedIn)
             Assert.Contains(Fx.Boxes.Skip(n), Function(s) s.Contains("incorrect"))
+        Finally
+            Fx.WithBoxesClosed(Function()
+                                   Main.Login("admin", "admin123")
+                                   Return 0
+                               End Function)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub OwnerAddedInUsersFormReachesSettingsAndRenamesAFrequentFile()
+        InForm(Of fUsers)(Sub() Main.UsersToolStripMenuItem.PerformClick(),
+                          Sub(f)
+                              f.butUserAdd.PerformClick()
+                              f.lstClass.SelectedIndex = 0 ' O - Owner
+                              f.txtUsername.Text = "olga" : f.txtPassword.Text = "0wner!" : f.txtFullName.Text = "Olga Berg" : f.txtInitials.Text = "OB"
+                              f.butUserSave.PerformClick()
+                          End Sub)
+        IO.Directory.CreateDirectory(FilesPath)
+        IO.File.WriteAllText(FilesPath & "terms.txt", "terms")
+        Try
+            Fx.WithBoxesClosed(Function()
+                                   Main.Login("olga", "0wner!")
+                                   Return 0
+                               End Function)
+            Assert.Equal("olga", UserName)
+            Assert.True(Main.SettingsToolStripMenuItem.Available)
+            Assert.True(Main.BackupDatabaseMenuItem.Available And Main.RestoreDatabaseMenuItem.Available)
+            ' Settings, Files: the file is renamed and the tab leaves edit mode.
+            Dim bEditing As Boolean = True
+            InForm(Of fSettings)(Sub() Main.SettingsToolStripMenuItem.PerformClick(),
+                                 Sub(f)
+                                     f.TabsSetup.SelectedTab = f.tabFiles
+                                     Dim gr As DataGridViewRow = f.grdFiles.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells("FileName").Value) = "terms.txt")
+                                     f.grdFiles.ClearSelection() : gr.Selected = True
+                                     f.butFileEdit.PerformClick()
+                                     f.txtFileName.Text = "conditions"
+                                     f.butFileSave.PerformClick()
+                                     bEditing = f.butFileSave.Visible
+                                 End Sub)
+            Assert.False(bEditing)
+            Assert.True(IO.File.Exists(FilesPath & "conditions.txt"))
         Finally
             Fx.WithBoxesClosed(Function()
                                    Main.Login("admin", "admin123")
@@ -239,5 +280,42 @@ Public Class ManageTests
         Assert.DoesNotContain("Users", ticked) : Assert.DoesNotContain("Employees", ticked)
         Assert.Equal(0, DBM.RecordCount("NCTasks"))
         Assert.True(DBM.RecordCount("Users") > 0)
+    End Sub
+
+    <Fact>
+    Public Sub LoanCarBookingReopenedKeepsItsCarAndRecordsTheReturn()
+        Main.butLoanCars.PerformClick()
+        Dim board As fLoanCarBoard = Global.BririFen.My.MyProject.Forms.fLoanCarBoard
+        ' The user waits the second the board takes to load (tmrRefreshBoard).
+        Do While board.tmrRefreshBoard.Enabled : Application.DoEvents() : Loop
+        Try
+            Dim lCar As Long = DBM.UpdateRSRow("ID=0", "LoanCars", New Dictionary(Of String, String) From {{"MakeModel", "Corolla"}, {"BuildYear", "2019"}, {"Colour", "White"}, {"Rego", "LC01"}}, False, True)
+            Dim lJob As Long = DBM.UpdateRSRow("ID=0", "Jobs", New Dictionary(Of String, String) From {{"JobNum", "9301"}, {"EstNum", "9301"}, {"Customer", "Loan Test"}}, False, True)
+            Dim sDay As String = LCB.PeriodStart.ToString("yyyy-MM-dd")
+            Dim lID As Long = DBM.UpdateRSRow("ID=0", "LoanCarsBoard", New Dictionary(Of String, String) From {{"TaskID", "1"}, {"LoanCarID", lCar}, {"JobID", lJob},
+                {"DateTimePickup", sDay & " 09:00:00"}, {"DatePickup", sDay}, {"DateTimeReturn", sDay & " 15:00:00"}, {"DateReturn", sDay}}, False, True)
+            board.UpdateBoard()
+            ' The user clicks the booking and picks Details from its menu.
+            board.Board_Task_MouseDown(board.Board.GetTasksByID(lID)(1), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+            Dim sCar As String = ""
+            InForm(Of fLoanCarBooking)(Sub() board.DetailsToolStripMenuItem.PerformClick(),
+                                       Sub(f)
+                                           sCar = f.lstLoanCar.Text
+                                           f.TextBox2.Text = "45120" : f.txtInRemarks.Text = "Returned clean"
+                                           f.butOk.PerformClick()
+                                       End Sub)
+            Assert.Equal("Corolla 2019 LC01", sCar)
+            Dim r As DataRow = Row("LoanCarsBoard", "ID=" & lID)
+            Assert.Equal(lCar, CLng(r("LoanCarID")))
+            Assert.Equal("45120", r("ReturnOdo"))
+            Assert.Equal("Returned clean", r("ReturnNotes"))
+            ' Completed from the booking's menu: stored, and the menu ticks it.
+            board.Board_Task_MouseDown(board.Board.GetTasksByID(lID)(1), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+            board.MarkAsCompletedMenuItem.PerformClick()
+            Assert.True(board.MarkAsCompletedMenuItem.Checked)
+            Assert.True(CBool(Row("LoanCarsBoard", "ID=" & lID)("IsCompleted")))
+        Finally
+            board.Close()
+        End Try
     End Sub
 End Class
