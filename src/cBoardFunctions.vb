@@ -434,7 +434,7 @@ ErrorHandler:
 
         Dim sReturn As String = ""
 
-        If dDateOut = Nothing Then dDateOut = DBM.GetFieldValue("DateOut", "Jobs", "ID=" & lJobID)
+        If dDateOut = Nothing Then dDateOut = cConverter.ToDate(DBM.GetFieldValue("DateOut", "Jobs", "ID=" & lJobID))
 
         Dim dblExpectedHours As Double
         Dim rDataRow As DataRow

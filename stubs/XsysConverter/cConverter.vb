@@ -18,7 +18,8 @@
 '   midnight and "HH:mm" gives a time of day on 1/1/0001, as CDate does for a time.
 ' - TrimEnd(s, sEnd): removes one trailing sEnd from s in place (ByRef) and returns it.
 ' - ShowError(Err, sWhere) / ShowException(ex, sWhere): tell the user what failed and where in a
-'   MessageBox. ShowError with no error set shows nothing.
+'   MessageBox. ShowError with no error set shows nothing. Called from a worker thread, they show the box on
+'   the windows' thread (Mono's WinForms is not thread safe) and return when it is closed.
 
 Imports System.Collections.Generic
 Imports System.Globalization
@@ -326,6 +327,17 @@ Namespace XsysConverter
             Return If(String.IsNullOrEmpty(sTitle), "Error", sTitle & " - Error")
         End Function
 
+        ''' <summary>Shows the error box. Mono's WinForms is not thread safe: a box from a worker thread (as the
+        ''' forms fetch's) is shown on the windows' thread, and the worker waits for it as before.</summary>
+        Private Sub ShowBox(ByVal sMessage As String)
+            Dim oForm As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.IsHandleCreated AndAlso f.InvokeRequired)
+            If oForm IsNot Nothing Then
+                oForm.Invoke(New Action(Sub() MessageBox.Show(sMessage, MessageTitle(), MessageBoxButtons.OK, MessageBoxIcon.Error)))
+            Else
+                MessageBox.Show(sMessage, MessageTitle(), MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
+        End Sub
+
         ''' <summary>Tells the user about the error held in oErr (Err when left out) and where it happened.</summary>
         Public Sub ShowError(Optional ByVal oErr As ErrObject = Nothing, Optional ByVal sWhere As String = "")
             If oErr Is Nothing Then oErr = Information.Err()
@@ -335,7 +347,7 @@ Namespace XsysConverter
                 "Error " & oErr.Number & ": " & oErr.Description
             If oErr.Erl > 0 Then sMessage &= vbCrLf & "Line: " & oErr.Erl
             If Not String.IsNullOrEmpty(oErr.Source) Then sMessage &= vbCrLf & "Source: " & oErr.Source
-            MessageBox.Show(sMessage, MessageTitle(), MessageBoxButtons.OK, MessageBoxIcon.Error)
+            ShowBox(sMessage)
         End Sub
 
         ''' <summary>Tells the user about an exception and where it happened.</summary>
@@ -349,7 +361,7 @@ Namespace XsysConverter
                 sMessage &= vbCrLf & oInner.GetType().Name & ": " & oInner.Message
                 oInner = oInner.InnerException
             End While
-            MessageBox.Show(sMessage, MessageTitle(), MessageBoxButtons.OK, MessageBoxIcon.Error)
+            ShowBox(sMessage)
         End Sub
 
 #End Region

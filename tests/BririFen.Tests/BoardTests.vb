@@ -175,4 +175,26 @@ Public Class BoardTests
         ' The roster starts from the workshop's hours: Monday 08:00 to 16:30.
         Assert.Equal(8.5, CDbl(r("MonHrs")))
     End Sub
+
+    ''' <summary>A job without a date out (as fJob's Save leaves a new one) shows its status in the job info panel, no error box.</summary>
+    <Fact>
+    Public Sub ClickedTaskOfAJobWithoutDateOutShowsItsJobInfo()
+        Dim lEmp, lBoardID As Long
+        Dim board As fBoard = BoardWithTask("B400", 2D, lEmp, lBoardID)
+        PB.Settings.ShowJobInfoPanel = True
+        Dim n As Integer = Fx.Boxes.Count
+        Dim te As PPControls.TaskElement = board.Board.RowByID(lEmp).Column(1).TaskByID(lBoardID)
+        ' The task is clicked: its mouse-up, as a left click on the board raises it.
+        Dim a As New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)
+        Fx.WithBoxesClosed(Function() GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(te, {a}))
+
+        Assert.Equal(Of String)({}, Fx.Boxes.Skip(n))
+        Assert.Equal("B400", board.lblJobInfoJobNum.Text)
+        ' The job has no hours of its own, so the 2 planned hours exceed them.
+        Assert.Equal("Planned hours exceeds job hours!", board.TooltipControls.GetToolTip(board.picJobInfoAlert))
+        Fx.WithBoxesClosed(Function()
+                               board.Close()
+                               Return 0
+                           End Function)
+    End Sub
 End Class
