@@ -49,12 +49,15 @@ Public Class JobTests
                                       End Try
                                       If Not f.IsDisposed Then f.Close()
                                   End Sub
+        Dim dialogsSeen As New HashSet(Of Form)
         Dim boxTimer As New Timer With {.Interval = 150}
         AddHandler boxTimer.Tick, Sub()
                                       For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
                                           If Not f.Modal OrElse TypeOf f Is fJob Then Continue For
                                           If f.GetType.Name = "DialogForm" AndAlso PickFile <> "" Then
-                                              ' Mono's file dialog: the file name box, then Open.
+                                              ' Mono's file dialog: the file name box, then Open, once its folder is listed (its
+                                              ' listing thread and an Open clicked meanwhile can wait on each other for ever).
+                                              If dialogsSeen.Add(f) Then Continue For
                                               f.Controls.OfType(Of ComboBox).First(Function(c) c.Text = "").Text = PickFile
                                               f.Controls.OfType(Of Button).First(Function(c) c.Text = "Open").PerformClick()
                                               Continue For
