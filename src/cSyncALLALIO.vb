@@ -79,7 +79,7 @@ Public Class cSyncALLALIO
         JobMap("Rego") = ""
         JobMap("VIN") = ""
         JobMap("Colour") = ""
-        JobMap("EstimatorName") = ""
+        JobMap("EstimatorName") = "Estimator"
         JobMap("AssessorName") = ""
         JobMap("AssessorMobile") = ""
         JobMap("AssessorPhone") = ""

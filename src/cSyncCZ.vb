@@ -305,7 +305,7 @@ Err_:
             If ToStr(ob.JobStatus).ToUpper = "QUOTE" Then Continue For
 
             q = WebAPI.getQuoteList(CZ("CompanyID"), ob.JobReference)
-            For i = 1 To UBound(q, 1)
+            For i = 0 To UBound(q, 1)
                 Dim q0 As Quote = WebAPI.getQuote(CZ("CompanyID"), ob.JobReference, q(i))
                 If q0 Is Nothing Then Continue For
                 If q0.JobReference <> ob.JobReference Then Continue For
@@ -374,7 +374,6 @@ Err_:
 
 Err_:
         If bHandleError = True And Err.Number <> 0 Then
-            Resume Next
             ShowError(, "SyncFigures")
             QuoteList = Nothing
             Return -1

@@ -182,17 +182,15 @@ Public Class cSyncUNQ
         While enumerator.MoveNext()
 
             Dim current = enumerator.Current
-            ' Every operation gets an uncapped object graph, so large quote lists deserialize.
-            ' Unknown members the service sends are dropped rather than kept.
+            ' A data contract serializer, where an operation has one, gets an uncapped object graph,
+            ' so large quote lists deserialize; unknown members are dropped. None is added: this
+            ' contract's operations use the XmlSerializer, and an added one would read answers as empty.
             Dim serializerBehavior As DataContractSerializerOperationBehavior = current.Behaviors.Find(Of DataContractSerializerOperationBehavior)()
 
-            If serializerBehavior Is Nothing Then
-                serializerBehavior = New DataContractSerializerOperationBehavior(current)
-                current.Behaviors.Add(serializerBehavior)
+            If serializerBehavior IsNot Nothing Then
+                serializerBehavior.MaxItemsInObjectGraph = Integer.MaxValue
+                serializerBehavior.IgnoreExtensionDataObject = True
             End If
-
-            serializerBehavior.MaxItemsInObjectGraph = Integer.MaxValue
-            serializerBehavior.IgnoreExtensionDataObject = True
 
         End While
 
@@ -538,19 +536,20 @@ Err_:
                         Next
                     Next
 
-                    For Each d As KeyValuePair(Of String, Decimal) In dCodeValueTotal
-                        ' Codes that total zero are not written.
-                        If d.Value > 0 Then
-                            dr = dt.NewRow()
-                            dr("EstNum") = quote.QuoteNoRef
-                            dr("TaskCode") = d.Key
-                            dr("Amount") = d.Value
-                            dt.Rows.Add(dr)
-                        End If
-                    Next
-
                 End If
 
+            Next
+
+            ' One row a code for the quote, once its sub-quotes are totalled.
+            For Each d As KeyValuePair(Of String, Decimal) In dCodeValueTotal
+                ' Codes that total zero are not written.
+                If d.Value > 0 Then
+                    dr = dt.NewRow()
+                    dr("EstNum") = quote.QuoteNoRef
+                    dr("TaskCode") = d.Key
+                    dr("Amount") = d.Value
+                    dt.Rows.Add(dr)
+                End If
             Next
 
         Next
@@ -598,7 +597,7 @@ Err_:
             For Each sq As FQAPI.SubQuote In quote.SubQuotes
 
                 If sq.ImageIds.Length > 0 Then
-                    sPath = SyncImagePath & "\" & quote.QuoteNoRef & "\"
+                    sPath = IO.Path.Combine(SyncImagePath, quote.QuoteNoRef) & IO.Path.DirectorySeparatorChar
                     ' QuoteNoRef comes from the service and becomes a folder name. A reference
                     ' that resolves outside SyncImagePath skips this subquote's images.
                     If Not IsPathInsideFolder(SyncImagePath, sPath) Then Continue For
@@ -607,7 +606,7 @@ Err_:
                     End If
 
                     For Each im As FQAPI.ImageId In sq.ImageIds
-                        sFile = sPath & im.Value & ".jpg"
+                        sFile = IO.Path.Combine(sPath, im.Value & ".jpg")
                         ' The image id becomes a file name and gets the same containment check
                         ' against the quote folder.
                         If Not IsPathInsideFolder(sPath, sFile) Then Continue For

@@ -131,8 +131,8 @@ CREATE TABLE [Notes] (
 CREATE INDEX [Notes_IDX] ON [Notes] ([JobID]);
 
 CREATE TABLE [TaskValues] (
-  [JobID] int NOT NULL,
-  [TaskID] int NOT NULL,
+  [JobID] int NULL,
+  [TaskID] int NULL,
   [TaskCode] varchar(10) NULL COLLATE NOCASE,
   [Amount] float NOT NULL DEFAULT (0),
   [Hours] float NOT NULL DEFAULT (0)

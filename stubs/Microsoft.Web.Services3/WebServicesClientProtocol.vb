@@ -23,6 +23,22 @@ Namespace Microsoft.Web.Services3
         Private oClientToken As SecurityToken
         Private oPolicy As Policy
 
+        ''' <summary>Under Mono, System.Web.Services' first client swaps ConfigurationManager's configuration
+        ''' system for System.Web's, after which the application's own sections (its WCF client endpoints
+        ''' among them) read as empty. That first client is made here, and the application's configuration
+        ''' system put back. (.NET has no field of that name: nothing is done there.)</summary>
+        Shared Sub New()
+            Dim oField As Global.System.Reflection.FieldInfo = GetType(Global.System.Configuration.ConfigurationManager).GetField("configSystem", Global.System.Reflection.BindingFlags.NonPublic Or Global.System.Reflection.BindingFlags.Static)
+            Dim oOwn As Object = If(oField Is Nothing, Nothing, oField.GetValue(Nothing))
+            Dim oFirst As New FirstClient()
+            If oOwn IsNot Nothing Then oField.SetValue(Nothing, oOwn)
+        End Sub
+
+        <Global.System.Web.Services.WebServiceBinding()>
+        Private NotInheritable Class FirstClient
+            Inherits SoapHttpClientProtocol
+        End Class
+
         ''' <summary>The token the client signs in with (a UsernameToken).</summary>
         Public Sub SetClientCredential(Of TSecurityToken As SecurityToken)(ByVal clientToken As TSecurityToken)
             oClientToken = clientToken

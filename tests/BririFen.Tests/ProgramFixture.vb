@@ -17,6 +17,10 @@ Public Class ProgramFixture
 
     Public Sub New()
         Directory.CreateDirectory(Path.Combine(Folder, "Data"))
+        ' No sound card here: ALSA's default device is a null one, or Mono never ends a box's sound and
+        ' each keeps a CPU and a pool thread busy for good (the web clients' replies wait for one).
+        File.WriteAllText(Path.Combine(Folder, "asound.conf"), "pcm.!default { type null }" & vbLf)
+        Environment.SetEnvironmentVariable("ALSA_CONFIG_PATH", Path.Combine(Folder, "asound.conf"))
         MakeDatabase(Path.Combine(Folder, "Data", "BririFen.db"))
         WriteSettings(Path.Combine(Folder, "Data"))
 
