@@ -403,9 +403,9 @@ PROC_ERR:
                 lIDTLA = cConverter.ToLng(oRow.Item("ID"))
                 lEmployeeID = cConverter.ToLng(oRow.Item("EmployeeID"))
                 dBreakHours = cConverter.ToDbl(oRow.Item("BreakHours"))
-                dHours = cConverter.ToDec(oRow.Item("RegularHours"))
-                ' New hours are existing regular hours plus unimported rounded time-log hours plus
-                ' the row's break hours. For example, 4 + 3.5 + 0.5 = 8.
+                dHours = cConverter.ToDec(oRow.Item("RegularHours")) + cConverter.ToDec(oRow.Item("OvertimeHours"))
+                ' New hours are existing regular and overtime hours plus unimported rounded time-log
+                ' hours plus the row's break hours. For example, 4 + 0 + 3.5 + 0.5 = 8.
                 dHours += DBM.ExecuteScalar("SELECT SUM(RoundedHours) FROM TimeLogAttendance WHERE EmployeeID=" & lEmployeeID & " AND DateEnd='" & SelDate & "' AND IsImported=0")
                 dHours += dBreakHours
 

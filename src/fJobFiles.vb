@@ -419,7 +419,9 @@ errHandler:
             If e.FormattedValue = grdFiles.CurrentCell.FormattedValue Then
                 grdFiles.CancelEdit()
             Else
-                If e.ColumnIndex = grdFiles.Columns("FileName").Index Then
+                ' Mono's CommitEdit below raises CellValidating again once the file has its new name:
+                ' that pass finds no file at the old path and leaves it.
+                If e.ColumnIndex = grdFiles.Columns("FileName").Index AndAlso FileExists(grdFiles.Rows(e.RowIndex).Cells("FilePath").Value) Then
 
                     Dim sPath As String = grdFiles.Rows(e.RowIndex).Cells("FilePath").Value
                     Dim sExt As String = GetFileExtOnly(sPath)

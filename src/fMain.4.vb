@@ -138,6 +138,7 @@ Partial Public Class fMain
         SettingsToolStripMenuItem.Visible = (UserType = "O")
 
         ResetActiveUsersToolStripMenuItem.Visible = RootOrSupport
+        PushAllDataToCloudMenuItem.Visible = RootOrSupport
         DeleteAllDataToolStripMenuItem.Visible = RootOrSupport
         BackupDatabaseMenuItem.Visible = (UserType = "O")
         RestoreDatabaseMenuItem.Visible = (UserType = "O")

@@ -93,9 +93,6 @@ Public Class fTimeClock
                 Call UpdateIconsAndColors(grdAttendance)
             End If
         End With
-        ' Mono sizes Fill columns on layout only, not as columns are inserted and sized: a layout
-        ' pass gives Employee and On Task the room left, as .NET does.
-        grdAttendance.PerformLayout()
         Working = False
 
         Call UpdateAttendanceSelection()
@@ -132,7 +129,6 @@ Public Class fTimeClock
                 Call UpdateIconsAndColors(grdTasks)
             End If
         End With
-        grdTasks.PerformLayout()
         Working = False
 
         Call UpdateTaskSelection()

@@ -22,6 +22,9 @@ Module mGrid
                 Loading = True
                 oGrid.DataSource = rTable
                 FormatDataGridView(oGrid, rTable, bHideIDColumn)
+                ' Mono sizes Fill columns on layout only, not as columns are inserted, sized or hidden: a
+                ' layout pass once the caller has formatted them gives them the room left, as .NET does.
+                If oGrid.IsHandleCreated Then oGrid.BeginInvoke(New MethodInvoker(AddressOf oGrid.PerformLayout))
                 If bDisableSorting Then
                     For Each oColumn As DataGridViewColumn In oGrid.Columns
                         oColumn.SortMode = DataGridViewColumnSortMode.NotSortable

@@ -185,12 +185,19 @@ Public Class JobTests
         Dim sFile As String = Path.Combine(Fx.Folder, "quote.txt")
         File.WriteAllText(sFile, "quote")
         PickFile = sFile
+        Dim n As Integer = Fx.Boxes.Count
         AsUser(AddressOf Main.JobFilesMenuItem.PerformClick, Sub(f)
                                                                  Dim fl As fJobFiles = Tab(Of fJobFiles)(f)
                                                                  fl.butFileAdd.PerformClick()
                                                                  Assert.Equal({"quote"}, fl.grdFiles.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("FileName").Value)).ToArray)
+                                                                 ' Renamed in the grid, to a name no other file has.
+                                                                 fl.grdFiles.Rows(0).Selected = True
+                                                                 fl.butFileRename.PerformClick()
+                                                                 fl.grdFiles.EditingControl.Text = "quote v2"
+                                                                 fl.grdFiles.EndEdit()
                                                              End Sub)
-        Assert.Equal("quote", File.ReadAllText(Path.Combine(Fx.Folder, "Files", "Jobs", CStr(lJob), "quote.txt")))
+        Assert.DoesNotContain(Fx.Boxes.Skip(n), Function(s) s.Contains("already exists"))
+        Assert.Equal("quote", File.ReadAllText(Path.Combine(Fx.Folder, "Files", "Jobs", CStr(lJob), "quote v2.txt")))
     End Sub
 
     <Fact>

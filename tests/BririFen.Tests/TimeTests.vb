@@ -180,8 +180,14 @@ Public Class TimeTests
         Fx.WithBoxesClosed(Function()
                                Dim f As New fAttendance
                                f.Show()
+                               ' As wide as the screen, as its default Maximized leaves it where a window manager acts.
+                               f.Width = 1280
                                f.butYesterday.PerformClick()
                                f.butAttendanceImport.PerformClick()
+                               Application.DoEvents()
+                               ' Both grids show their names: the Fill columns get the room left.
+                               Assert.InRange(f.grdEmployees.Columns("Employee").Width, 100, 1280)
+                               Assert.InRange(f.grdAttendance.Columns("Employee").Width, 100, 1280)
                                f.Close()
                                Return 0
                            End Function)
@@ -194,6 +200,36 @@ Public Class TimeTests
         Dim rLeave As DataRow = DBM.OpenTable("*", "Attendance", "EmployeeID=" & lLeave).Rows(0)
         Assert.Equal("Sick", rLeave("AbsentReason"))
         Assert.Equal(8.0, CDbl(rLeave("RegularHours")))
+    End Sub
+
+    ''' <summary>
+    ''' A second import onto the day (Yes to "Employees Already Rostered") adds one more clocked hour to
+    ''' the first import's 8 regular and 2 overtime hours (at 1.5): 8 + 3, paid 240 + 135, super 10%.
+    ''' </summary>
+    <Fact>
+    Public Sub SecondImportKeepsTheFirstImportsOvertime()
+        Dim lEmp As Long = AddEmployee("Clock Overtime", "H")
+        DBM.ExecuteNonQuery("UPDATE Employees SET SuperPercentage=10 WHERE ID=" & lEmp)
+        Dim s As String = Today.AddDays(-1).ToString("yyyy-MM-dd")
+        Dim answerer As New Timer With {.Interval = 100}
+        AddHandler answerer.Tick, Sub()
+                                      For Each box As fMsgBox In Application.OpenForms.OfType(Of fMsgBox).ToList
+                                          Dim yes() As Control = box.Controls.Find("btnYes", True)
+                                          If yes.Length > 0 Then DirectCast(yes(0), Button).PerformClick() Else box.Close()
+                                      Next
+                                  End Sub
+        Dim f As New fAttendance
+        f.Show()
+        answerer.Start()
+        For Each sHours In {"10", "1"}
+            DBM.UpdateRSRow("ID=0", "TimeLogAttendance", New Dictionary(Of String, String) From {
+                {"EmployeeID", lEmp}, {"DateStart", s}, {"DateEnd", s}, {"Hours", sHours}, {"RoundedHours", sHours}}, False, True)
+            f.butYesterday.PerformClick()
+            f.butAttendanceImport.PerformClick()
+        Next
+        answerer.Stop() : f.Close()
+        Dim r As DataRow = DBM.OpenTable("*", "Attendance", "EmployeeID=" & lEmp).Rows(0)
+        Assert.Equal({8.0, 3.0, 375.0, 37.5}, {CDbl(r("RegularHours")), CDbl(r("OvertimeHours")), CDbl(r("PaidAmount")), CDbl(r("PaidSuper"))})
     End Sub
 
     ''' <summary>
