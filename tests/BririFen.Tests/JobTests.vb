@@ -242,4 +242,25 @@ Public Class JobTests
         Assert.Equal(0, Count("Jobs", "ID=" & lJob))
         Assert.False(Directory.Exists(sPhotos))
     End Sub
+
+    <Fact>
+    Public Sub JobFileDoubleClickedOpensThroughExplorer()
+        Dim lJob As Long = NewJob("9261")
+        Dim sFile As String = Path.Combine(Fx.Folder, "Files", "Jobs", CStr(lJob), "invoice.txt")
+        Directory.CreateDirectory(Path.GetDirectoryName(sFile))
+        File.WriteAllText(sFile, "invoice")
+        ' The program's folder (with explorer.exe beside it) on PATH, as the README's start puts it.
+        Environment.SetEnvironmentVariable("PATH", AppDomain.CurrentDomain.BaseDirectory & Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
+        AsUser(AddressOf Main.JobFilesMenuItem.PerformClick, Sub(f)
+                                                                 Dim g As DataGridView = Tab(Of fJobFiles)(f).grdFiles
+                                                                 GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(g.Columns("FileName").Index, 0)})
+                                                             End Sub)
+        ' explorer.exe says what it opens in explorer.log in the temp folder.
+        Dim sLog As String = Path.Combine(Path.GetTempPath(), "explorer.log")
+        For i As Integer = 1 To 100
+            If File.Exists(sLog) AndAlso File.ReadAllText(sLog).Contains(vbTab & sFile & vbLf) Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Contains(vbTab & sFile & vbLf, File.ReadAllText(sLog))
+    End Sub
 End Class

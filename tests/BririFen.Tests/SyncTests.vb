@@ -143,4 +143,19 @@ Public Class SyncTests
         Assert.False(Application.OpenForms.OfType(Of fSync).Any)
     End Sub
 
+    <Fact>
+    Public Sub AudatexCccMitchellImportFromPp2EmsAfterTheConverter()
+        MakeSources("Ems.sql", Path.Combine(Fx.Folder, "Data"))
+        ' The program's folder as its build leaves it: the EMS converter beside the program.
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ems.exe"), Path.Combine(Fx.Folder, "ems.exe"), True)
+        Configure("Audatex, CCC, Mitchell", "")
+        Dim boxes = Synchronise()
+        Assert.DoesNotContain(boxes, Function(b) b.Contains("rror"))
+        Dim j As DataRow = Job("7401", "ADX")
+        Assert.Equal("Eva Novak", j("Customer")) : Assert.Equal(15.0, CDbl(j("MiscTotal"))) : Assert.Equal("O", j("Status"))
+        Assert.Equal({"REF=200", "RR=100"}, Figures(j("ID")))
+        Assert.Equal({"MEC=40"}, Figures(Job("7402", "CCC")("ID")))
+        Assert.Equal({"REF=90"}, Figures(Job("7403", "MIT")("ID")))
+    End Sub
+
 End Class
