@@ -109,19 +109,36 @@ Namespace CrystalDecisions.CrystalReports.Engine
                     Dim iLast As Integer = 0
                     AddHandler oDoc.PrintPage,
                         Sub(sender As Object, e As PrintPageEventArgs)
+                            ' MarginBounds is in 1/100 inch, but Mono's print surface draws in points whatever PageUnit says.
+                            Dim nScale As Single = If(Type.GetType("Mono.Runtime") Is Nothing, 1.0F, 0.72F)
+                            Dim oArea As New RectangleF(e.MarginBounds.Left * nScale, e.MarginBounds.Top * nScale, e.MarginBounds.Width * nScale, e.MarginBounds.Height * nScale)
                             If oPages Is Nothing Then
-                                Dim iPerPage As Integer = Math.Max(1, CInt(Math.Floor(e.MarginBounds.Height / oFont.GetHeight(e.Graphics))))
+                                ' A line wider than the printable width goes on over the next lines, indented, broken
+                                ' between columns (or words) where it can be.
+                                Dim iChars As Integer = Math.Max(20, CInt(Math.Floor(oArea.Width * 100 / e.Graphics.MeasureString(New String("0"c, 100), oFont).Width)))
+                                Dim oFitted As New List(Of String)
+                                For Each sLine As String In oLines
+                                    Do While sLine.Length > iChars
+                                        Dim iBreak As Integer = sLine.LastIndexOf("  ", iChars, StringComparison.Ordinal)
+                                        If iBreak <= 4 Then iBreak = sLine.LastIndexOf(" "c, iChars)
+                                        If iBreak <= 4 Then iBreak = iChars
+                                        oFitted.Add(sLine.Substring(0, iBreak).TrimEnd())
+                                        sLine = "    " & sLine.Substring(iBreak).TrimStart()
+                                    Loop
+                                    oFitted.Add(sLine)
+                                Next
+                                Dim iPerPage As Integer = Math.Max(1, CInt(Math.Floor(oArea.Height / oFont.GetHeight(e.Graphics))))
                                 oPages = New List(Of List(Of String))
-                                For i As Integer = 0 To oLines.Count - 1 Step iPerPage
-                                    oPages.Add(oLines.GetRange(i, Math.Min(iPerPage, oLines.Count - i)))
+                                For i As Integer = 0 To oFitted.Count - 1 Step iPerPage
+                                    oPages.Add(oFitted.GetRange(i, Math.Min(iPerPage, oFitted.Count - i)))
                                 Next
                                 If oPages.Count = 0 Then oPages.Add(New List(Of String))
                                 iPage = If(startPageN > 0, Math.Min(startPageN, oPages.Count) - 1, 0)
                                 iLast = If(endPageN > 0, Math.Min(endPageN, oPages.Count) - 1, oPages.Count - 1)
                             End If
-                            Dim y As Single = e.MarginBounds.Top
+                            Dim y As Single = oArea.Top
                             For Each sLine As String In oPages(iPage)
-                                e.Graphics.DrawString(sLine, oFont, Brushes.Black, e.MarginBounds.Left, y)
+                                e.Graphics.DrawString(sLine, oFont, Brushes.Black, oArea.Left, y)
                                 y += oFont.GetHeight(e.Graphics)
                             Next
                             iPage += 1

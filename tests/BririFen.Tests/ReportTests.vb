@@ -118,11 +118,16 @@ Public Class ReportTests
 
     ''' <summary>
     ''' The preview's Print, answered OK in the print dialog on the default printer, writes the
-    ''' report to the PDF queue: a new file in ~/PDF whose text (pdftotext) holds the report.
+    ''' report to the PDF queue: a new file in ~/PDF whose text (pdftotext) holds the report, every
+    ''' row of it over more than one page, to the last column (AbsentReason) of its wide rows.
     ''' </summary>
     <Fact>
     Public Sub PrintFromThePreviewWritesTheReportToThePdfPrinter()
         AddPaidEmployee("Printed Tester")
+        Dim lEmp As Long = CLng(DBM.GetFieldValue("ID", "Employees", "Label='Printed Tester'"))
+        For i As Integer = 1 To 60
+            DBM.ExecuteNonQuery("INSERT INTO Attendance (EmployeeID,DateEntry,PaidHours,AbsentReason) VALUES (" & lEmp & ",'" & Today.ToString("yyyy-MM-dd") & "',0,'Away" & i.ToString("00") & "')")
+        Next
         Dim sOut As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "PDF")
         Dim oBefore As New HashSet(Of String)(If(Directory.Exists(sOut), Directory.GetFiles(sOut, "*.pdf"), {}))
         Dim nBoxes As Integer = Fx.Boxes.Count
@@ -152,6 +157,9 @@ Public Class ReportTests
         End While
         Assert.True(sText.Contains("Printed Tester"), "No new PDF in " & sOut & " holds the report; boxes: " & String.Join(" | ", Fx.Boxes.Skip(nBoxes)))
         Assert.Contains("Pay Slips", sText)
+        For i As Integer = 1 To 60
+            Assert.Contains("Away" & i.ToString("00"), sText)
+        Next
         File.Delete(sFound)
     End Sub
 End Class
