@@ -185,6 +185,8 @@ Module mStructures
 
 	''' <summary>
 	''' Several endpoints share one base address and differ only in the request query value.
+	''' The forms data, update check and translation calls take that base address from the setting
+	''' OnlineServiceURL (default the maker's https://api.scheduler.example/), not from these constants.
 	''' </summary>
 	Public Structure URL
 		Public Const BannerContent As String = "https://api.scheduler.example/?request=getBannerContent"

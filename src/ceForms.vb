@@ -40,7 +40,7 @@ Public Class ceForms
         Dim sJson As String
         Dim oJson As JArray
 
-        sJson = NetFunctions.GetResponseFromURL("https://api.vendor.example/?request=getFormsData&return=assignment", False, Nothing, Nothing, Nothing)
+        sJson = NetFunctions.GetResponseFromURL(My.Settings.OnlineServiceURL & "?request=getFormsData&return=assignment", False, Nothing, Nothing, Nothing)
         oJson = ToJsonArray(sJson)
         If oJson IsNot Nothing Then
             ' The header table is built from the same JSON text, and only when that text parses as
@@ -60,7 +60,7 @@ Public Class ceForms
 
             Dim oParams As New Dictionary(Of String, String)
             oParams("job_ids") = sJobIDs
-            sJson = NetFunctions.GetResponseFromURL("https://api.vendor.example/?request=getFormsData&return=jobdata", False, Nothing, oParams, Nothing)
+            sJson = NetFunctions.GetResponseFromURL(My.Settings.OnlineServiceURL & "?request=getFormsData&return=jobdata", False, Nothing, oParams, Nothing)
             oJson = ToJsonArray(sJson)
         End If
         If oJson IsNot Nothing Then
@@ -75,8 +75,9 @@ Finish:
 
         Exit Sub
 Err_:
-        ' After an error the job data is an empty array, never Nothing.
-        FormsJobsData = New JArray()
+        ' After an error the job data is an empty array, never Nothing. The thread's own Abort at
+        ' Finish lands here too: that keeps the job data fetched.
+        If Not TypeOf Err.GetException() Is Threading.ThreadAbortException Then FormsJobsData = New JArray()
         If Err.Number Then ShowError(Err, "")
         FormsDataRetrievalThread.Abort()
         FormsDataRetrievalThread = Nothing
@@ -89,7 +90,7 @@ Err_:
         Dim sJson As String
         Dim oJson As JObject
 
-        sJson = NetFunctions.GetResponseFromURL("https://api.vendor.example/?request=getFormsData&return=jobdata&job_id=" & lJobID, False, Nothing, Nothing, Nothing)
+        sJson = NetFunctions.GetResponseFromURL(My.Settings.OnlineServiceURL & "?request=getFormsData&return=jobdata&job_id=" & lJobID, False, Nothing, Nothing, Nothing)
         oJson = ToJson(sJson)
         If oJson IsNot Nothing Then
             ' job_id is matched as a string. SelectToken throws if more than one entry matches.

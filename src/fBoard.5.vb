@@ -448,7 +448,7 @@ Partial Public Class fBoard
 		oParameters("header_id") = sender.Tag
 		oParameters("job_id") = PB.SelectedTaskElement.JobID
 		oParameters("return") = "url"
-		Dim sURL = NetFunctions.GetResponseFromURL("https://api.workshopforms.example/?request=getFormsData", False, oParameters, Nothing, Nothing)
+		Dim sURL = NetFunctions.GetResponseFromURL(My.Settings.OnlineServiceURL & "?request=getFormsData", False, oParameters, Nothing, Nothing)
 
 		'Show the form
 		Browser.CallbackActions(Nothing, Nothing, sURL)

@@ -161,7 +161,7 @@ badcode:
         On Error GoTo badcode
         ' The response is expected as two fields, application version and database version, e.g.
         ' "3.5|2.1" gives 3.5 and 2.1. A part that does not parse becomes -1.
-        Dim arResp() As String = Split(NetFunctions.GetResponseFromURL("https://api.jobboard.example/?request=updateCheck", False, Nothing, Nothing, Nothing), "|")
+        Dim arResp() As String = Split(NetFunctions.GetResponseFromURL(My.Settings.OnlineServiceURL & "?request=updateCheck", False, Nothing, Nothing, Nothing), "|")
         If arResp.Length = 2 Then
             dAppVersion = ToDec(arResp(0), -1)
             dDBVersion = ToDec(arResp(1), -1)
@@ -212,7 +212,7 @@ badcode:
             Dim oReqParams As New Dictionary(Of String, String)
             oReqParams.Add("action", "getdate")
             oReqParams.Add("language", Language)
-            Dim sResp As String = NetFunctions.GetResponseFromURL("https://api.jobboard.example/?request=getTranslation", False, oReqParams, Nothing, Nothing)
+            Dim sResp As String = NetFunctions.GetResponseFromURL(My.Settings.OnlineServiceURL & "?request=getTranslation", False, oReqParams, Nothing, Nothing)
             ' The check time is written before the response is validated, so a failed check is not
             ' retried until the next day.
             WriteReg("LastTranslationUpdateCheck", ToDateStr(Now, "yyyy-MM-dd HH:mm:ss", "", Nothing), "Software\BririFen 2", RegistryRootTypes.HKCU)
@@ -236,7 +236,7 @@ badcode:
         Dim oReqParams As New Dictionary(Of String, String)
         oReqParams.Add("language", Language)
         oReqParams.Add("showall", IIf(PopuplateTranslationLibrary, 1, 0))
-        Dim sResp As String = NetFunctions.GetResponseFromURL("https://api.jobboard.example/?request=getTranslation", False, oReqParams, Nothing, Nothing)
+        Dim sResp As String = NetFunctions.GetResponseFromURL(My.Settings.OnlineServiceURL & "?request=getTranslation", False, oReqParams, Nothing, Nothing)
         Dim arRows() As String = Split(sResp, vbCrLf)
         ' A response of one line or less is treated as a server message, not data, and is shown to
         ' the user.

@@ -72,6 +72,15 @@ Namespace My
                 Return CType(Me("SMSGatewayURL"),String)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://api.scheduler.example/")>  _
+        Public ReadOnly Property OnlineServiceURL() As String
+            Get
+                Return CType(Me("OnlineServiceURL"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
