@@ -139,7 +139,7 @@ Namespace CrystalDecisions
                     For Each oRow As DataRow In oTable.Rows
                         iWidths(i) = Math.Max(iWidths(i), FormatValue(oRow(i)).Length)
                     Next
-                    iWidths(i) = Math.Min(iWidths(i), MAX_TEXT_WIDTH)
+                    iWidths(i) = Math.Min(iWidths(i), MAX_TEXT_WIDTH) ' a longer value runs on past its column
                 Next
                 oLines.Add(TextRow(oTable, iWidths, Function(i) oTable.Columns(i).Caption))
                 oLines.Add(String.Join("  ", iWidths.Select(Function(w) New String("-"c, w))))
@@ -164,7 +164,6 @@ Namespace CrystalDecisions
             Dim oParts As New List(Of String)
             For i As Integer = 0 To iWidths.Length - 1
                 Dim sText As String = oCell(i)
-                If sText.Length > iWidths(i) Then sText = sText.Substring(0, iWidths(i))
                 oParts.Add(If(IsNumeric(oTable.Columns(i)), sText.PadLeft(iWidths(i)), sText.PadRight(iWidths(i))))
             Next
             Return String.Join("  ", oParts).TrimEnd()

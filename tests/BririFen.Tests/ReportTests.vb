@@ -126,7 +126,7 @@ Public Class ReportTests
         AddPaidEmployee("Printed Tester")
         Dim lEmp As Long = CLng(DBM.GetFieldValue("ID", "Employees", "Label='Printed Tester'"))
         For i As Integer = 1 To 60
-            DBM.ExecuteNonQuery("INSERT INTO Attendance (EmployeeID,DateEntry,PaidHours,AbsentReason) VALUES (" & lEmp & ",'" & Today.ToString("yyyy-MM-dd") & "',0,'Away" & i.ToString("00") & "')")
+            DBM.ExecuteNonQuery("INSERT INTO Attendance (EmployeeID,DateEntry,PaidHours,AbsentReason) VALUES (" & lEmp & ",'" & Today.ToString("yyyy-MM-dd") & "',0,'Away" & i.ToString("00") & If(i = 60, " then on leave to the end of the school holidays", "") & "')")
         Next
         Dim sOut As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "PDF")
         Dim oBefore As New HashSet(Of String)(If(Directory.Exists(sOut), Directory.GetFiles(sOut, "*.pdf"), {}))
@@ -160,6 +160,7 @@ Public Class ReportTests
         For i As Integer = 1 To 60
             Assert.Contains("Away" & i.ToString("00"), sText)
         Next
+        Assert.Contains("holidays", sText)
         File.Delete(sFound)
     End Sub
 End Class
