@@ -16,6 +16,7 @@ Public Class fJobFiles
     Dim FilesToImport As ArrayList
     Dim CanEditFiles As Boolean
     Dim HaveImportedFiles As Boolean
+    Dim EditAsked As Boolean
 
     Public Function LoadForm(ByRef fParent As fJob, ByVal lJobID As Long) As Boolean
         'Called from the parent form when one of the tabs associated with this form is selected
@@ -328,6 +329,7 @@ errHandler:
 
         ' Renaming edits the FileName cell in place. The file itself is renamed in CellValidating.
         grdFiles.CurrentCell = grdFiles.SelectedRows(0).Cells("FileName")
+        EditAsked = True
         grdFiles.BeginEdit(True)
 
     End Sub
@@ -385,6 +387,10 @@ errHandler:
     Private Sub grdFiles_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs) Handles grdFiles.CellBeginEdit
 
         grdFiles.CurrentCell.Tag = grdFiles.CurrentCell.FormattedValue
+        ' Mono's grid begins an edit when the current cell is clicked, EditProgrammatically or not
+        ' (so a double-click found the cell in edit mode): only the edits asked for here go ahead.
+        e.Cancel = Not EditAsked
+        EditAsked = False
 
     End Sub
 
@@ -402,10 +408,12 @@ errHandler:
 
             ' The "Edited By" and "Comments" values are typed by hand and are written to info.xml
             ' when the edit ends.
+            EditAsked = True
             grdFiles.BeginEdit(True)
 
         ElseIf e.ColumnIndex = grdFiles.Columns("Comments").Index Then
 
+            EditAsked = True
             grdFiles.BeginEdit(True)
 
         End If

@@ -260,7 +260,20 @@ Public Class JobTests
         Environment.SetEnvironmentVariable("PATH", AppDomain.CurrentDomain.BaseDirectory & Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
         AsUser(AddressOf Main.JobFilesMenuItem.PerformClick, Sub(f)
                                                                  Dim g As DataGridView = Tab(Of fJobFiles)(f).grdFiles
-                                                                 GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New DataGridViewCellEventArgs(g.Columns("FileName").Index, 0)})
+                                                                 ' A mouse double-click on the file's name, in the order Mono's X11 driver hands it to the
+                                                                 ' grid (each button up raises the click before OnMouseUp); OnDoubleClick finds the cell
+                                                                 ' under the pointer (put back after: left there, it upset a later test's SMS form).
+                                                                 Dim r As Drawing.Rectangle = g.GetCellDisplayRectangle(g.Columns("FileName").Index, 0, False)
+                                                                 Dim m1 As New MouseEventArgs(MouseButtons.Left, 1, r.X + 5, r.Y + r.Height \ 2, 0), m2 As New MouseEventArgs(MouseButtons.Left, 2, m1.X, m1.Y, 0)
+                                                                 Dim pWas As Drawing.Point = Cursor.Position
+                                                                 Cursor.Position = g.PointToScreen(m1.Location)
+                                                                 For Each m As MouseEventArgs In {m1, m2}
+                                                                     For Each sOn As String In If(m.Clicks = 1, {"OnMouseDown", "OnClick", "OnMouseClick", "OnMouseUp"}, {"OnMouseDown", "OnDoubleClick", "OnMouseDoubleClick", "OnMouseUp"})
+                                                                         GetType(DataGridView).GetMethod(sOn, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {m})
+                                                                     Next
+                                                                 Next
+                                                                 Cursor.Position = pWas
+                                                                 Assert.False(g.IsCurrentCellInEditMode)
                                                              End Sub)
         ' explorer.exe says what it opens in explorer.log in the temp folder.
         Dim sLog As String = Path.Combine(Path.GetTempPath(), "explorer.log")
