@@ -50,7 +50,7 @@ Public Class TimeTests
 
     ''' <summary>Moves an open log's start back, as if it had been clocked on that long ago.</summary>
     Private Shared Sub StartedAgo(ByVal sTable As String, ByVal lEmployeeID As Long, ByVal ts As TimeSpan)
-        Dim s As String = Now.Subtract(ts).ToString("yyyy-MM-dd HH:mm:ss")
+        Dim s As String = Now.Subtract(ts).ToString("yyyy-MM-dd HH:mm:00") ' on a whole minute, as the clock writes it
         DBM.ExecuteNonQuery("UPDATE " & sTable & " SET DateStart='" & s.Substring(0, 10) & "',DateTimeStart='" & s & "'" &
                             If(sTable = "TimeLogAttendance", ",RoundedDateTimeStart='" & s & "'", "") & " WHERE EmployeeID=" & lEmployeeID & " AND DateEnd IS NULL")
     End Sub
