@@ -210,6 +210,7 @@ Module Soap
         End If
         Dim sJob As String = Arg(op, "JobReference")
         Dim oQuote As Quote = Quote.All().FirstOrDefault(Function(q) q("Company") = sCompany AndAlso q("EstNum") = sJob)
+        Dim lCounted As List(Of Integer) = If(oQuote Is Nothing, New List(Of Integer), oQuote.SubQuotes().Where(AddressOf oQuote.Counts).ToList())
         Dim oResult As XElement
         Select Case op.Name.LocalName
             Case "getModifiedJobList"
@@ -218,12 +219,13 @@ Module Soap
                 Dim sLast As String = Arg(op, "LastJobRef")
                 oResult = New XElement(ns + "getModifiedJobListResult", Quote.Since(sCompany, dStart).Where(Function(q) sLast = "" OrElse String.CompareOrdinal(q("EstNum"), sLast) > 0).Select(Function(q) JaldeVikJob(q, ns)))
             Case "getQuoteList"
-                ' The job's quotes: the quote and its authorised additionals, numbered from 1.
-                oResult = New XElement(ns + "getQuoteListResult", If(oQuote Is Nothing, New List(Of Integer), oQuote.SubQuotes().Where(AddressOf oQuote.Counts).ToList()).Select(Function(n) New XElement(ns + "string", n + 1)))
+                ' The job's quote numbers, from 1: one version a step, the quote itself and then with each
+                ' authorised additional; the last is the job's current quote (the client keeps the last).
+                oResult = New XElement(ns + "getQuoteListResult", lCounted.Select(Function(x, i) New XElement(ns + "string", i + 1)))
             Case "getQuote"
-                Dim n As Integer = CInt(Val(Arg(op, "QuoteNumber"))) - 1
+                Dim n As Integer = CInt(Val(Arg(op, "QuoteNumber")))
                 ' Nothing (no quote) for a number the job does not have.
-                oResult = If(oQuote Is Nothing OrElse Not oQuote.SubQuotes().Contains(n) OrElse Not oQuote.Counts(n), Nothing, JaldeVikQuote(oQuote, n, ns))
+                oResult = If(n < 1 OrElse n > lCounted.Count, Nothing, JaldeVikQuote(oQuote, lCounted.Take(n).ToList(), n, ns))
             Case Else
                 Fault(ctx, S11, "soap", Nothing, New XElement("faultcode", "soap:Client"), "Server did not recognize the value of HTTP Header SOAPAction: " & ctx.Request.Headers("SOAPAction") & ".")
                 Return
@@ -231,14 +233,14 @@ Module Soap
         Send(ctx, S11, "soap", JaldeVikHeader(ns.NamespaceName & op.Name.LocalName & "Response", sMessageID), New XElement(ns + (op.Name.LocalName & "Response"), oResult))
     End Sub
 
-    ''' <summary>A Quote with its lines; the categories become JaldeVik's sections.</summary>
-    Private Function JaldeVikQuote(ByVal q As Quote, ByVal n As Integer, ByVal ns As XNamespace) As XElement
+    ''' <summary>Quote number n with the lines of the sub-quotes it holds; the categories become JaldeVik's sections.</summary>
+    Private Function JaldeVikQuote(ByVal q As Quote, ByVal lSubQuotes As List(Of Integer), ByVal n As Integer, ByVal ns As XNamespace) As XElement
         Dim dSections As New Dictionary(Of String, String) From {{"RR", "30"}, {"RI", "31"}, {"REF", "32"}, {"PARTS", "33"}, {"SUBLET", "34"}, {"MISC", "35"}, {"MEC", "36"}, {"DC", "37"}}
-        Dim lItems As List(Of Quote.QuoteItem) = q.Items.Where(Function(x) x.SubQuote = n).ToList()
-        Return New XElement(ns + "getQuoteResult", New XElement(ns + "QuoteTotal", q.Total("", n)), New XElement(ns + "QuoteNumber", n + 1),
+        Dim lItems As List(Of Quote.QuoteItem) = q.Items.Where(Function(x) lSubQuotes.Contains(x.SubQuote)).ToList()
+        Return New XElement(ns + "getQuoteResult", New XElement(ns + "QuoteTotal", lItems.Sum(Function(x) x.Quantity * x.Rate)), New XElement(ns + "QuoteNumber", n),
             New XElement(ns + "JobReference", q("EstNum")), New XElement(ns + "CompanyID", q("Company")),
             New XElement(ns + "ListQuoteItems", lItems.Select(Function(x, i) New XElement(ns + "QuoteItem", New XElement(ns + "Section", dSections(x.Category)),
-                New XElement(ns + "ItemCode", x.Category), New XElement(ns + "Quantity", x.Quantity), New XElement(ns + "QuoteNumber", n + 1),
+                New XElement(ns + "ItemCode", x.Category), New XElement(ns + "Quantity", x.Quantity), New XElement(ns + "QuoteNumber", n),
                 New XElement(ns + "Rate", x.Rate), New XElement(ns + "LineNo", i + 1)))))
     End Function
 

@@ -140,7 +140,9 @@ Namespace Global.System.Data.OleDb
                 If Not IO.File.Exists(file) Then Throw New OleDbException("Cannot open database """ & mDatabase & """ requested by the login. The login failed. (No file " & file & ")")
             End If
             TSqlFunctions.Register()
-            Dim sc As New SqliteConnection("Data Source=" & file & ";Version=3;Default Timeout=30")
+            ' Enlist=False: the program uses no transactions, and an ambient one (a WCF WSHttpBinding call
+            ' leaves one on the thread under Mono) would hold every later connection's BEGIN on the lock.
+            Dim sc As New SqliteConnection("Data Source=" & file & ";Version=3;Default Timeout=30;Enlist=False")
             Try
                 sc.Open()
             Catch ex As Exception

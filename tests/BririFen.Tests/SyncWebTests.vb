@@ -167,6 +167,37 @@ Public Class SyncWebTests
         Assert.Equal("REF=80 RR=50", Figures("UNQ", "7102"))
         Assert.Equal("JobTotal=130", JobFields("UNQ", "7102", "JobTotal"))
         Assert.True(File.Exists(Path.Combine(sImages, "7101", "front.jpg")))
+
+        ' Then the main window's checker runs its ticks (its timer made quicker) against the database. A box
+        ' it shows (a failed query, "de-registered") is noted and thrown out of, or the program would end itself.
+        Dim nTicks As Integer = 0
+        Dim lBoxes As New List(Of String)
+        Dim oTick As EventHandler = Sub() nTicks += 1
+        Dim tmrBoxes As New Timer With {.Interval = 100}
+        AddHandler tmrBoxes.Tick, Sub()
+                                      Dim f As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Modal)
+                                      If f Is Nothing Then Return
+                                      lBoxes.Add(BoxText(f))
+                                      f.Close()
+                                      Throw New Xunit.Sdk.XunitException("The checker's tick " & nTicks + 1 & " showed " & String.Join(" | ", lBoxes))
+                                  End Sub
+        AddHandler Main.tmrChecker.Tick, oTick
+        Main.tmrChecker.Interval = 200
+        tmrBoxes.Start()
+        Dim sw As Stopwatch = Stopwatch.StartNew
+        Try
+            While nTicks < 5 AndAlso sw.Elapsed < TimeSpan.FromSeconds(30)
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            End While
+        Finally
+            tmrBoxes.Stop()
+            Main.tmrChecker.Interval = 5000
+            RemoveHandler Main.tmrChecker.Tick, oTick
+        End Try
+        Assert.Empty(lBoxes)
+        Assert.Equal(5, nTicks)
+        Assert.True(mGlobal.LoggedIn)
     End Sub
 
     <Fact>
@@ -189,9 +220,12 @@ Public Class SyncWebTests
         Assert.Equal("7101,7102", Imported("CZ"))
         Assert.Equal("JobNum=7101; Customer=Ann Smith; Mobile=0400 111 222; Insurer=Shield Insurance; ClaimNum=CL-55; Vehicle=Toyota; Rego=ABC123; EstimatorName=Ben; Status=O; DateIn=" & Now.AddDays(-1).ToString("yyyy-MM-dd"),
                      JobFields("CZ", "7101", "JobNum", "Customer", "Mobile", "Insurer", "ClaimNum", "Vehicle", "Rego", "EstimatorName", "Status", "DateIn"))
-        ' 7101 has one quote (the first of its list), from which the job's totals come too.
+        ' 7101 has one quote, from which the job's totals come too.
         Assert.Equal("REF=300 RI=200 RR=120", Figures("CZ", "7101"))
         Assert.Equal("JobTotal=770; PartsTotal=150", JobFields("CZ", "7101", "JobTotal", "PartsTotal"))
+        ' 7102's job carries its quote with the authorised additional (REF 80), not the additional alone.
+        Assert.Equal("REF=80 RR=50", Figures("CZ", "7102"))
+        Assert.Equal("JobTotal=130; PartsTotal=0", JobFields("CZ", "7102", "JobTotal", "PartsTotal"))
     End Sub
 
     <Fact>
