@@ -48,38 +48,10 @@ Public Class BoardTests
         Assert.Equal(3D, oTask.Hours)
     End Sub
 
-    ''' <summary>A plannable employee and a job's task of dHours on the first day of the board opened from fMain.</summary>
-    Private Function BoardWithTask(ByVal sJobNum As String, ByVal dHours As Decimal, ByRef lEmp As Long, ByRef lBoardID As Long) As fBoard
-        Dim main As fMain = Fx.LogIn()
-        Dim lDept As Long = DBM.UpdateRSRow("ID=0", "Departments", New Dictionary(Of String, String) From {{"Label", sJobNum & " Dept"}, {"LabourRate", "80"}}, False, True)
-        Dim dEmp As New Dictionary(Of String, String) From {{"Label", sJobNum & " Tech"}, {"DeptID", lDept}, {"IsPlannable", "1"}, {"Weighting", "1"}}
-        For Each sDay As String In {"Sun", "Mon", "Tue", "Wed", "Thu", "Fri", "Sat"}
-            dEmp(sDay & "Hrs") = "8"
-        Next
-        lEmp = DBM.UpdateRSRow("ID=0", "Employees", dEmp, False, True)
-        Dim lJob As Long = DBM.UpdateRSRow("ID=0", "Jobs", New Dictionary(Of String, String) From {{"JobNum", sJobNum}, {"Vehicle", "Mazda"}, {"EstNum", ""}, {"OriginEMS", ""}}, False, True)
-        Dim lTask As Long = DBM.UpdateRSRow("ID=0", "Tasks", New Dictionary(Of String, String) From {{"Code", sJobNum}, {"Label", sJobNum & " Paint"}, {"DeptID", lDept}}, False, True)
-        Dim lSubTask As Long = DBM.UpdateRSRow("ID=0", "SubTasks", New Dictionary(Of String, String) From {{"TaskID", lTask}, {"Label", "Spray"}, {"Color", "#E08030"}}, False, True)
-        Dim board As fBoard = Fx.WithBoxesClosed(Function()
-                                                     If Application.OpenForms("fBoard") IsNot Nothing Then Application.OpenForms("fBoard").Close()
-                                                     main.butBoard.PerformClick()
-                                                     Return Global.BririFen.My.MyProject.Forms.fBoard
-                                                 End Function)
-        Dim te As PPControls.TaskElement = PBFunc.CreateTaskElementManually(0, lTask, lSubTask, lJob, dHours, dHours, 0, False, sJobNum, "Spray", Drawing.Color.Orange, False)
-        te.ParentID = lEmp : te.DayDate = board.Board.RowByID(lEmp).Column(1).DayDate
-        Dim lID As Long = Fx.WithBoxesClosed(Function() PBFunc.AddTaskToBoard(0, te, 0D))
-        lBoardID = lID
-        Fx.WithBoxesClosed(Function()
-                               board.butRefresh.PerformClick()
-                               Return 0
-                           End Function)
-        Return board
-    End Function
-
     <Fact>
     Public Sub TaskDetailsOkStoresTheHoursAndTheNote()
         Dim lEmp, lBoardID As Long
-        Dim board As fBoard = BoardWithTask("B200", 3D, lEmp, lBoardID)
+        Dim board As fBoard = Fx.BoardWithTask("B200", 3D, lEmp, lBoardID)
         Dim tmr As New Timer With {.Interval = 300}
         AddHandler tmr.Tick, Sub()
                                  Dim fd As Form = Application.OpenForms("fBoardTaskDetails")
@@ -113,7 +85,7 @@ Public Class BoardTests
     <Fact>
     Public Sub MergingTheTwoPiecesOfASplitTaskLeavesOneTaskWithTheSummedHours()
         Dim lEmp, lBoardID As Long
-        Dim board As fBoard = BoardWithTask("B300", 6D, lEmp, lBoardID)
+        Dim board As fBoard = Fx.BoardWithTask("B300", 6D, lEmp, lBoardID)
         Dim lJob As Long = CLng(DBM.GetFieldValue("JobID", "Board", "ID=" & lBoardID))
         ' The split dialog's OK takes its half-way split; the merge question is answered Yes, any
         ' other question No.
@@ -180,7 +152,7 @@ Public Class BoardTests
     <Fact>
     Public Sub ClickedTaskOfAJobWithoutDateOutShowsItsJobInfo()
         Dim lEmp, lBoardID As Long
-        Dim board As fBoard = BoardWithTask("B400", 2D, lEmp, lBoardID)
+        Dim board As fBoard = Fx.BoardWithTask("B400", 2D, lEmp, lBoardID)
         PB.Settings.ShowJobInfoPanel = True
         Dim n As Integer = Fx.Boxes.Count
         Dim te As PPControls.TaskElement = board.Board.RowByID(lEmp).Column(1).TaskByID(lBoardID)

@@ -33,13 +33,6 @@ Public Class MainTests
         End Try
     End Sub
 
-    Private Sub LogInAs(ByVal sUser As String, ByVal sPassword As String)
-        Fx.WithBoxesClosed(Function()
-                               Main.Login(sUser, sPassword)
-                               Return 0
-                           End Function)
-    End Sub
-
     Private Function ListedJobNums() As List(Of String)
         Return Main.grdJobs.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("JobNum").Value)).ToList
     End Function
@@ -65,13 +58,13 @@ Public Class MainTests
         ' support (the upgrade's user, given a known password) sees File → Push All Data To Cloud,
         ' which queues the jobs for the cloud.
         DBM.UpdateRSRow("Username='support'", "Users", New Dictionary(Of String, String) From {{"Password", BCryptHash("supp0rt")}})
-        LogInAs("support", "supp0rt")
+        Fx.LogInAs("support", "supp0rt")
         Try
             Assert.True(Main.PushAllDataToCloudMenuItem.Available)
             Main.PushAllDataToCloudMenuItem.PerformClick()
             Assert.Equal(1, DBM.RecordCount("CloudQueue", "TableName='Jobs' AND RowID=" & DBM.GetFieldValue("ID", "Jobs", "JobNum='9101'")))
         Finally
-            LogInAs("admin", "admin123")
+            Fx.LogInAs("admin", "admin123")
         End Try
     End Sub
 

@@ -9,14 +9,6 @@ Public Class ManageTests
         Main = Fx.LogIn()
     End Sub
 
-    ''' <summary>fMain's login as the user gives it, its boxes closed.</summary>
-    Private Sub LogInAs(ByVal sUser As String, ByVal sPassword As String)
-        Fx.WithBoxesClosed(Function()
-                               Main.Login(sUser, sPassword)
-                               Return 0
-                           End Function)
-    End Sub
-
     ''' <summary>
     ''' Opens a form as its menu item does, acts in it once it shows and closes it; a message box
     ''' shown meanwhile is answered with the button sAnswer (closed when it has none).
@@ -68,17 +60,17 @@ Public Class ManageTests
         Assert.NotEqual("s3cret!", r("Password"))
 
         Try
-            LogInAs("kim", "s3cret!")
+            Fx.LogInAs("kim", "s3cret!")
             Assert.True(mGlobal.LoggedIn)
             Assert.Equal(CLng(r("ID")), mGlobal.UserID)
             Assert.Equal("R", UA.Planning)
 
             Dim n As Integer = Fx.Boxes.Count
-            LogInAs("kim", "wrong")
+            Fx.LogInAs("kim", "wrong")
             Assert.False(mGlobal.LoggedIn)
             Assert.Contains(Fx.Boxes.Skip(n), Function(s) s.Contains("incorrect"))
         Finally
-            LogInAs("admin", "admin123")
+            Fx.LogInAs("admin", "admin123")
         End Try
     End Sub
 
@@ -94,7 +86,7 @@ Public Class ManageTests
         IO.Directory.CreateDirectory(FilesPath)
         IO.File.WriteAllText(FilesPath & "terms.txt", "terms")
         Try
-            LogInAs("olga", "0wner!")
+            Fx.LogInAs("olga", "0wner!")
             Assert.Equal("olga", UserName)
             Assert.True(Main.SettingsToolStripMenuItem.Available)
             Assert.True(Main.BackupDatabaseMenuItem.Available And Main.RestoreDatabaseMenuItem.Available)
@@ -113,7 +105,7 @@ Public Class ManageTests
             Assert.False(bEditing)
             Assert.True(IO.File.Exists(FilesPath & "conditions.txt"))
         Finally
-            LogInAs("admin", "admin123")
+            Fx.LogInAs("admin", "admin123")
         End Try
     End Sub
 

@@ -106,33 +106,13 @@ Public Class MessagingTests
         End Try
     End Sub
 
-    ''' <summary>Starts stubs/SmsGateway (built beside the tests) on a free port with a new outbox folder and
-    ''' the credit given, and points the program's gateway setting at it; sOutbox is its outbox file.</summary>
-    Private Function StartGateway(ByVal iCredit As Integer, ByRef sOutbox As String) As Process
-        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        l.Start() : Dim iPort As Integer = CType(l.LocalEndpoint, Net.IPEndPoint).Port : l.Stop()
-        Dim sFolder As String = IO.Path.Combine(Fx.Folder, "sms-" & iPort)
-        Dim sExe As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(MessagingTests).Assembly.Location), "SmsGateway.exe")
-        Dim p As Process = Process.Start(New ProcessStartInfo("mono", """" & sExe & """ " & iPort & " """ & sFolder & """ " & iCredit) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        p.StandardOutput.ReadLine() ' its first line tells it listens
-        Global.BririFen.My.MySettings.Default("SMSGatewayURL") = "http://localhost:" & iPort & "/?request=SMS"
-        sOutbox = IO.Path.Combine(sFolder, "outbox.txt")
-        Return p
-    End Function
-
-    Private Shared Sub StopGateway(ByVal p As Process)
-        If Not p.HasExited Then p.Kill()
-        p.WaitForExit()
-        Global.BririFen.My.MySettings.Default.Reload()
-    End Sub
-
     <Fact>
     Public Sub SmsFromTheSendFormWithATemplateReachesTheGatewaysOutboxAndIsLoggedAgainstTheJob()
         Dim lJob As Long = mGlobal.DBM.UpdateRSRow("ID=0", "Jobs", New Dictionary(Of String, String) From {{"JobNum", "9802"}, {"Customer", "Sam Sender"},
             {"Mobile", "0400 111 222"}, {"AssessorMobile", "0400333444"}, {"DateIn", Now.ToString("yyyy-MM-dd")}}, False, True)
         mGlobal.DBM.UpdateRSRow("ID=0", "MessageTemplates", New Dictionary(Of String, String) From {{"MessageType", mGlobal.MSG_SMS}, {"Message", "Job [jobnum] is ready for pickup"}}, False, True)
         Dim nBoxes As Integer = Fx.Boxes.Count, sOutbox As String = ""
-        Dim p As Process = StartGateway(5, sOutbox)
+        Dim p As Process = Fx.StartGateway(5, sOutbox)
         Try
             WithForm(Of fSendSMS)(Sub(f)
                                       f.txtJobSearch.Text = "9802"
@@ -144,7 +124,7 @@ Public Class MessagingTests
                                   End Sub, Sub() Main.butSendSMS.PerformClick())
             Assert.Equal("3", Messaging.GetSMSBalance())
         Finally
-            StopGateway(p)
+            ProgramFixture.StopGateway(p)
         End Try
         Assert.Contains(Fx.Boxes.Skip(nBoxes), Function(b) b.Contains("2 message(s) sent"))
         Assert.Equal({mGlobal.SMSFrom & vbTab & "0400111222" & vbTab & "Job 9802 is ready for pickup", mGlobal.SMSFrom & vbTab & "0400333444" & vbTab & "Job 9802 is ready for pickup"},
@@ -158,7 +138,7 @@ Public Class MessagingTests
     Public Sub SmsTheGatewayRefusesOrCantTakeLeavesTheSendFormOpenAndLogsNothing()
         Dim nLog As Integer = mGlobal.DBM.RecordCount("CommLog", "MessageType=2 AND IsInbound=0", True)
         Dim nBoxes As Integer = Fx.Boxes.Count, sOutbox As String = "", sNoCredit As String = "", sUnreachable As String = ""
-        Dim p As Process = StartGateway(0, sOutbox)
+        Dim p As Process = Fx.StartGateway(0, sOutbox)
         Try
             WithForm(Of fSendSMS)(Sub(f)
                                       f.txtCustomerMobile.Text = "0400 111 222"
@@ -166,13 +146,13 @@ Public Class MessagingTests
                                       f.txtMessage.Text = "Your car is ready"
                                       f.butOk.PerformClick()
                                       sNoCredit = If(f.Visible, f.txtMessage.Text, "closed")
-                                      StopGateway(p)
+                                      ProgramFixture.StopGateway(p)
                                       f.butOk.PerformClick()
                                       sUnreachable = If(f.Visible, f.txtMessage.Text, "closed")
                                       f.butCancel.PerformClick()
                                   End Sub, Sub() Main.butSendSMS.PerformClick())
         Finally
-            StopGateway(p)
+            ProgramFixture.StopGateway(p)
         End Try
         Assert.Equal("Your car is ready", sNoCredit)
         Assert.Equal("Your car is ready", sUnreachable)

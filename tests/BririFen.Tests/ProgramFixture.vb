@@ -101,6 +101,62 @@ Public Class ProgramFixture
                                End Function)
     End Function
 
+    ''' <summary>fMain's login as the user gives it, its boxes closed.</summary>
+    Public Sub LogInAs(ByVal sUser As String, ByVal sPassword As String)
+        WithBoxesClosed(Function()
+                            Global.BririFen.My.MyProject.Forms.fMain.Login(sUser, sPassword)
+                            Return 0
+                        End Function)
+    End Sub
+
+    ''' <summary>A plannable employee and a job's task of dHours on the first day of the board opened from fMain.</summary>
+    Public Function BoardWithTask(ByVal sJobNum As String, ByVal dHours As Decimal, ByRef lEmp As Long, ByRef lBoardID As Long) As fBoard
+        Dim main As fMain = LogIn()
+        Dim lDept As Long = DBM.UpdateRSRow("ID=0", "Departments", New Dictionary(Of String, String) From {{"Label", sJobNum & " Dept"}, {"LabourRate", "80"}}, False, True)
+        Dim dEmp As New Dictionary(Of String, String) From {{"Label", sJobNum & " Tech"}, {"DeptID", lDept}, {"IsPlannable", "1"}, {"Weighting", "1"}}
+        For Each sDay As String In {"Sun", "Mon", "Tue", "Wed", "Thu", "Fri", "Sat"}
+            dEmp(sDay & "Hrs") = "8"
+        Next
+        lEmp = DBM.UpdateRSRow("ID=0", "Employees", dEmp, False, True)
+        Dim lJob As Long = DBM.UpdateRSRow("ID=0", "Jobs", New Dictionary(Of String, String) From {{"JobNum", sJobNum}, {"Vehicle", "Mazda"}, {"EstNum", ""}, {"OriginEMS", ""}}, False, True)
+        Dim lTask As Long = DBM.UpdateRSRow("ID=0", "Tasks", New Dictionary(Of String, String) From {{"Code", sJobNum}, {"Label", sJobNum & " Paint"}, {"DeptID", lDept}}, False, True)
+        Dim lSubTask As Long = DBM.UpdateRSRow("ID=0", "SubTasks", New Dictionary(Of String, String) From {{"TaskID", lTask}, {"Label", "Spray"}, {"Color", "#E08030"}}, False, True)
+        Dim board As fBoard = WithBoxesClosed(Function()
+                                                  If Application.OpenForms("fBoard") IsNot Nothing Then Application.OpenForms("fBoard").Close()
+                                                  main.butBoard.PerformClick()
+                                                  Return Global.BririFen.My.MyProject.Forms.fBoard
+                                              End Function)
+        Dim te As PPControls.TaskElement = PBFunc.CreateTaskElementManually(0, lTask, lSubTask, lJob, dHours, dHours, 0, False, sJobNum, "Spray", Drawing.Color.Orange, False)
+        te.ParentID = lEmp : te.DayDate = board.Board.RowByID(lEmp).Column(1).DayDate
+        Dim lID As Long = WithBoxesClosed(Function() PBFunc.AddTaskToBoard(0, te, 0D))
+        lBoardID = lID
+        WithBoxesClosed(Function()
+                            board.butRefresh.PerformClick()
+                            Return 0
+                        End Function)
+        Return board
+    End Function
+
+    ''' <summary>Starts stubs/SmsGateway (built beside the tests) on a free port with a new outbox folder and
+    ''' the credit given, and points the program's gateway setting at it; sOutbox is its outbox file.</summary>
+    Public Function StartGateway(ByVal iCredit As Integer, ByRef sOutbox As String) As Process
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        l.Start() : Dim iPort As Integer = CType(l.LocalEndpoint, Net.IPEndPoint).Port : l.Stop()
+        Dim sFolder As String = IO.Path.Combine(Folder, "sms-" & iPort)
+        Dim sExe As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(ProgramFixture).Assembly.Location), "SmsGateway.exe")
+        Dim p As Process = Process.Start(New ProcessStartInfo("mono", """" & sExe & """ " & iPort & " """ & sFolder & """ " & iCredit) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        p.StandardOutput.ReadLine() ' its first line tells it listens
+        Global.BririFen.My.MySettings.Default("SMSGatewayURL") = "http://localhost:" & iPort & "/?request=SMS"
+        sOutbox = IO.Path.Combine(sFolder, "outbox.txt")
+        Return p
+    End Function
+
+    Public Shared Sub StopGateway(ByVal p As Process)
+        If Not p.HasExited Then p.Kill()
+        p.WaitForExit()
+        Global.BririFen.My.MySettings.Default.Reload()
+    End Sub
+
     ''' <summary>The texts of a form's controls, nested ones included.</summary>
     Public Shared Function Texts(ByVal c As Control) As String
         Return String.Join(" ", c.Controls.Cast(Of Control).Select(Function(x) (x.Text & " " & Texts(x)).Trim()))
