@@ -809,12 +809,15 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Private Function Truncate(ByVal t As List(Of Tok)) As Integer
-            Dim tbl As String = t(t.Count - 1).Name
-            If Cn.Columns(tbl) Is Nothing Then Throw Err("Cannot find the object """ & tbl & """ because it does not exist or you do not have permissions.")
-            Cn.RunSql("DELETE FROM " & Tok.Bracket(tbl))
-            If Cn.Columns("sqlite_sequence") IsNot Nothing Then
-                Using cmd As New SqliteCommand("DELETE FROM sqlite_sequence WHERE name=@n", Cn.Sqlite)
-                    cmd.Parameters.AddWithValue("@n", tbl)
+            ' the table, also named through its database (db.table): its rows and its numbering in that database
+            Dim n As Integer
+            Dim tbl As String = DottedName(t, 2, n)
+            Dim sName As String = t(1 + n).Name
+            If Cn.Columns(tbl) Is Nothing Then Throw Err("Cannot find the object """ & sName & """ because it does not exist or you do not have permissions.")
+            Cn.RunSql("DELETE FROM " & Join(t.Skip(2).Take(n)))
+            If Cn.Columns(tbl.Substring(0, tbl.Length - sName.Length) & "sqlite_sequence") IsNot Nothing Then
+                Using cmd As New SqliteCommand("DELETE FROM " & Join(t.Skip(2).Take(n - 1)) & "sqlite_sequence WHERE name=@n", Cn.Sqlite)
+                    cmd.Parameters.AddWithValue("@n", sName)
                     cmd.ExecuteNonQuery()
                 End Using
             End If

@@ -158,4 +158,37 @@ Public Class SyncTests
         Assert.Equal({"REF=90"}, Figures(Job("7403", "MIT")("ID")))
     End Sub
 
+    <Fact>
+    Public Sub ClearEmsDatabaseEmptiesPp2EmsAndKeepsTheProgramsJobs()
+        ' the EMS import test may have made pp2_ems already (its sync leaves its rows)
+        If Not File.Exists(Path.Combine(Fx.Folder, "Data", "pp2_ems.db")) Then MakeSources("Ems.sql", Path.Combine(Fx.Folder, "Data"))
+        Dim lJob As Long = DBM.UpdateRSRow("ID=0", "Jobs", New Dictionary(Of String, String) From {{"JobNum", "7501"}, {"Customer", "By Hand"}}, False, True)
+        DBM.UpdateRSRow("", "Notes", New Dictionary(Of String, String) From {{"JobID", lJob}, {"Details", "Entered by hand"}}, True, True)
+        Dim nJobs As Integer = DBM.RecordCount("Jobs"), nNotes As Integer = DBM.RecordCount("Notes")
+        Configure("Audatex, CCC, Mitchell", "")
+        ' Tools → Settings → Synchronisation → Clear EMS database, answered Yes
+        Dim n As Integer = Fx.Boxes.Count
+        Dim answerer As New Timer With {.Interval = 100}
+        AddHandler answerer.Tick, Sub()
+                                      For Each box As fMsgBox In Application.OpenForms.OfType(Of fMsgBox).Where(Function(b) b.Visible).ToList
+                                          Fx.Boxes.Add(ProgramFixture.Texts(box))
+                                          Dim yes As Control = ProgramFixture.Find(box, "btnYes")
+                                          If yes IsNot Nothing Then DirectCast(yes, Button).PerformClick() Else box.Close()
+                                      Next
+                                  End Sub
+        Dim f As fSettings = Global.BririFen.My.MyProject.Forms.fSettings
+        f.Show()
+        f.TabsSetup.SelectedTab = f.tabSync
+        Assert.True(f.lnkFlushEMS.Visible)
+        answerer.Start()
+        GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.lnkFlushEMS, {New LinkLabelLinkClickedEventArgs(f.lnkFlushEMS.Links(0))})
+        answerer.Stop() : f.Close()
+        Assert.Contains(Fx.Boxes.Skip(n), Function(b) b.Contains("3 jobs deleted"))
+        For Each sTable In {"Jobs", "Notes", "TaskValues"}
+            Assert.Equal(0, DBM.RecordCount("pp2_ems.dbo." & sTable))
+        Next
+        Assert.Equal({nJobs, nNotes}, {DBM.RecordCount("Jobs"), DBM.RecordCount("Notes")})
+        Assert.Equal("By Hand", DBM.GetFieldValue("Customer", "Jobs", "ID=" & lJob))
+    End Sub
+
 End Class
