@@ -603,7 +603,7 @@ ErrorHandler:
     End Sub
 
     Private Sub butBuyText_Click(sender As Object, e As EventArgs) Handles butBuyText.Click
-        Process.Start("https://sms-credit.example/buysms.php?clientcode=" & Client.Code)
+        Browser.NewInstance("https://sms-credit.example/buysms.php?clientcode=" & Client.Code, Translate("Buy Credit"), True).Show()
     End Sub
 
     Private Sub butRefreshSMSBalance_Click(sender As Object, e As EventArgs) Handles butRefreshSMSBalance.Click

@@ -183,6 +183,24 @@ Public Class MessagingTests
     End Sub
 
     <Fact>
+    Public Sub BuyCreditOpensTheSmsCreditPageWithTheClientCode()
+        Dim sUrl As String = "", sError As String = ""
+        WithForm(Of fMessaging)(Sub(f)
+                                    f.TabsManage.SelectedTab = f.tabSettings
+                                    Try
+                                        f.butBuyText.PerformClick()
+                                    Catch ex As Exception
+                                        sError = ex.Message
+                                    End Try
+                                    Dim b As fBrowser = Application.OpenForms.OfType(Of fBrowser).FirstOrDefault(Function(x) x.Text = "Buy Credit")
+                                    If b IsNot Nothing Then sUrl = b.WB.Url.OriginalString : b.Close()
+                                    f.butCancel.PerformClick()
+                                End Sub, Sub() Main.MessagingToolStripMenuItem.PerformClick())
+        Assert.Equal("", sError)
+        Assert.Equal("https://sms-credit.example/buysms.php?clientcode=" & mGlobal.Client.Code, sUrl)
+    End Sub
+
+    <Fact>
     Public Sub JobReadyForPickupOpensTheAutoMessageWithTheMergedRule()
         Dim lJob As Long = mGlobal.DBM.UpdateRSRow("ID=0", "Jobs", New Dictionary(Of String, String) From {{"JobNum", "9801"}, {"Customer", "Auto Message"},
             {"Email", "owner@mail.test"}, {"DateIn", Now.ToString("yyyy-MM-dd")}, {"IsReadyForPickup", "1"}}, False, True)
