@@ -248,7 +248,7 @@ Public Class fLoanCars
 
     Private Sub UpdateFlagsGrid(Optional lSelID As Long = 0, Optional bUpdateDefaultOrder As Boolean = True)
         'Update default records order if required
-        If bUpdateDefaultOrder = True Then UpdateDefaultRecordOrder("Flags", "Pos")
+        If bUpdateDefaultOrder = True Then UpdateDefaultRecordOrder("LoanCarsFlags", "Pos")
         'Update grid
         SQLSelect = "ID,Color,'' [Colour],Label"
         ' Ordering by Pos keeps grid row index equal to Pos - 1, which UpdatePositions and the

@@ -303,4 +303,28 @@ Public Class ManageTests
             board.Close()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub LoanCarFlagMovedDownSwapsWithTheNextFlagOnly()
+        Main.butLoanCars.PerformClick()
+        Dim board As fLoanCarBoard = Global.BririFen.My.MyProject.Forms.fLoanCarBoard
+        Do While board.tmrRefreshBoard.Enabled : Application.DoEvents() : Loop
+        Dim before, after As List(Of String)
+        Dim labels = Function(g As DataGridView) g.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Label").Value.ToString).ToList
+        Try
+            InForm(Of fLoanCars)(Sub() board.ManageFlagsMenuItem.PerformClick(),
+                                 Sub(f)
+                                     For Each sLabel As String In {"Dent", "Scratch", "Smoker"}
+                                         f.butFlagAdd.PerformClick() : f.txtFlagLabel.Text = sLabel : f.butFlagSave.PerformClick()
+                                     Next
+                                     before = labels(f.grdFlags)
+                                     f.grdFlags.CurrentCell = f.grdFlags.Rows(0).Cells("Label")
+                                     f.butFlagDown.PerformClick()
+                                     after = labels(f.grdFlags)
+                                 End Sub)
+        Finally
+            board.Close()
+        End Try
+        Assert.Equal({before(1), before(0), before(2)}, after)
+    End Sub
 End Class
