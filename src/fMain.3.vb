@@ -42,8 +42,9 @@ Partial Public Class fMain
 
     Private Sub butFind_Click(sender As Object, e As EventArgs) Handles butFind.Click
         SQLWhere = mData.GetJobSearchQuery(CStr(lstFind.SelectedValue), txtFind.Text, Nothing, Nothing, "J.")
-        ' The tab's status filter is prefixed so a search stays within the selected tab.
-        If (SQLWhereFixed <> "") Then SQLWhere = SQLWhereFixed & " And " & SQLWhere
+        ' The tab's status filter is prefixed, and the search's OR terms bracketed, so a search
+        ' stays within the selected tab.
+        If (SQLWhereFixed <> "") Then SQLWhere = SQLWhereFixed & " And (" & SQLWhere & ")"
 
         UpdateJobsGrid(0)
     End Sub

@@ -26,7 +26,7 @@ Namespace Global.System.Data.OleDb
 
         Private ReadOnly Cn As OleDbConnection
 
-        Private Shared ReadOnly DateLit As New Regex("^\d{4}-\d{1,2}-\d{1,2}( \d{1,2}:\d{2}(:\d{2}(\.\d+)?)?)?$")
+        Private Shared ReadOnly DateLit As New Regex("^(\d{4}-\d{1,2}-\d{1,2}( \d{1,2}:\d{2}(:\d{2}(\.\d+)?)?)?|\d{1,2} [A-Za-z]{3} \d{4})$")
         Private Shared ReadOnly StringFuncs As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase) From {
             "UPPER", "LOWER", "LTRIM", "RTRIM", "TRIM", "TSQL_LEFT", "TSQL_RIGHT", "SUBSTRING", "SUBSTR", "REPLACE", "STUFF", "CONCAT", "SPACE", "CHAR", "NCHAR", "DATENAME", "REPLICATE", "FORMAT", "STR", "group_concat"}
         Private Shared ReadOnly Renamed As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase) From {
@@ -521,7 +521,7 @@ Namespace Global.System.Data.OleDb
             Return Cn.TextColumnNames.Contains(name) AndAlso Not Cn.OtherColumnNames.Contains(name)
         End Function
 
-        ''' <summary>Date literals compare as the stored 'yyyy-MM-dd HH:mm:ss' text.</summary>
+        ''' <summary>Date literals (ISO, or 'd MMM yyyy' as style 106 writes them) compare as the stored 'yyyy-MM-dd HH:mm:ss' text.</summary>
         Private Sub NormaliseDates(ByVal t As List(Of Tok))
             For i As Integer = 0 To t.Count - 1
                 Dim x = t(i)

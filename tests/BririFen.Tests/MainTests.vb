@@ -69,6 +69,23 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub VehicleSearchStaysInTheTabAndDateSearchFindsTheSuggestedDate()
+        DBM.UpdateRSRow("ID=0", "Jobs", New Dictionary(Of String, String) From {{"JobNum", "9201"}, {"Vehicle", "Toyota"}, {"Model", "Corolla"}, {"Status", "O"}, {"DateIn", "2026-12-15 00:00:00"}}, False, True)
+        DBM.UpdateRSRow("ID=0", "Jobs", New Dictionary(Of String, String) From {{"JobNum", "9202"}, {"Vehicle", "Mazda"}, {"Model", "Corolla"}, {"Status", "C"}}, False, True)
+        Main.butTabOpen.PerformClick()
+        Main.lstFind.SelectedValue = "Vehicle"
+        Main.txtFind.Text = "Corolla"
+        Main.butFind.PerformClick()
+        Assert.Equal({"9201"}, ListedJobNums())
+
+        ' The Date In search takes the date as the autocomplete suggests it (style 106).
+        Main.lstFind.SelectedValue = "Date In"
+        Main.txtFind.Text = Main.txtFind.AutoCompleteCustomSource.Cast(Of String).Single(Function(s) s.EndsWith("Dec 2026"))
+        Main.butFind.PerformClick()
+        Assert.Equal({"9201"}, ListedJobNums())
+    End Sub
+
+    <Fact>
     Public Sub RightClickSelectsTheRowAloneAndOpensTheJobMenu()
         AddJob("9103", "Main Test Gamma")
         AddJob("9104", "Main Test Delta")
