@@ -47,7 +47,9 @@ Partial Public Class fBoard
 
         ' The three flag boxes are tri-state. Checked adds =1, Unchecked adds =0, and
         ' Indeterminate adds no condition. An empty status query adds nothing. Each clause is
-        ' appended after the search query above with a leading AND.
+        ' appended with a leading AND after the search query above, bracketed so the clauses
+        ' apply to all of its OR terms.
+        mGlobal.PB.PanelFindSQL = "(" & mGlobal.PB.PanelFindSQL & ")"
         mGlobal.PB.PanelFindSQL &= IIf(strJobstatus <> "", " AND " & strJobstatus, "")
         mGlobal.PB.PanelFindSQL &= IIf(chkInWorkshop.CheckState = CheckState.Checked, " AND [IsIn]=1", IIf(chkInWorkshop.CheckState = CheckState.Unchecked, " AND [IsIn]=0", ""))
         mGlobal.PB.PanelFindSQL &= IIf(chkFastTrack.CheckState = CheckState.Checked, " AND [IsFastTrack]=1", IIf(chkFastTrack.CheckState = CheckState.Unchecked, " AND [IsFastTrack]=0", ""))

@@ -169,4 +169,22 @@ Public Class BoardTests
                                Return 0
                            End Function)
     End Sub
+
+    <Fact>
+    Public Sub BoardFindByVehicleListsOnlyJobsOfTheChosenStatus()
+        Dim lEmp, lBoardID As Long
+        Dim board As fBoard = Fx.BoardWithTask("B400", 2D, lEmp, lBoardID)
+        Dim lOpen As Long = DBM.UpdateRSRow("ID=0", "Jobs", New Dictionary(Of String, String) From {{"JobNum", "B401"}, {"Vehicle", "Ford"}, {"Model", "Ranger B4"}, {"Status", "O"}}, False, True)
+        DBM.UpdateRSRow("ID=0", "Jobs", New Dictionary(Of String, String) From {{"JobNum", "B402"}, {"Vehicle", "Ford"}, {"Model", "Ranger B4"}, {"Status", "C"}}, False, True)
+        board.butPanel.PerformClick()
+        board.lstFind.SelectedValue = "Vehicle"
+        board.lstJobStatus.Text = "Open"
+        board.txtFind.Text = "Ranger B4"
+        board.butFind.PerformClick()
+        Assert.Equal({lOpen}, Global.BririFen.My.MyProject.Forms.fBoardJobs.JobBoard.Rows.Select(Function(r) r.ID).ToArray())
+        Fx.WithBoxesClosed(Function()
+                               board.Close()
+                               Return 0
+                           End Function)
+    End Sub
 End Class
