@@ -2064,7 +2064,7 @@ ErrorHandler:
             ' The TrackMyCar event fires only when EventStatus reports no TrackMyCarSMS for the
             ' job.
             If Client.Features.TrackMyCar And bInWorkshop Then
-                If Not EventStatus(lJobID, "TrackMyCarSMS") Then TriggerEvent("TMC_Access", PB.SelectedTaskElement.JobID)
+                If Not EventStatus(lJobID, "TrackMyCarSMS") Then TriggerEvent("TMC_Access", lJobID)
             End If
             If PB.JobInfoJobID = lJobID Then bJobInfoRefreshStatus = True
         Next

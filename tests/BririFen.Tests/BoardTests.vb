@@ -187,4 +187,38 @@ Public Class BoardTests
                                Return 0
                            End Function)
     End Sub
+
+    ''' <summary>In Workshop on tasks of two jobs offers each job's TrackMyCar message once.</summary>
+    <Fact>
+    Public Sub InWorkshopOnTwoJobsOffersEachJobsTrackMyCarMessage()
+        Dim lEmp2, lBoard2, lEmp1, lBoard1 As Long
+        Fx.BoardWithTask("IW2", 2D, lEmp2, lBoard2)
+        Dim board As fBoard = Fx.BoardWithTask("IW1", 2D, lEmp1, lBoard1)
+        Dim bTmc As Boolean = mGlobal.Client.Features.TrackMyCar, bRule As Boolean = mGlobal.AutoNotify.ContainsKey("TMC_Access") AndAlso mGlobal.AutoNotify("TMC_Access")
+        mGlobal.Client.Features.TrackMyCar = True
+        mGlobal.AutoNotify("TMC_Access") = True : mGlobal.AutoEmailCustomer("TMC_Access") = True
+        mGlobal.AutoSMSCustomer("TMC_Access") = False : mGlobal.AutoSMSAssessor("TMC_Access") = False : mGlobal.AutoEmailAssessor("TMC_Access") = False
+        mGlobal.AutoMessage("TMC_Access") = "Job [jobnum] in"
+        mGlobal.EmailServer = "mail.test" : mGlobal.EmailPort = "25" : mGlobal.EmailAddress = "shop@mail.test" : Messaging.InitMessaging()
+        Dim n As Integer = Fx.Boxes.Count
+        Try
+            ' IW2's task is clicked, then IW1's added as a Ctrl+click adds it (bordered, selected last).
+            board.Board_Task_MouseDown(board.Board.RowByID(lEmp2).Column(1).TaskByID(lBoard2), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+            Dim te1 As PPControls.TaskElement = board.Board.RowByID(lEmp1).Column(1).TaskByID(lBoard1)
+            te1.Bordered = True : PB.SelectedTasks.Add(te1) : PB.SelectedTaskElement = te1
+            Fx.WithBoxesClosed(Function()
+                                   board.InWorkshopMenuItem.PerformClick()
+                                   Return 0
+                               End Function)
+        Finally
+            mGlobal.Client.Features.TrackMyCar = bTmc : mGlobal.AutoNotify("TMC_Access") = bRule
+            mGlobal.EmailServer = "" : mGlobal.EmailAddress = "" : Messaging.InitMessaging()
+        End Try
+        Dim shown = Fx.Boxes.Skip(n).Select(Function(s) Text.RegularExpressions.Regex.Match(s, "Job IW\d in").Value).OrderBy(Function(s) s)
+        Assert.Equal({"Job IW1 in", "Job IW2 in"}, shown)
+        Fx.WithBoxesClosed(Function()
+                               board.Close()
+                               Return 0
+                           End Function)
+    End Sub
 End Class
