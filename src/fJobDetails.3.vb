@@ -217,11 +217,11 @@ Partial Public Class fJobDetails
         If Not chkDateOutTarget.Checked Then oDictionary("DateOutTarget") = "NULL"
 
         ' A stamped date is saved only while its box is ticked, so unticking clears the stored
-        ' date.
+        ' date; a date with no value ("") is saved as NULL.
         oDictionary("DateAuthorized") = IIf(chkIsAuthorized.Checked And DateValues("DateAuthorized") <> "", DateValues("DateAuthorized"), "NULL")
         oDictionary("DatePickupReady") = IIf(chkReadyForPickup.Checked And DateValues("DatePickupReady") <> "", DateValues("DatePickupReady"), "NULL")
         oDictionary("DateInvoiced") = IIf(chkIsInvoiced.Checked And DateValues("DateInvoiced") <> "", DateValues("DateInvoiced"), "NULL")
-        oDictionary("PayrollFinalisedDate") = DateValues("PayrollFinalisedDate")
+        oDictionary("PayrollFinalisedDate") = IIf(DateValues("PayrollFinalisedDate") <> "", DateValues("PayrollFinalisedDate"), "NULL")
 
         If JobID > 0 Then
             ' The previous target date is put in the same yyyy-MM-dd or "NULL" form as the new

@@ -118,6 +118,22 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub PayrollFinalisedDateIsNullUntilTickedThenToday()
+        Insert("INSERT INTO Employees (Label,PayType,IsActive,IsDeleted) VALUES ('Job Payroll','P',1,0)")
+        Dim lJob As Long = NewJob("9203")
+        Assert.Equal("", CStr(mGlobal.DBM.GetFieldValue("PayrollFinalisedDate", "Jobs", "ID=" & lJob)))
+        AsUser(AddressOf Main.butJobEdit.PerformClick, Sub(f)
+                                                           Dim d As fJobDetails = Tab(Of fJobDetails)(f)
+                                                           d.tabsMain.SelectedTab = d.TabPayroll
+                                                           Assert.Same(d.TabPayroll, d.tabsMain.SelectedTab)
+                                                           Assert.Equal("--/--", d.lblPayrollFinalisedDate.Text)
+                                                           d.chkPayrollFinalised.Checked = True
+                                                           Click(f, "butOk")
+                                                       End Sub)
+        Assert.Equal(Today, CDate(mGlobal.DBM.GetFieldValue("PayrollFinalisedDate", "Jobs", "ID=" & lJob)).Date)
+    End Sub
+
+    <Fact>
     Public Sub PartsCountsAreStoredAndReadBackAsCounts()
         Dim lJob As Long = NewJob("9206")
         AsUser(AddressOf Main.butJobEdit.PerformClick, Sub(f)
