@@ -12,6 +12,15 @@ Module mGrid
         ' are not kept.
         oGrid.DataSource = Nothing
         oGrid.Columns.Clear()
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not oGrid.IsDisposed Then
+            ' Mono binds a grid again when its handle is made, into new columns without the format
+            ' given below, so the handle is made first (a disposed grid would get a window of its own).
+            ' Mono also draws no text where the row height less the vertical padding less 3 px can't
+            ' hold a whole line, and never makes the row taller: the rows keep their height and their
+            ' text, centred, without vertical padding.
+            Dim hGrid As IntPtr = oGrid.Handle
+            With oGrid.RowTemplate.DefaultCellStyle : .Padding = New Padding(.Padding.Left, 0, .Padding.Right, 0) : End With
+        End If
         If rTable IsNot Nothing Then
             If rTable.Columns.Count >= 1 Then
                 If oGrid.SortedColumn IsNot Nothing Then

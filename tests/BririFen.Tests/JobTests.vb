@@ -283,4 +283,23 @@ Public Class JobTests
         Next
         Assert.Contains(vbTab & sFile & vbLf, File.ReadAllText(sLog))
     End Sub
+
+    <Fact>
+    Public Sub NotesTabShowsTheNotesTextInFormattedColumns()
+        Dim lJob As Long = NewJob("9271")
+        Insert("INSERT INTO Notes (JobID,Created,Details) VALUES (" & lJob & ",GETDATE(),'Bumper scratched')")
+        Dim cols() As String = {}, dark As Integer = 0
+        AsUser(AddressOf Main.JobNotesMenuItem.PerformClick, Sub(f)
+                                                                 Dim g As DataGridView = Tab(Of fJobNotes)(f).grdJobNotes
+                                                                 cols = {CStr(g.Columns("ID").Visible), g.Columns("Created").DefaultCellStyle.Format, g.Columns("Details").HeaderText}
+                                                                 ' The note's cell as the grid draws it (first opening of the tab): its text shows as dark pixels.
+                                                                 Dim r As Drawing.Rectangle = g.GetCellDisplayRectangle(g.Columns("Details").Index, 0, False)
+                                                                 Using b As New Drawing.Bitmap(g.Width, g.Height)
+                                                                     g.DrawToBitmap(b, New Drawing.Rectangle(0, 0, g.Width, g.Height))
+                                                                     dark = Enumerable.Range(r.Left, r.Width).Sum(Function(x) Enumerable.Range(r.Top, r.Height).Count(Function(y) b.GetPixel(x, y).GetBrightness < 0.5))
+                                                                 End Using
+                                                             End Sub)
+        Assert.Equal({"False", mGlobal.DTShort & " h:mm tt", mTranslate.Translate("Details")}, cols)
+        Assert.True(dark > 20, "dark pixels in the note's cell: " & dark)
+    End Sub
 End Class
