@@ -57,7 +57,7 @@ Public Class fBoardTracker
             .AddTitle("LoanCar", Translate("LC"), 30, True, Translate("Loan Car"))
             .AddTitle("Status", "", 30, False, "")
             .AddTitle("Overview", "", 50, False, "")
-            .AddTitle("TMC", Translate("TrackMyCar"), 110, True, "")
+            .AddTitle("TrackMyCarSMS", Translate("TrackMyCar"), 110, True, "")
             .AddTitle("Start", Translate("Start"), 110, True, "")
             .AddTitle("Repair", Translate("Repair"), 110, True, "")
             .AddTitle("Refinish", Translate("Refinish"), 110, True, "")

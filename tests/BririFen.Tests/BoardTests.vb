@@ -188,6 +188,24 @@ Public Class BoardTests
                            End Function)
     End Sub
 
+    ''' <summary>The Tracker panel sorted by its TrackMyCar header still lists the jobs.</summary>
+    <Fact>
+    Public Sub TrackerSortedByTrackMyCarListsTheJobs()
+        Dim lEmp, lBoardID As Long
+        Dim board As fBoard = Fx.BoardWithTask("B500", 2D, lEmp, lBoardID)
+        board.butPanel.PerformClick()
+        board.butTabTracker.PerformClick()
+        Dim jb As PPControls.JobBoard = Global.BririFen.My.MyProject.Forms.fBoardTracker.JobBoard
+        Dim tmc As Label = jb.Titles.Cast(Of Label).First(Function(l) l.Text = Translate("TrackMyCar"))
+        GetType(Label).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(tmc, {EventArgs.Empty})
+        Dim lJob As Long = CLng(DBM.GetFieldValue("ID", "Jobs", "JobNum='B500'"))
+        Assert.Contains(jb.Rows, Function(r) CLng(r.ID) = lJob)
+        Fx.WithBoxesClosed(Function()
+                               board.Close()
+                               Return 0
+                           End Function)
+    End Sub
+
     ''' <summary>In Workshop on tasks of two jobs offers each job's TrackMyCar message once.</summary>
     <Fact>
     Public Sub InWorkshopOnTwoJobsOffersEachJobsTrackMyCarMessage()
