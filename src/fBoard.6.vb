@@ -355,7 +355,7 @@ Partial Public Class fBoard
 
   End Sub
 
-  Private Sub butToday_Click(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles butToday.Click
+  Private Sub butToday_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butToday.Click
 
     ' Starting one day before now and shifting by one lands the period on today.
     DateShift(Now.AddDays(-1), 1, PB.PeriodLength, True, False)

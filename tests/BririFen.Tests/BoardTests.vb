@@ -188,6 +188,22 @@ Public Class BoardTests
                            End Function)
     End Sub
 
+    ''' <summary>Today, clicked as Mono's mouse and the keyboard click it (plain EventArgs), brings the board back to today's period.</summary>
+    <Fact>
+    Public Sub TodayButtonBringsTheBoardBackToTodaysPeriod()
+        Dim lEmp, lBoardID As Long
+        Dim board As fBoard = Fx.BoardWithTask("B600", 2D, lEmp, lBoardID)
+        Dim dtStart As Date = PB.PeriodStart
+        board.DateShift(dtStart, 7, PB.PeriodLength, True, False)
+        Assert.NotEqual(dtStart, PB.PeriodStart)
+        board.butToday.PerformClick()
+        Assert.Equal(dtStart, PB.PeriodStart)
+        Fx.WithBoxesClosed(Function()
+                               board.Close()
+                               Return 0
+                           End Function)
+    End Sub
+
     ''' <summary>The Tracker panel sorted by its TrackMyCar header still lists the jobs.</summary>
     <Fact>
     Public Sub TrackerSortedByTrackMyCarListsTheJobs()
