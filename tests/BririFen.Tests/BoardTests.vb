@@ -76,10 +76,7 @@ Public Class BoardTests
         Assert.Equal(5D, CDec(r("ExpectedHours")))
         Assert.Equal(2D, CDec(r("CompletedHours")))
         Assert.Equal("Primer sanded", r("Notes"))
-        Fx.WithBoxesClosed(Function()
-                               board.Close()
-                               Return 0
-                           End Function)
+        CloseBoard(board)
     End Sub
 
     <Fact>
@@ -113,10 +110,7 @@ Public Class BoardTests
         Assert.Equal(1, dt.Rows.Count)
         Assert.Equal(6D, CDec(dt.Rows(0)("ExpectedHours")))
         Assert.Equal(1, board.Board.GetTasksByID(-1, lJob).Count)
-        Fx.WithBoxesClosed(Function()
-                               board.Close()
-                               Return 0
-                           End Function)
+        CloseBoard(board)
     End Sub
 
     <Fact>
@@ -164,10 +158,7 @@ Public Class BoardTests
         Assert.Equal("B400", board.lblJobInfoJobNum.Text)
         ' The job has no hours of its own, so the 2 planned hours exceed them.
         Assert.Equal("Planned hours exceeds job hours!", board.TooltipControls.GetToolTip(board.picJobInfoAlert))
-        Fx.WithBoxesClosed(Function()
-                               board.Close()
-                               Return 0
-                           End Function)
+        CloseBoard(board)
     End Sub
 
     <Fact>
@@ -182,10 +173,7 @@ Public Class BoardTests
         board.txtFind.Text = "Ranger B4"
         board.butFind.PerformClick()
         Assert.Equal({lOpen}, Global.BririFen.My.MyProject.Forms.fBoardJobs.JobBoard.Rows.Select(Function(r) r.ID).ToArray())
-        Fx.WithBoxesClosed(Function()
-                               board.Close()
-                               Return 0
-                           End Function)
+        CloseBoard(board)
     End Sub
 
     ''' <summary>Today, clicked as Mono's mouse and the keyboard click it (plain EventArgs), brings the board back to today's period.</summary>
@@ -198,10 +186,7 @@ Public Class BoardTests
         Assert.NotEqual(dtStart, PB.PeriodStart)
         board.butToday.PerformClick()
         Assert.Equal(dtStart, PB.PeriodStart)
-        Fx.WithBoxesClosed(Function()
-                               board.Close()
-                               Return 0
-                           End Function)
+        CloseBoard(board)
     End Sub
 
     ''' <summary>The Tracker panel sorted by its TrackMyCar header still lists the jobs.</summary>
@@ -216,10 +201,7 @@ Public Class BoardTests
         GetType(Label).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(tmc, {EventArgs.Empty})
         Dim lJob As Long = CLng(DBM.GetFieldValue("ID", "Jobs", "JobNum='B500'"))
         Assert.Contains(jb.Rows, Function(r) CLng(r.ID) = lJob)
-        Fx.WithBoxesClosed(Function()
-                               board.Close()
-                               Return 0
-                           End Function)
+        CloseBoard(board)
     End Sub
 
     ''' <summary>In Workshop on tasks of two jobs offers each job's TrackMyCar message once.</summary>
@@ -250,6 +232,11 @@ Public Class BoardTests
         End Try
         Dim shown = Fx.Boxes.Skip(n).Select(Function(s) Text.RegularExpressions.Regex.Match(s, "Job IW\d in").Value).OrderBy(Function(s) s)
         Assert.Equal({"Job IW1 in", "Job IW2 in"}, shown)
+        CloseBoard(board)
+    End Sub
+
+    ''' <summary>Closes the board, answering any box its closing shows.</summary>
+    Private Sub CloseBoard(ByVal board As fBoard)
         Fx.WithBoxesClosed(Function()
                                board.Close()
                                Return 0

@@ -55,14 +55,15 @@ Public Class ProgramFixture
         File.WriteAllText(Path.Combine(Folder, "sql.xml"), "<SQLSERVER><Client>SQLOLEDB</Client><Address>" & sAddress & "</Address><Database>BririFen</Database></SQLSERVER>")
     End Sub
 
-    ''' <summary>Runs work while a timer closes the modal boxes it shows, and notes their texts.</summary>
-    Public Function WithBoxesClosed(Of T)(ByVal work As Func(Of T)) As T
+    ''' <summary>Runs work while a timer closes the modal boxes it shows (with the button sAnswer where a box has it), and notes their texts.</summary>
+    Public Function WithBoxesClosed(Of T)(ByVal work As Func(Of T), Optional ByVal sAnswer As String = "") As T
         Dim closer As New Timer With {.Interval = 200}
         AddHandler closer.Tick, Sub()
                                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
                                         If f.Modal Then
                                             Boxes.Add(f.Text & ": " & Texts(f))
-                                            f.Close()
+                                            Dim btn As Button = If(sAnswer = "", Nothing, TryCast(Find(f, "btn" & sAnswer), Button))
+                                            If btn IsNot Nothing Then btn.PerformClick() Else f.Close()
                                         End If
                                     Next
                                 End Sub

@@ -168,21 +168,12 @@ Public Class SyncTests
         Configure("Audatex, CCC, Mitchell", "")
         ' Tools → Settings → Synchronisation → Clear EMS database, answered Yes
         Dim n As Integer = Fx.Boxes.Count
-        Dim answerer As New Timer With {.Interval = 100}
-        AddHandler answerer.Tick, Sub()
-                                      For Each box As fMsgBox In Application.OpenForms.OfType(Of fMsgBox).Where(Function(b) b.Visible).ToList
-                                          Fx.Boxes.Add(ProgramFixture.Texts(box))
-                                          Dim yes As Control = ProgramFixture.Find(box, "btnYes")
-                                          If yes IsNot Nothing Then DirectCast(yes, Button).PerformClick() Else box.Close()
-                                      Next
-                                  End Sub
         Dim f As fSettings = Global.BririFen.My.MyProject.Forms.fSettings
         f.Show()
         f.TabsSetup.SelectedTab = f.tabSync
         Assert.True(f.lnkFlushEMS.Visible)
-        answerer.Start()
-        GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.lnkFlushEMS, {New LinkLabelLinkClickedEventArgs(f.lnkFlushEMS.Links(0))})
-        answerer.Stop() : f.Close()
+        Fx.WithBoxesClosed(Function() GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.lnkFlushEMS, {New LinkLabelLinkClickedEventArgs(f.lnkFlushEMS.Links(0))}), "Yes")
+        f.Close()
         Assert.Contains(Fx.Boxes.Skip(n), Function(b) b.Contains("3 jobs deleted"))
         For Each sTable In {"Jobs", "Notes", "TaskValues"}
             Assert.Equal(0, DBM.RecordCount("pp2_ems.dbo." & sTable))

@@ -211,23 +211,18 @@ Public Class TimeTests
         Dim lEmp As Long = AddEmployee("Clock Overtime", "H")
         DBM.ExecuteNonQuery("UPDATE Employees SET SuperPercentage=10 WHERE ID=" & lEmp)
         Dim s As String = Today.AddDays(-1).ToString("yyyy-MM-dd")
-        Dim answerer As New Timer With {.Interval = 100}
-        AddHandler answerer.Tick, Sub()
-                                      For Each box As fMsgBox In Application.OpenForms.OfType(Of fMsgBox).ToList
-                                          Dim yes() As Control = box.Controls.Find("btnYes", True)
-                                          If yes.Length > 0 Then DirectCast(yes(0), Button).PerformClick() Else box.Close()
-                                      Next
-                                  End Sub
         Dim f As New fAttendance
         f.Show()
-        answerer.Start()
         For Each sHours In {"10", "1"}
             DBM.UpdateRSRow("ID=0", "TimeLogAttendance", New Dictionary(Of String, String) From {
                 {"EmployeeID", lEmp}, {"DateStart", s}, {"DateEnd", s}, {"Hours", sHours}, {"RoundedHours", sHours}}, False, True)
             f.butYesterday.PerformClick()
-            f.butAttendanceImport.PerformClick()
+            Fx.WithBoxesClosed(Function()
+                                   f.butAttendanceImport.PerformClick()
+                                   Return 0
+                               End Function, "Yes")
         Next
-        answerer.Stop() : f.Close()
+        f.Close()
         Dim r As DataRow = DBM.OpenTable("*", "Attendance", "EmployeeID=" & lEmp).Rows(0)
         Assert.Equal({8.0, 3.0, 375.0, 37.5}, {CDbl(r("RegularHours")), CDbl(r("OvertimeHours")), CDbl(r("PaidAmount")), CDbl(r("PaidSuper"))})
     End Sub
