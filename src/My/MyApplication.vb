@@ -25,12 +25,14 @@ Partial Class MyApplication
             ' We're debugging
             Global.BririFen.mGlobal.GeckoDebugMode = True
             GeckoPreferences.User("devtools.debugger.remote-enabled") = True
+            If System.IO.File.Exists(root & "\chrome\chrome.manifest") Then
             Dim lChromeDir As nsIFile = Xpcom.NewNativeLocalFile(My.Application.Info.DirectoryPath & "\chrome")
             Dim lManifest As nsIFile = lChromeDir.Clone()
             lManifest.Append(New nsAString("chrome.manifest"))
             Xpcom.ComponentRegistrar.AutoRegister(lManifest)
             ' Now add the bootstrapped manifest location for XUL
             Xpcom.ComponentManager.AddBootstrappedManifestLocation(lChromeDir)
+            End If
         End If
         ' Returning False here would cancel startup before the splash form is shown.
         Return True
