@@ -102,7 +102,7 @@ Public Class cBoardFunctions
                     ' is left unset.
                     If cConverter.ToStr(rDataRow("F" & T & "Label")) <> "" Then
                         .FlagID(T) = cConverter.ToLng(rDataRow("Flag" & T & "ID"))
-                        .FlagColor(T) = ColorTranslator.FromHtml(cConverter.ToStr(rDataRow("F" & T & "Color")))
+                        .FlagColor(T) = GetFlagColour(cConverter.ToStr(rDataRow("F" & T & "Color")))
                         .FlagText(T) = cConverter.ToStr(rDataRow("F" & T & "Label"))
                         .FlagDateTime(T) = cConverter.ToDate(rDataRow("Flag" & T & "DateTime"), "")
                     End If
@@ -396,6 +396,15 @@ ErrorHandler:
 
     End Function
 
+    Public Function GetFlagColour(ByVal sColor As String) As Color
+        ' An unreadable stored colour leaves the flag white, as in Manage Flags.
+        Try
+            Return ColorTranslator.FromHtml(sColor)
+        Catch ex As Exception
+            Return Color.White
+        End Try
+    End Function
+
     Public Function IsAdminTask(ByVal lBoardID As Long) As Boolean
 
         ' An error during the lookup returns False.
@@ -637,6 +646,7 @@ ErrorHandler:
                     If PB.Settings.AutoSizeTask = True Then
 
                         dWeighting = cConverter.ToDec(rDataTable.Rows(0).Item("Weighting"))
+                        If dWeighting <= 0 Then dWeighting = 1
                         dExpectedHours = cConverter.ToDec(dHours / dWeighting, 2)
                         dCompletedHours = cConverter.ToDec(cConverter.ToDec(.PercentageCompleted / 100) * dExpectedHours, 2)
 
@@ -1163,8 +1173,8 @@ NextItem:
         ' completed with 4 kept gives the first part 4 and the new row 1.
         If dCompletedHours > dExpectedHours1 Then
             dCompletedHours2 = dExpectedHours1
-            dClaimedHours2 = dChargedHours1
-            dEntitledHours2 = dClaimableHours1
+            dClaimedHours2 = cConverter.ToDec(Math.Min(dClaimedHours, dChargedHours1), 2)
+            dEntitledHours2 = cConverter.ToDec(Math.Min(dEntitledHours, dClaimableHours1), 2)
         Else
             dCompletedHours2 = cConverter.ToDec(dCompletedHours, 2)
             dClaimedHours2 = cConverter.ToDec(dClaimedHours, 2)
@@ -1251,6 +1261,7 @@ NextItem:
 
         If lEmployeeID <= 0 Then
             Msg(Translate("No employee ID was given to start/stop attendance recording") & "!", Translate("Time Log Error"), MsgIcon.Critical)
+            Return 0
         End If
 
         Dim rDataTable As DataTable = DBM.OpenTable("*", "TimeLogAttendance", "EmployeeID=" & lEmployeeID & " AND DateTimeEnd IS NULL")
@@ -1481,6 +1492,7 @@ UpdateTaskStatus:
 
         If lEmployeeID <= 0 Then
             Msg(Translate("No employee ID was given to start/stop task recording") & "!", Translate("Time Log Error"), MsgIcon.Critical)
+            Return 0
         End If
 
         Dim rDataTable As DataTable = DBM.OpenTable("*", "TimeLogTasks", "EmployeeID=" & lEmployeeID & " AND DateTimeEnd IS NULL AND BoardID IS NULL", "ID")
