@@ -155,8 +155,19 @@ Err_:
                 Dim sURL As String = ToStr(oJson("url"))
                 If InStr(sURL, "http") <> 1 Then Exit Sub
 
-                ' Plain web pages get a close button and are also handled by this callback.
-                Browser.NewInstance(sURL, "Web Browser", True, AddressOf Browser.CallbackActions).Show()
+                ' Plain web pages get a close button and are also handled by this callback, except
+                ' that they cannot open eForms.
+                Browser.NewInstance(sURL, "Web Browser", True, AddressOf Browser.WebPageCallbackActions).Show()
         End Select
+    End Sub
+
+    ''' <summary>
+    ''' Callback for plain web pages: same as CallbackActions, but "openform" is ignored.
+    ''' </summary>
+    Private Sub WebPageCallbackActions(ByRef browserForm As Form, ByRef webBrowser As Gecko.GeckoWebBrowser, ByVal data As String)
+        Dim oJson As Newtonsoft.Json.Linq.JObject = ToJson(data)
+        If oJson IsNot Nothing AndAlso oJson.ContainsKey("action") AndAlso oJson("action").ToString() = "openform" Then Exit Sub
+
+        CallbackActions(browserForm, webBrowser, data)
     End Sub
 End Class
