@@ -176,7 +176,7 @@ Public Function ConnectToMaster(Optional ByVal bShowErrors As Boolean = False) A
         End If
 
         If sError = "" Then
-            sConnectionString = BuildConnectionString(Me.ServerProvider, Me.ServerAddress, Me.ServerPort, Me.ServerInstance, "master", Me.ServerUsername, Me.ServerPassword, ConnectionString.Replace(Me.ServerDatabaseName, "master"))
+            sConnectionString = BuildConnectionString(Me.ServerProvider, Me.ServerAddress, Me.ServerPort, Me.ServerInstance, "master", Me.ServerUsername, Me.ServerPassword, If(ConnectionString = "", "", ConnectionString.Replace(Me.ServerDatabaseName, "master")))
             DB = New OleDbConnection
             DB.ConnectionString = sConnectionString
             DB.Open()
@@ -187,6 +187,7 @@ Public Function ConnectToMaster(Optional ByVal bShowErrors As Boolean = False) A
     If sError <> "" And bShowErrors Then
         Disconnect()
         mForms.Msg(sError, mTranslate.Translate("Database Connection Error"), MsgIcon.Exclamation)
+        Return sError
     Else
         Return sError
     End If
@@ -494,7 +495,9 @@ Public Function UpdateRSRow(ByVal sWhere As String, ByVal sTable As String, ByRe
     If nAffectedRows > 0 Then
         If bReturnAffectedRows Then Return nAffectedRows
 
-        If Not lMatchValue > 0 Then lMatchValue = GetInsertedID()
+        If bInsertRecord AndAlso Not lMatchValue > 0 Then lMatchValue = GetInsertedID()
+        ' An update by another filter has no one row ID to give: the count of rows tells success.
+        If Not bInsertRecord AndAlso Not lMatchValue > 0 Then Return nAffectedRows
         If lMatchValue > 0 Then
             If sTable <> "CloudQueue" Then RaiseEvent DataUpdated(sTable, IIf(bInsertRecord, "INS", "UPD"), lMatchValue)
             Return lMatchValue
@@ -601,7 +604,7 @@ Public Function GetFieldType(ByVal sSelectField As String, ByVal sTable As Strin
 End Function
 
 Public Function OffsetFieldValue(ByVal sSelectField As String, ByVal sTable As String, ByVal sWhere As String, ByVal dOffsetValue As Decimal) As Boolean
-    Dim sSql As String = "UPDATE " & sTable & " SET " & sSelectField & "=(" & sSelectField & "+'" & dOffsetValue & "')"
+    Dim sSql As String = "UPDATE " & sTable & " SET " & sSelectField & "=(" & sSelectField & "+'" & dOffsetValue.ToString(System.Globalization.CultureInfo.InvariantCulture) & "')"
     If sWhere <> "" Then sSql &= " WHERE " & sWhere
 
     Return ExecuteNonQuery(sSql) > 0
@@ -660,12 +663,12 @@ Public Function RestoreDatabase(Optional ByVal sFile As String = "", Optional By
         If sDatabase = "" Then Return ""
         If ConnectToMaster(True) = "" Then
             'Disconnect all users for the current database
-            ExecuteNonQuery("ALTER DATABASE " & mGlobal.SQL.Database & " SET SINGLE_USER WITH ROLLBACK IMMEDIATE")
+            ExecuteNonQuery("ALTER DATABASE [" & sDatabase.Replace("]", "]]") & "] SET SINGLE_USER WITH ROLLBACK IMMEDIATE")
 
             ExecuteNonQuery("RESTORE DATABASE [" & sDatabase.Replace("]", "]]") & "] FROM DISK='" & sFile.Replace("'", "''") & "' WITH REPLACE")
 
             'Enable all users for the current database
-            ExecuteNonQuery("ALTER DATABASE " & mGlobal.SQL.Database & " SET MULTI_USER")
+            ExecuteNonQuery("ALTER DATABASE [" & sDatabase.Replace("]", "]]") & "] SET MULTI_USER")
 
             mGlobal.OpenConnection()
 
