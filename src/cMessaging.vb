@@ -10,6 +10,7 @@ Public Class cMessaging
     ''' call builds a new client and attaches the completion handler to it.
     ''' </summary>
     Protected Friend Sub InitMessaging(Optional ByVal bSkipEventHandlers As Boolean = False)
+        If SMTP IsNot Nothing Then RemoveHandler SMTP.SendCompleted, AddressOf SendEmailCallback : SMTP.Dispose()
         If EmailServer <> "" And EmailAddress <> "" Then
             SMTP = New Net.Mail.SmtpClient(EmailServer, EmailPort)
             SMTP.EnableSsl = EmailSSL
@@ -100,6 +101,7 @@ Public Class cMessaging
         End If
 
         UpdateNotificationsIndicator()
+        Exit Sub
 
 
 ErrorHandler:
@@ -301,7 +303,10 @@ ErrorHandler:
 
         ' SendAsync returns at once, so True means only that the email was queued. Delivery errors
         ' and logging are handled in SendEmailCallback, where bShowError does not apply.
-        SMTP.SendAsync(m, dict)
+        Dim c As New Net.Mail.SmtpClient(SMTP.Host, SMTP.Port)
+        c.EnableSsl = SMTP.EnableSsl : c.UseDefaultCredentials = False : c.Credentials = SMTP.Credentials : c.Timeout = SMTP.Timeout
+        AddHandler c.SendCompleted, AddressOf SendEmailCallback
+        c.SendAsync(m, dict)
         Cursor.Current = Cursors.Default
 
         Return True
@@ -377,6 +382,7 @@ ErrorHandler:
 
     Private Sub SendEmailCallback(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
         Dim dict As Dictionary(Of String, String) = CType(e.UserState, Dictionary(Of String, String))
+        If sender IsNot SMTP AndAlso TypeOf sender Is Net.Mail.SmtpClient Then CType(sender, Net.Mail.SmtpClient).Dispose()
 
         ' A cancelled send is neither logged nor reported.
         If Not e.Cancelled Then
