@@ -61,6 +61,12 @@ Public Class cNetFunctions
         ' This really speed things up for some reason
         hrRequest.AutomaticDecompression = System.Net.DecompressionMethods.GZip Or System.Net.DecompressionMethods.Deflate
 
+        If dHEADERS IsNot Nothing Then
+            For Each rVar As KeyValuePair(Of String, String) In dHEADERS
+                hrRequest.Headers.Add(rVar.Key, rVar.Value)
+            Next
+        End If
+
         ' Do POST
         If dPOST IsNot Nothing Then
             Dim sPostString As String = ""
@@ -76,12 +82,6 @@ Public Class cNetFunctions
             Dim rsRequest = hrRequest.GetRequestStream
             rsRequest.Write(bPostArray, 0, bPostArray.Length)
             rsRequest.Close()
-        End If
-
-        If dHEADERS IsNot Nothing Then
-            For Each rVar As KeyValuePair(Of String, String) In dHEADERS
-                hrRequest.Headers.Add(rVar.Key, rVar.Value)
-            Next
         End If
 
         ' Do the GET
@@ -207,6 +207,8 @@ ErrorTrap:
         Dim hrResponse As System.Net.HttpWebResponse = hrRequest.GetResponse
         Dim srResponse As System.IO.StreamReader = New System.IO.StreamReader(hrResponse.GetResponseStream)
         Dim sResponse As String = srResponse.ReadToEnd
+        srResponse.Close()
+        hrResponse.Close()
         rsRequest.Close()
         fsFile.Close()
         hrRequest = Nothing
@@ -216,6 +218,8 @@ ErrorTrap:
 
 ErrorTrap:
         cConverter.ShowError(Err, "")
+        If fsFile IsNot Nothing Then fsFile.Close()
+        If hrRequest IsNot Nothing Then hrRequest.Abort()
     End Function
 
 End Class
