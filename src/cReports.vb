@@ -615,7 +615,7 @@ ErrHandler:
                         ST.Label [Task],
                         IsNull(J.Vehicle,'')+' '+IsNull(J.Model,'') [Vehicle],
                         B.EntitledHours,
-                        ((B.EntitledHours/TV.Hours)*TV.Amount) [EntitledLabour],
+                        ((B.EntitledHours/NULLIF(TV.Hours,0))*TV.Amount) [EntitledLabour],
                         B.DateEntry,
                         (Case When B.ChargedHours<>B.ClaimableHours Then B.Notes Else NULL End) [Notes]
                     FROM
