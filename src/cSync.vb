@@ -313,17 +313,17 @@ ErrorHandler:
         ' New notes or modifications to existing notes?
         If bIsEMS Then
             sConditions = "SyncTbl.JobID=Jobs.ID AND Jobs.IsLocked=1 AND SyncTbl.JobID=Notes.JobID AND SyncTbl.Created=Notes.Created"
-            sConditions2 = "AND (Notes.Details NOT LIKE SyncTbl.Details)"
+            sConditions2 = "AND (CAST(Notes.Details AS nvarchar(max))<>CAST(SyncTbl.Details AS nvarchar(max)))"
         Else
             If dMap.ContainsKey("SyncID") Then
                 ' Indicates that we have a unique Notes ID
                 sConditions = "Notes.EstNum=SyncTbl.EstNum AND Notes.IsLocked=1 AND Notes.OriginEMS='" & OriginEMS & "' AND Notes.SyncID=SyncTbl.SyncID"
-                sConditions2 = "AND (Notes.Created<>SyncTbl.Created OR Notes.Details NOT LIKE SyncTbl.Details)"
+                sConditions2 = "AND (Notes.Created<>SyncTbl.Created OR CAST(Notes.Details AS nvarchar(max))<>CAST(SyncTbl.Details AS nvarchar(max)))"
             Else
                 ' Without a SyncID, Created is part of the key, so a note whose Created changes is
                 ' inserted as a new note instead of updating the old one.
                 sConditions = "Notes.EstNum=SyncTbl.EstNum AND Notes.IsLocked=1 AND Notes.OriginEMS='" & OriginEMS & "' AND Notes.Created=SyncTbl.Created"
-                sConditions2 = "AND (Notes.Details NOT LIKE SyncTbl.Details)"
+                sConditions2 = "AND (CAST(Notes.Details AS nvarchar(max))<>CAST(SyncTbl.Details AS nvarchar(max)))"
             End If
         End If
 
@@ -697,7 +697,13 @@ ErrorHandler:
                         Dim fs As New FileStream(sImages(i), FileMode.Open, FileAccess.Read)
                         ' Files of 1024 bytes or less are skipped.
                         If fs.Length > 1024 Then
-                            bmp = Image.FromStream(fs)
+                            bmp = Nothing
+                            Dim img As Image = Nothing
+                            img = Image.FromStream(fs)
+                            If img IsNot Nothing Then
+                                bmp = New Bitmap(img)
+                                img.Dispose()
+                            End If
                             If bmp IsNot Nothing Then
                                 bmp.Tag = sImages(i)
                                 col.Add(bmp)
