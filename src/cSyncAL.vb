@@ -110,6 +110,7 @@ Label005:
     Private Sub GetSyncData()
 
         Dim sResponse As String = ""
+        Dim protocol As Net.SecurityProtocolType = Net.ServicePointManager.SecurityProtocol
 
         On Error GoTo Label005
 
@@ -131,7 +132,7 @@ Label005:
 
             ' SecurityProtocol is process-wide, so the previous value is restored after the
             ' request.
-            Dim protocol As Net.SecurityProtocolType = Net.ServicePointManager.SecurityProtocol
+            protocol = Net.ServicePointManager.SecurityProtocol
             Net.ServicePointManager.SecurityProtocol = Net.SecurityProtocolType.SystemDefault
             sResponse = NetFunctions.GetResponseFromURL(APIInfo.URL, True, dictUrlParameters, Nothing, dictHttpHeaders)
             Net.ServicePointManager.SecurityProtocol = protocol
@@ -145,6 +146,7 @@ Label005:
 ' This is also reached after success, with Err.Number 0. An error 5 whose response contains "{"
 ' becomes an empty list; any other error 5 leaves QuoteList Nothing.
 Label005:
+        Net.ServicePointManager.SecurityProtocol = protocol
         If Err.Number = 5 Then
             If sResponse.Contains("{") Then
                 QuoteList = New List(Of Newtonsoft.Json.Linq.JToken)
@@ -213,11 +215,11 @@ Label005:
                         sField = sValueList(1)
                         Select Case sValueList(0)
                             Case "Customer"
-                                If joQuote("Customer").HasValues Then
+                                If joQuote("Customer") IsNot Nothing AndAlso joQuote("Customer").HasValues Then
                                     joImport = CType(joQuote("Customer"), Newtonsoft.Json.Linq.JObject)
                                 End If
                             Case "Vehicle"
-                                If joQuote("Vehicle").HasValues Then
+                                If joQuote("Vehicle") IsNot Nothing AndAlso joQuote("Vehicle").HasValues Then
                                     joImport = CType(joQuote("Vehicle"), Newtonsoft.Json.Linq.JObject)
                                 End If
                         End Select
@@ -227,7 +229,7 @@ Label005:
                     End If
 
                     If joImport IsNot Nothing Then
-                        sData = joImport(sField).ToString
+                        sData = If(joImport(sField) IsNot Nothing, joImport(sField).ToString, "")
                         ' The text "null", in any case, counts as empty.
                         If sData.ToLower = "null" Then
                             sData = ""
@@ -283,19 +285,16 @@ Label005:
 
         Return Sync.ProcessJobs(Map, lUpdated, lInserted, bHandleError, False)
 
-' Any error resumes at the statement after the one that failed. A failing field therefore leaves
-' that column unset, and the import continues.
+' An error 5 while staging is reported and resumes at the statement after the one that failed,
+' leaving that column unset. Other errors are shown and return -1.
 Label005:
-        ' Ignore missing data
-        Resume Next
-
         If Err.Number = 5 And bTrap = True Then
             Msg(Err.Description, Translate("Quote") & " " & drNew("EstNum"), MsgIcon.Exclamation, "Ok", 0, True, Nothing, Nothing)
             Resume Next
         End If
 
-        If bHandleError And Err.Number <> 0 Then
-            Call cConverter.ShowError(Err, "SyncJobs")
+        If Err.Number <> 0 Then
+            If bHandleError Then Call cConverter.ShowError(Err, "SyncJobs")
             SyncJobs = -1
         End If
 
