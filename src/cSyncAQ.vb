@@ -117,9 +117,9 @@ Public Class cSyncAQ
 
 eh:
         ' The handler is reached only through an error, because Return comes before it. With
-        ' bHandleError False an error returns 0.
-        If bHandleError And Err.Number Then
-            ShowError(Err, "SyncJobs")
+        ' bHandleError False an error is not shown and still returns -1.
+        If Err.Number <> 0 Then
+            If bHandleError Then ShowError(Err, "SyncJobs")
             SyncJobs = -1
         End If
     End Function
@@ -163,8 +163,8 @@ eh:
 
         Return Sync.ProcessNotes(Map, lUpdated, lInserted, bHandleError, False)
 eh:
-        If bHandleError And Err.Number Then
-            ShowError(Err, "SyncNotes")
+        If Err.Number <> 0 Then
+            If bHandleError Then ShowError(Err, "SyncNotes")
             SyncNotes = -1
         End If
     End Function
@@ -324,6 +324,7 @@ eh:
         cn.Open()
         ' A state of 1 is ConnectionState.Open.
         If cn.State <> 1 Then
+            cn.Close()
             Return Translate("Failed To connect To Jobs database 'AqQte.mdb'")
         End If
 
@@ -369,10 +370,12 @@ eh:
 
 
 
+        cn.Close()
         Return strMsg
 
 
 eh:
+        If cn IsNot Nothing Then cn.Close()
         ShowError(Err, "DateValidater")
     End Function
 
