@@ -62,8 +62,8 @@ Err_Handler:
 	Public Sub AddLinkedCQServer()
 		On Error GoTo Err_Handler
 		If DBM.ConnectedOk Then
-			' The data source is built as "server,port\instance".
-			DBM.ExecuteNonQuery("EXEC sp_addlinkedserver @server='carquote',@srvproduct='',@provider='" & SqlText(CQ("Provider")) & "',@datasrc='" & SqlText(CQ("DataSrc")) & "," & SqlText(CQ("Port")) & "\" & SqlText(CQ("Instance")) & "'", False, False)
+			' The data source is built as "server\instance,port".
+			DBM.ExecuteNonQuery("EXEC sp_addlinkedserver @server='carquote',@srvproduct='',@provider='" & SqlText(CQ("Provider")) & "',@datasrc='" & SqlText(CQ("DataSrc")) & "\" & SqlText(CQ("Instance")) & "," & SqlText(CQ("Port")) & "'", False, False)
 			DBM.ExecuteNonQuery("EXEC sp_addlinkedsrvlogin 'carquote','false',null,'" & SqlText(CQ("Uid")) & "','" & SqlText(CQ("Pwd")) & "'", True, True)
 			Msg("", Translate("Successfully Added Linked Server") & " 'carquote'")
 		End If
@@ -151,9 +151,9 @@ Err_Handler:
 		DBM.Execute(Q, bHandleError, bHandleError)
 		Return Sync.ProcessJobs(JobMap, lUpdated, lInserted, bHandleError)
 Err_Handler:
-		' When bHandleError is False, an error is not shown and the function returns 0, not -1.
-		If bHandleError And Err.Number <> 0 Then
-			ShowError(Err, "SyncJobs")
+		' When bHandleError is False, an error is not shown and the function still returns -1.
+		If Err.Number <> 0 Then
+			If bHandleError Then ShowError(Err, "SyncJobs")
 			Return -1
 		End If
 	End Function
@@ -175,8 +175,8 @@ Err_Handler:
 		DBM.Execute(Q, bHandleError, bHandleError)
 		Return Sync.ProcessNotes(Map, lUpdated, lInserted, bHandleError)
 Err_Handler:
-		If bHandleError And Err.Number <> 0 Then
-			ShowError(Err, "SyncNotes")
+		If Err.Number <> 0 Then
+			If bHandleError Then ShowError(Err, "SyncNotes")
 			Return -1
 		End If
 	End Function
@@ -201,8 +201,8 @@ Err_Handler:
 		DBM.Execute(Q, bHandleError, bHandleError)
 		Return Sync.ProcessFigures(Map, "SyncTemp2", lUpdated, lInserted, bHandleError)
 Err_Handler:
-		If bHandleError And Err.Number <> 0 Then
-			ShowError(Err, "SyncFigures")
+		If Err.Number <> 0 Then
+			If bHandleError Then ShowError(Err, "SyncFigures")
 			Return -1
 		End If
 	End Function
