@@ -50,11 +50,12 @@ L0:
         On Error GoTo L0
         If DBM.ConnectedOk Then
             ' Single quotes are doubled so each value stays inside its T-SQL literal. The data
-            ' source takes the form "server,port\instance".
-            DBM.ExecuteNonQuery("EXEC sp_addlinkedserver @server='flexiquote',@srvproduct='',@provider='" & Replace(FQ("Provider"), "'", "''") & "',@datasrc='" & Replace(FQ("Server"), "'", "''") & "," & Replace(FQ("Port"), "'", "''") & "\" & Replace(FQ("Instance"), "'", "''") & "'", False, False)
+            ' source takes the form "server\instance,port".
+            DBM.ExecuteNonQuery("EXEC sp_addlinkedserver @server='flexiquote',@srvproduct='',@provider='" & Replace(FQ("Provider"), "'", "''") & "',@datasrc='" & Replace(FQ("Server"), "'", "''") & "\" & Replace(FQ("Instance"), "'", "''") & "," & Replace(FQ("Port"), "'", "''") & "'", False, False)
             DBM.ExecuteNonQuery("EXEC sp_addlinkedsrvlogin 'flexiquote','false',null,'" & Replace(FQ("Uid"), "'", "''") & "','" & Replace(FQ("Pwd"), "'", "''") & "'", True, True)
             Call Msg("", Translate("Successfully Added Linked Server") & " 'flexiquote'", MsgIcon.Information, "Ok", 0, True, Nothing, Nothing)
         End If
+        Exit Sub
 L0:
         ' Error 5 leaves without showing a message.
         If Err.Number = 5 Then Exit Sub
@@ -151,8 +152,8 @@ L0:
         Return Sync.ProcessJobs(Map, lUpdated, lInserted, bHandleError, False)
 L0:
         ' A handled error makes the result -1.
-        If bHandleError And Err.Number <> 0 Then
-            Call ShowError(Err, "SyncJobs")
+        If Err.Number <> 0 Then
+            If bHandleError Then Call ShowError(Err, "SyncJobs")
             SyncJobs = -1
         End If
     End Function
@@ -187,8 +188,8 @@ L0:
 
         Return Sync.ProcessFigures(Map, "SyncTemp2", lUpdated, lInserted, bHandleError, False)
 L0:
-        If bHandleError And Err.Number <> 0 Then
-            Call ShowError(Err, "SyncFigures")
+        If Err.Number <> 0 Then
+            If bHandleError Then Call ShowError(Err, "SyncFigures")
             SyncFigures = -1
         End If
     End Function
