@@ -177,7 +177,7 @@ Public Class cSyncPNP
         For Each oDS As DataSet In QuoteList
             dtJobs = oDS.Tables("QuoteDetail")
             ' Only files with exactly one QuoteDetail row produce a job. Other files are skipped.
-            If dtJobs.Rows.Count = 1 Then
+            If dtJobs IsNot Nothing AndAlso dtJobs.Rows.Count = 1 Then
                 oRow = SyncTemp.NewRow
                 For Each oCol As DataColumn In SyncTemp.Columns
                     sCol = oCol.ColumnName
@@ -235,6 +235,8 @@ Err_Handler:
         End If
         If bHandleError And Err.Number <> 0 Then
             cConverter.ShowError(Err, "SyncJobs")
+            SyncJobs = -1
+        ElseIf Err.Number <> 0 Then
             SyncJobs = -1
         End If
 
@@ -297,8 +299,8 @@ Err_Handler:
 
 Err_Handler:
 
-        If bHandleError And Err.Number <> 0 Then
-            cConverter.ShowError(Err, "SyncNotes")
+        If Err.Number <> 0 Then
+            If bHandleError Then cConverter.ShowError(Err, "SyncNotes")
             SyncNotes = -1
         End If
 
@@ -341,6 +343,7 @@ Err_Handler:
             ' ends in the error handler. A quote file without item lines has no QuoteItemsDetail
             ' table.
             If oDS.Tables("QuoteItemsDetail") Is Nothing Then Continue For
+            If oDS.Tables("QuoteDetail") Is Nothing Then Continue For
             Dim oRow1 As DataRow = oDS.Tables("QuoteDetail").Rows(0)
             sEstNum = GetRowValue(oRow1, "EstNum")
             For Each oRow As DataRow In oDS.Tables("QuoteItemsDetail").Rows
@@ -394,8 +397,8 @@ Err_Handler:
 
 Err_Handler:
 
-        If bHandleError And Err.Number <> 0 Then
-            cConverter.ShowError(Err, IIf(sEstNum <> "", "EstNum:" & sEstNum & " ", "") & "SyncFigures")
+        If Err.Number <> 0 Then
+            If bHandleError Then cConverter.ShowError(Err, IIf(sEstNum <> "", "EstNum:" & sEstNum & " ", "") & "SyncFigures")
             QuoteList = Nothing
             SyncFigures = -1
         End If
