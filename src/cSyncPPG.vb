@@ -113,8 +113,9 @@ Public Class cSyncPPG
 
         Exit Function
 L0:
-        ' When bHandleError is False, an error returns 0, not -1.
-        If bHandleError And Err.Number <> 0 Then Call ShowError(Err, "SyncJobs") : Return -1
+        ' An error returns -1. It is only shown when bHandleError is True.
+        If bHandleError And Err.Number <> 0 Then Call ShowError(Err, "SyncJobs")
+        Return -1
     End Function
 
     Function SyncNotes(Optional ByRef lUpdated& = 0, Optional ByRef lInserted& = 0, Optional bHandleError As Boolean = True, Optional bOnlyOpenJobs As Boolean = True) As Long
@@ -147,7 +148,8 @@ L0:
         ' now push this to the actual client's jobs. This process is used for SA, and we need to confer it to point to point.
         Return Sync.ProcessNotes(Map, lUpdated, lInserted, bHandleError, False)
 L0:
-        If bHandleError And Err.Number <> 0 Then Call ShowError(Err, "SyncNotes") : Return -1
+        If bHandleError And Err.Number <> 0 Then Call ShowError(Err, "SyncNotes")
+        Return -1
     End Function
 
     Function SyncFigures(Optional ByRef lUpdated& = 0, Optional ByRef lInserted& = 0, Optional bHandleError As Boolean = True, Optional bOnlyOpenJobs As Boolean = True) As Long
@@ -212,6 +214,7 @@ L0:
         ' now push this to the actual client's jobs. This process is used for SA, and we need to confer it to point to point.
         Return Sync.ProcessFigures(Map, "SyncTemp", lUpdated, lInserted, bHandleError, False)
 L0:
-        If bHandleError And Err.Number <> 0 Then Call ShowError(Err, "SyncFigures") : Return -1
+        If bHandleError And Err.Number <> 0 Then Call ShowError(Err, "SyncFigures")
+        Return -1
     End Function
 End Class
