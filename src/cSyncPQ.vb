@@ -232,8 +232,8 @@ ErrorHandler:
             Msg(Err.Description, Translate("Quote") & " " & oRow("EstNum"), MsgIcon.Exclamation, "Ok", 0, True, Nothing, Nothing)
             Resume Next 'This will only catch fields that don't allow nulls
         End If
-        If bHandleError And Err.Number <> 0 Then
-            ShowError(Err, "SyncJobs")
+        If Err.Number <> 0 Then
+            If bHandleError Then ShowError(Err, "SyncJobs")
             SyncJobs = -1
         End If
     End Function
@@ -295,8 +295,8 @@ ErrorHandler:
         Return Sync.ProcessNotes(NotesMap, lUpdated, lInserted, bHandleError, False)
 
 ErrorHandler:
-        If bHandleError And Err.Number <> 0 Then
-            ShowError(Err, "SyncNotes")
+        If Err.Number <> 0 Then
+            If bHandleError Then ShowError(Err, "SyncNotes")
             SyncNotes = -1
         End If
     End Function
@@ -343,8 +343,8 @@ ErrorHandler:
         Return Sync.ProcessFigures(FiguresMap, "SyncTemp", lUpdated, lInserted, bHandleError, False)
 
 ErrorHandler:
-        If bHandleError And Err.Number <> 0 Then
-            ShowError(Err, "SyncFigures")
+        If Err.Number <> 0 Then
+            If bHandleError Then ShowError(Err, "SyncFigures")
             SyncFigures = -1
         End If
     End Function
@@ -399,9 +399,11 @@ ErrorHandler:
         Return lUpdated + lInserted
 
 ErrorHandler:
-        If bHandleError And Err.Number <> 0 Then
-            ShowError(Err, "SyncImages")
-            If sImagePath <> "" Then Msg(sImagePath, "", MsgIcon.None, "Ok", 0, True, Nothing, Nothing)
+        If Err.Number <> 0 Then
+            If bHandleError Then
+                ShowError(Err, "SyncImages")
+                If sImagePath <> "" Then Msg(sImagePath, "", MsgIcon.None, "Ok", 0, True, Nothing, Nothing)
+            End If
             QuoteList = Nothing
             SyncImages = -1
         End If
