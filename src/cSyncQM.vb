@@ -115,17 +115,17 @@ L0:        If Err.Number <> 5 Then mXsys.ShowError(Err, "AddLinkedQMServer")
         FiguresMap = New Dictionary(Of String, String)
         ' Source amounts are stored in cents and divided by 100 after summing all rows of an
         ' estimate.
-        FiguresMap.Item("RR") = "SUM(pp_total.rr_cents)/100"
-        FiguresMap.Item("RI") = "SUM(pp_total.repair_cents)/100"
-        FiguresMap.Item("REF") = "SUM(pp_total.refinish_cents)/100"
-        FiguresMap.Item("MEC") = "SUM(pp_total.mech_cents)/100"
-        FiguresMap.Item("MISC") = "SUM(pp_total.misc_cents)/100"
-        FiguresMap.Item("SUBLET") = "SUM(pp_total.sublet_cents)/100"
-        FiguresMap.Item("DC") = "SUM(pp_total.dc_cents)/100"
-        FiguresMap.Item("TEMP_PARTS") = "SUM(pp_total.parts_cents)/100"
+        FiguresMap.Item("RR") = "SUM(pp_total.rr_cents)/100.0"
+        FiguresMap.Item("RI") = "SUM(pp_total.repair_cents)/100.0"
+        FiguresMap.Item("REF") = "SUM(pp_total.refinish_cents)/100.0"
+        FiguresMap.Item("MEC") = "SUM(pp_total.mech_cents)/100.0"
+        FiguresMap.Item("MISC") = "SUM(pp_total.misc_cents)/100.0"
+        FiguresMap.Item("SUBLET") = "SUM(pp_total.sublet_cents)/100.0"
+        FiguresMap.Item("DC") = "SUM(pp_total.dc_cents)/100.0"
+        FiguresMap.Item("TEMP_PARTS") = "SUM(pp_total.parts_cents)/100.0"
         ' TEMP_PARTS and TEMP_TOTAL are copied straight into Jobs.PartsTotal and Jobs.JobTotal by
         ' SyncFigures.
-        FiguresMap.Item("TEMP_TOTAL") = "SUM(pp_total.job_cents)/100"
+        FiguresMap.Item("TEMP_TOTAL") = "SUM(pp_total.job_cents)/100.0"
     End Sub
 
     Public Function SyncJobs(Optional ByRef lUpdated As Long = 0, Optional ByRef lInserted As Long = 0, Optional bHandleError As Boolean = True) As Long
@@ -147,7 +147,8 @@ L0:        If Err.Number <> 5 Then mXsys.ShowError(Err, "AddLinkedQMServer")
 
         Return mGlobal.Sync.ProcessJobs(JobMap, lUpdated, lInserted, bHandleError)
         Exit Function
-L0:        If bHandleError And Err.Number <> 0 Then mXsys.ShowError(Err, "SyncJobs") : Return -1
+L0:        If bHandleError And Err.Number <> 0 Then mXsys.ShowError(Err, "SyncJobs")
+        Return -1
         Exit Function
     End Function
 
@@ -170,7 +171,8 @@ L0:        If bHandleError And Err.Number <> 0 Then mXsys.ShowError(Err, "SyncJo
         mGlobal.DBM.Execute(sSQL, bHandleError, bHandleError)
         Return mGlobal.Sync.ProcessNotes(Map, lUpdated, lInserted, bHandleError)
         Exit Function
-L0:        If bHandleError And Err.Number <> 0 Then mXsys.ShowError(Err, "SyncNotes") : Return -1
+L0:        If bHandleError And Err.Number <> 0 Then mXsys.ShowError(Err, "SyncNotes")
+        Return -1
         Exit Function
     End Function
 
@@ -204,7 +206,8 @@ L0:        If bHandleError And Err.Number <> 0 Then mXsys.ShowError(Err, "SyncNo
 
         Return mGlobal.Sync.ProcessFigures(Map, "SyncTemp2", lUpdated, lInserted, bHandleError)
         Exit Function
-L0:        If bHandleError And Err.Number <> 0 Then mXsys.ShowError(Err, "SyncFigures") : Return -1
+L0:        If bHandleError And Err.Number <> 0 Then mXsys.ShowError(Err, "SyncFigures")
+        Return -1
         Exit Function
     End Function
 
