@@ -146,7 +146,7 @@ Err_Handler:
 				' Builds a comma list of image keys in IMAGE_SEQ order, leaving out rejected and
 				' deleted images. STUFF removes the leading comma, so ",K1,K2" becomes "K1,K2".
 				' This runs over every Jobs row, so it is skipped during QuickSync.
-				Q = "UPDATE Jobs SET ImageOrder=STUFF((SELECT ','+IMAGE_KEY FROM quoteplus.QPWIN..IMAGE WHERE QUOTE_ID=Jobs.EstNum AND REJECTED_FLAG<>'T' AND DELETED_FLAG<>'T' ORDER BY IMAGE_SEQ FOR XML PATH('')) , 1, 1, '')"
+				Q = "UPDATE Jobs SET ImageOrder=STUFF((SELECT ','+IMAGE_KEY FROM " & QPDB & ".IMAGE WHERE QUOTE_ID=Jobs.EstNum AND REJECTED_FLAG<>'T' AND DELETED_FLAG<>'T' ORDER BY IMAGE_SEQ FOR XML PATH('')) , 1, 1, '')"
 				DBM.ExecuteNonQuery(Q, bHandleError, bHandleError)
 			End If
 			' Returns the combined count of updated and inserted rows.
@@ -154,8 +154,8 @@ Err_Handler:
 		End If
 		Return -1
 Err_Handler:
-		If bHandleError And Err.Number <> 0 Then
-			ShowError(Err, "SyncJobs")
+		If Err.Number <> 0 Then
+			If bHandleError Then ShowError(Err, "SyncJobs")
 			Return -1
 		End If
 	End Function
@@ -175,8 +175,8 @@ Err_Handler:
 		DBM.Execute(Q, bHandleError, bHandleError)
 		Return Sync.ProcessNotes(Map, lUpdated, lInserted, bHandleError)
 Err_Handler:
-		If bHandleError And Err.Number <> 0 Then
-			ShowError(Err, "SyncNotes")
+		If Err.Number <> 0 Then
+			If bHandleError Then ShowError(Err, "SyncNotes")
 			Return -1
 		End If
 	End Function
@@ -199,8 +199,8 @@ Err_Handler:
 		DBM.Execute(Q, bHandleError, bHandleError)
 		Return Sync.ProcessFigures(Map, "SyncTemp2", lUpdated, lInserted, bHandleError)
 Err_Handler:
-		If bHandleError And Err.Number <> 0 Then
-			ShowError(Err, "SyncFigures")
+		If Err.Number <> 0 Then
+			If bHandleError Then ShowError(Err, "SyncFigures")
 			Return -1
 		End If
 	End Function
