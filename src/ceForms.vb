@@ -25,11 +25,12 @@ Public Class ceForms
         FormsJobsData = Nothing
 
         ' The worker runs on the global eForms instance, not on Me.
-        FormsDataRetrievalThread = New Threading.Thread(AddressOf eForms.FormsDataRetrievalWorker)
+        Dim oThread As New Threading.Thread(AddressOf eForms.FormsDataRetrievalWorker)
+        FormsDataRetrievalThread = oThread
         FormsDataRetrievalThread.IsBackground = True
         FormsDataRetrievalThread.Start()
 
-        While FormsDataRetrievalThread.IsAlive
+        While oThread.IsAlive
             Application.DoEvents()
         End While
     End Sub
@@ -70,7 +71,6 @@ Public Class ceForms
         End If
 
 Finish:
-        FormsDataRetrievalThread.Abort()
         FormsDataRetrievalThread = Nothing
 
         Exit Sub
@@ -79,7 +79,6 @@ Err_:
         ' Finish lands here too: that keeps the job data fetched.
         If Not TypeOf Err.GetException() Is Threading.ThreadAbortException Then FormsJobsData = New JArray()
         If Err.Number Then ShowError(Err, "")
-        FormsDataRetrievalThread.Abort()
         FormsDataRetrievalThread = Nothing
     End Sub
 
@@ -135,7 +134,7 @@ Err_:
                     oFormInfo.Name = ToStr(drFormHeader("name"))
                     oFormInfo.Status = ""
 
-                    Dim oFormsJobData As JObject = FormsJobsData.SelectToken("$.[?(@.job_id=='" & oTask.JobID & "')]")
+                    Dim oFormsJobData As JObject = If(FormsJobsData Is Nothing, Nothing, FormsJobsData.SelectToken("$.[?(@.job_id=='" & oTask.JobID & "')]"))
                     If oFormsJobData IsNot Nothing Then
                         Dim oFormJobHeader As JObject = oFormsJobData("forms").SelectToken("$.[?(@.header_id=='" & iHeaderID & "')]")
                         If oFormJobHeader IsNot Nothing Then
@@ -197,6 +196,7 @@ Err_:
         Dim g As Graphics = Graphics.FromImage(oImg)
         g.Clear(GetFormStatusColor(status))
         g.DrawImage(My.Resources.tick, 0, 0)
+        g.Dispose()
 
         Return oImg
     End Function
