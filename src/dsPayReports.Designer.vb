@@ -301,7 +301,7 @@ Partial Public Class dsPayReport
             MyBase.Columns.Add(Me.columnEntitledLabour)
             Me.columnNotes = New Global.System.Data.DataColumn("Notes", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnNotes)
-            Me.columnEntitledLabour.Caption = "EntitledHours"
+            Me.columnEntitledLabour.Caption = "EntitledLabour"
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
