@@ -318,16 +318,18 @@ PROC_ERR:
 
     Private Sub butAttendanceAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butAttendanceAdd.Click
         Dim lEmployeeID As Long
+        Dim lAttendanceID, lNewID As Long
         Dim i As Integer = 0
 
         For Each oRow As DataGridViewRow In grdEmployees.SelectedRows
             lEmployeeID = CLng(oRow.Cells("ID").Value)
-            If RegisterEmployee(lEmployeeID) > 0 Then i += 1
+            lNewID = RegisterEmployee(lEmployeeID)
+            If lNewID > 0 Then i += 1 : lAttendanceID = lNewID
         Next
 
         ' The grids are reloaded only if at least one employee was registered.
         If i > 0 Then
-            UpdateAttendanceGrids(, lEmployeeID)
+            UpdateAttendanceGrids(, lAttendanceID)
         End If
     End Sub
 
@@ -406,7 +408,7 @@ PROC_ERR:
                 dHours = cConverter.ToDec(oRow.Item("RegularHours")) + cConverter.ToDec(oRow.Item("OvertimeHours"))
                 ' New hours are existing regular and overtime hours plus unimported rounded time-log
                 ' hours plus the row's break hours. For example, 4 + 0 + 3.5 + 0.5 = 8.
-                dHours += DBM.ExecuteScalar("SELECT SUM(RoundedHours) FROM TimeLogAttendance WHERE EmployeeID=" & lEmployeeID & " AND DateEnd='" & SelDate & "' AND IsImported=0")
+                dHours += DBM.ExecuteScalar("SELECT SUM(RoundedHours) FROM TimeLogAttendance WHERE EmployeeID=" & lEmployeeID & " AND DateStart='" & SelDate & "' AND IsImported=0")
                 dHours += dBreakHours
 
                 ' Register/Update the employee in roster
@@ -414,7 +416,7 @@ PROC_ERR:
                     iPrevEmployees += 1
 
                     ' Update the time logs to reflect that they have been imported into the roster
-                    iRecords += DBM.ExecuteNonQuery("UPDATE TimeLogAttendance SET IsImported=1 WHERE EmployeeID=" & lEmployeeID & " AND DateEnd='" & SelDate & "' AND IsImported=0")
+                    iRecords += DBM.ExecuteNonQuery("UPDATE TimeLogAttendance SET IsImported=1 WHERE EmployeeID=" & lEmployeeID & " AND DateStart='" & SelDate & "' AND IsImported=0")
                 End If
             Next
         End If
@@ -439,7 +441,7 @@ PROC_ERR:
                     iNewEmployees += 1
 
                     ' Update the time logs to reflect that they have been imported into the roster
-                    iRecords += DBM.ExecuteNonQuery("UPDATE TimeLogAttendance SET IsImported=1 WHERE EmployeeID=" & lEmployeeID & " AND DateEnd='" & SelDate & "' AND IsImported=0")
+                    iRecords += DBM.ExecuteNonQuery("UPDATE TimeLogAttendance SET IsImported=1 WHERE EmployeeID=" & lEmployeeID & " AND DateStart='" & SelDate & "' AND IsImported=0")
                 End If
             Next
         End If
