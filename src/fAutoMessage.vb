@@ -73,10 +73,11 @@ L0: ShowError(Err, "Notify")
         Dim bEmailAvailable = Messaging.EmailAvailable()
         Dim bNotModifiedEvent = NotifyEvent = "" Or NotifyEvent = "TMC_Access" Or NotifyEvent = "TMC_Update"
 
-        ' This early exit skips the availability-based Enabled settings below, so the states set
-        ' in Notify remain.
+        ' This early exit skips the Enabled settings below, so the states set in Notify remain,
+        ' except that the customer SMS box is cleared and disabled when SMS is unavailable.
         If bNotModifiedEvent Then
-            chkSMSCustomer.Checked = True
+            chkSMSCustomer.Checked = bSMSAvailable
+            chkSMSCustomer.Enabled = chkSMSCustomer.Enabled And bSMSAvailable
             Exit Sub
         Else
             ' A box starts ticked only when the event's setting is on, the contact value is
