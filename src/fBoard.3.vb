@@ -146,7 +146,7 @@ Partial Public Class fBoard
 
         ' JobInfoWB is only created here and may stay Nothing, which FormClosing checks before
         ' disposing.
-        If Client.Features.eForms And UA.Forms <> "" Then
+        If Client.Features.eForms And UA.Forms <> "N" Then
             JobInfoWB = Browser.NewEmbedInstance("", AddressOf Browser.CallbackActions)
             JobInfoWB.Dock = DockStyle.Fill
             panJobInfoTabContent.Controls.Add(JobInfoWB)
@@ -465,6 +465,8 @@ ErrorHandler:
 ErrorHandler:
 
         cConverter.ShowError(Err, "UpdateBoard")
+        Board.Visible = True
+        panDateNav.Enabled = True
 
     End Sub
 
@@ -477,9 +479,10 @@ ErrorHandler:
         For Each rowTask As DataRow In tblNC.Rows
 
             Dim bmpNCTaskImage As New Bitmap(16, 16)
-            Dim gfxUC As Graphics = Graphics.FromImage(bmpNCTaskImage)
-            ' Each item gets a 16x16 square in the task's HTML colour.
-            gfxUC.FillRectangle(New SolidBrush(ColorTranslator.FromHtml(cConverter.ToStr(rowTask("Color")))), 0, 0, 16, 16)
+            Using gfxUC As Graphics = Graphics.FromImage(bmpNCTaskImage), brNC As New SolidBrush(ColorTranslator.FromHtml(cConverter.ToStr(rowTask("Color"))))
+                ' Each item gets a 16x16 square in the task's HTML colour.
+                gfxUC.FillRectangle(brNC, 0, 0, 16, 16)
+            End Using
             Dim NCTaskItem As New ToolStripMenuItem(cConverter.ToStr(rowTask("Label")),
                                                     bmpNCTaskImage,
                                                     AddressOf NCTaskSubMenuItem_Click,
