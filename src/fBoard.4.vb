@@ -30,7 +30,10 @@ Partial Public Class fBoard
                 Dim i As New Bitmap(16, 16)
                 G = Graphics.FromImage(i)
 
-                G.FillRectangle(New SolidBrush(ColorTranslator.FromHtml(cConverter.ToStr(row("Color")))), 0, 0, 16, 16)
+                Using brFlag As New SolidBrush(PBFunc.GetFlagColour(cConverter.ToStr(row("Color"))))
+                    G.FillRectangle(brFlag, 0, 0, 16, 16)
+                End Using
+                G.Dispose()
 
                 ' Two separate Select blocks let an empty TopBottom put the flag into both menus,
                 ' while "T" and "B" go into one each.
@@ -251,6 +254,7 @@ L0:
         ' This is a screen capture, so the search results must be visible on screen at this
         ' moment.
         graphMask.CopyFromScreen(panSearchResults.PointToScreen(Point.Empty), Point.Empty, panSearchResults.Size)
+        graphMask.Dispose()
 
         picJobInfoMask.Image = bmpMask
         picJobInfoMask.Visible = True
