@@ -169,7 +169,7 @@ Partial Public Class fBoard
 			' element that now holds its new ID.
 			If addedTaskID > 0 Then
 				SourceTaskElement = Board.GetTasksByID(addedTaskID, -1, -1, -1)(1)
-				If TargetTaskElement.TaskID = SourceTaskElement.TaskID And TargetTaskElement.JobID = SourceTaskElement.JobID And TargetTaskElement.ID <> sourceID Then
+				If Not mergeTasks And TargetTaskElement.TaskID = SourceTaskElement.TaskID And TargetTaskElement.JobID = SourceTaskElement.JobID And TargetTaskElement.ID <> sourceID Then
 					If PB.WantToMergeTasks(SourceTaskElement, TargetTaskElement) <> "No" Then
 						Exit Sub
 					End If
@@ -184,8 +184,8 @@ Partial Public Class fBoard
 
 			' BoardChanged is raised only when the day or the row differs from where the source
 			' started.
-			If TargetTaskElement.DayDate <> sourceDate Or TargetTaskElement.ParentID <> sourceParentID Then
-				PB.BoardChanged(TargetTaskElement.DayDate, sourceDate, True)
+			If SourceTaskElement.DayDate <> sourceDate Or SourceTaskElement.ParentID <> sourceParentID Then
+				PB.BoardChanged(SourceTaskElement.DayDate, sourceDate, True)
 			End If
 
 			' Selects the moved task as if it had been left-clicked.
