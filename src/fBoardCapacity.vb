@@ -64,6 +64,7 @@ Public Class fBoardCapacity
 
 L0:
         Working = False
+        cConverter.ShowError(Err, "")
     End Sub
 
 #Region "Dates"
@@ -229,6 +230,7 @@ L0:
         Dim nDeptPlannedOutsideRange As Decimal
         Dim nDeptUnPlanned As Decimal
         Dim nDeptUsed As Decimal
+        Dim nJobUsed As Decimal
 
         If Not Me.FormLoaded Then Exit Sub
 
@@ -273,10 +275,10 @@ L0:
                 dEnd = cConverter.ToDate(oJobRow("DateIn"), "yyyy-MM-dd")
             End If
 
-            ' When the job ends after the period, this counts the period's working days before the
+            ' When the job starts after the period does, this counts the period's working days before the
             ' job starts. For example, a Mon–Fri period and a job from Wednesday to the next
             ' Tuesday give 3 - 1 = 2, if the count includes both ends.
-            If (dEnd > dDateTo) Then
+            If (dStart > dDateFrom) Then
                 nDaysAfter = mCalcs.GetWorkingDaysInRange(dDateFrom, dStart) - 1
                 If nDaysAfter < 0 Then nDaysAfter = 0
             Else
@@ -336,6 +338,7 @@ L0:
                 nDeptPlannedOutsideRange = 0
                 nDeptUnPlanned = 0
                 nDeptUsed = 0
+                nJobUsed = 0
 
                 For Each oDeptValueRow In oDeptTable.Rows
                     nDeptID = cConverter.ToLng(oDeptValueRow("DeptID"))
@@ -348,11 +351,12 @@ L0:
                     ' For example, 10 unplanned hours at 0.6 add 6.
                     nDeptUnPlanned += cConverter.ToDec(oDeptValueRow("UnPlanned"), -1) * nPercent
 
-                    nDeptUsed = nDeptPlannedInRange + nDeptUnPlanned
+                    nDeptUsed = cConverter.ToDec(oDeptValueRow("PlannedInRange"), -1) + cConverter.ToDec(oDeptValueRow("UnPlanned"), -1) * nPercent
                     ' Used hours are kept between zero and the department's total hours for the
                     ' job.
                     If nDeptUsed > nDeptTotalHours Then nDeptUsed = nDeptTotalHours
                     If nDeptUsed < 0 Then nDeptUsed = 0
+                    nJobUsed += nDeptUsed
 
                     ' Only departments that GetDepartmentCapacity put in the fill dictionary
                     ' receive hours.
@@ -364,7 +368,7 @@ L0:
                 oJobRow("PlannedInRange") = cConverter.ToDec(nDeptPlannedInRange, 2)
                 oJobRow("PlannedOutsideRange") = cConverter.ToDec(nDeptPlannedOutsideRange, 2)
                 oJobRow("UnPlanned") = cConverter.ToDec(nDeptUnPlanned, 2)
-                oJobRow("Used") = cConverter.ToDec(nDeptUsed, 2)
+                oJobRow("Used") = cConverter.ToDec(nJobUsed, 2)
 
                 ' A 0.6 share is shown as 60 followed by %.
                 oJobRow("Percent") = cConverter.ToDec(nPercent * 100, 2) & "%"
