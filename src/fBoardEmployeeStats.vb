@@ -202,6 +202,7 @@ L0:
         UpdateStats()
 
 L0:
+        Working = False
         cConverter.ShowError(Err, "UpdateData")
 
     End Sub
@@ -257,12 +258,12 @@ L0:
         Else
             txtBonusHours.BackColor = IIf(cConverter.ToDbl(txtBonusHours.Text) > 0, Color.GreenYellow, Color.LightCoral)
         End If
-        If cConverter.ToDbl(txtClockedProductivity.Text) = 0 Then
+        If cConverter.ToDbl(txtAttendedHours.Text) = 0 Then
             txtClockedProductivity.BackColor = Color.FromKnownColor(KnownColor.Control)
         Else
             txtClockedProductivity.BackColor = IIf(cConverter.ToDbl(txtClockedProductivity.Text) >= 100, Color.GreenYellow, Color.LightCoral)
         End If
-        If cConverter.ToDbl(txtTaskEfficiency.Text) = 0 Then
+        If cConverter.ToDbl(txtTaskHours.Text) = 0 Then
             txtTaskEfficiency.BackColor = Color.FromKnownColor(KnownColor.Control)
         Else
             txtTaskEfficiency.BackColor = IIf(cConverter.ToDbl(txtTaskEfficiency.Text) >= 100, Color.GreenYellow, Color.LightCoral)
