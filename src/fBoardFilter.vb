@@ -32,6 +32,7 @@ Public Class fBoardFilter
                     ' IDs are matched as strings against the saved comma-separated list.
                     If Array.IndexOf(IDs, DR("ID").ToString) > -1 Then xND2.Checked = TRUE
                 Next
+                If xND.Nodes.Count > 0 Then lstEmployees_AfterCheck(lstEmployees, New TreeViewEventArgs(xND.Nodes(0)))
                 xND.Expand
             Next
         End With
