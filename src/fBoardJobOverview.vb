@@ -7,7 +7,7 @@ Public Class fBoardJobOverview
 
     Dim SortedField As String
     Dim SortedDescending As Boolean
-    Dim SQLOrderBy As String
+    Dim SQLOrderBy As String = "B.DateEntry ASC,B.Pos ASC"
 
     Dim JobData As New Dictionary(Of String, String)
 
@@ -81,7 +81,7 @@ Public Class fBoardJobOverview
         ' "Ford".
         lblVehicle.Text = Trim(XsysConverter.cConverter.ToStr(JobData("Vehicle")) & " " & XsysConverter.cConverter.ToStr(JobData("Model")))
 
-        If PB.OverviewJobID > 0 Then TasksTable = Job.GetPlannedTasks(PB.OverviewJobID, "B.DateEntry ASC,B.Pos ASC")
+        If PB.OverviewJobID > 0 Then TasksTable = Job.GetPlannedTasks(PB.OverviewJobID, SQLOrderBy)
 
         TaskCount = TasksTable.Rows.Count
 
@@ -173,13 +173,13 @@ Public Class fBoardJobOverview
                 If SortedDescending Then
                     ' Pos breaks ties between tasks on the same date.
                     If SortedField = "DateEntry" Then
-                        SQLOrderBy = "DateEntry DESC,Pos DESC"
+                        SQLOrderBy = "B.DateEntry DESC,B.Pos DESC"
                     Else
                         SQLOrderBy = SortedField & " DESC"
                     End If
                 Else
                     If SortedField = "DateEntry" Then
-                        SQLOrderBy = "DateEntry ASC,Pos ASC"
+                        SQLOrderBy = "B.DateEntry ASC,B.Pos ASC"
                     Else
                         SQLOrderBy = SortedField & " ASC"
                     End If
