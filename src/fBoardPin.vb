@@ -110,7 +110,7 @@ Public Class fBoardPin
             End If
         Else
             Dim lEmployeeID As Long = cConverter.ToLng(DBM.GetFieldValue("ID", "Employees", "PinCode='" & txtPin.Text.Replace("'", "''") & "' AND IsActive=1 AND IsDeleted=0", ""))
-            If lEmployeeID > 0 Then
+            If lEmployeeID > 0 AndAlso txtPin.Text <> "" Then
                 ReturnAccepted = lEmployeeID
                 Close()
                 Exit Sub
