@@ -26,7 +26,7 @@ Public Class fBoardSettings
         ' With time logging off these stay visible but cannot be edited. Their loaded values are
         ' still saved on OK.
         lblTimeLogTitle1.Enabled = TimeLogEnabled
-        numTimeLogMinTime.ReadOnly = Not TimeLogEnabled
+        numTimeLogMinTime.Enabled = TimeLogEnabled
         chkAnytimeRecording.Enabled = TimeLogEnabled
 
         chkAttendanceRequiredToRecord.Checked = PB.Settings.AttendanceRequiredToRecord
