@@ -43,6 +43,7 @@ Public Class fBoardTaskSplit
 
         Else
             Me.Close()
+            Return ReturnID
 
         End If
 
@@ -57,7 +58,9 @@ Public Class fBoardTaskSplit
         splitPanels.BackColor = PBFunc.GetTaskColor("", lSubTaskID, "")
         CompletedHours = Nothing
 
-        Me.ShowDialog(fOwner)
+        If Me.ShowDialog(fOwner) <> DialogResult.OK Then
+            SplitRatio = Nothing
+        End If
 
         LoadForm = SplitRatio
 
@@ -102,6 +105,7 @@ Public Class fBoardTaskSplit
                     Me.Close()
                 End If
             Else
+                Me.DialogResult = DialogResult.OK
                 Me.Close()
             End If
         Else
