@@ -82,11 +82,13 @@ Err_Handler:
     End Sub
 
     Public Sub LoadURL(ByVal url As String, Optional sRunScriptOnLoad As String = "")
+        Dim sPrevScript As String = RunScript
         Try
             RunScript = sRunScriptOnLoad
             WB.Navigate(url)
         Catch ex As Exception
-
+            RunScript = sPrevScript
+            ShowError(Err, "")
         End Try
     End Sub
 
