@@ -215,10 +215,10 @@ Public Class fCalculator
             dtRowDept.Item("Labour Total") = cConverter.ToCur(PlannedHours * dtRowDept.Item("Labour Rate"), False)
             dtRowDept.Item("Material Total") = cConverter.ToCur(PlannedHours * dtRowDept.Item("Material Rate"), False)
             dtRowDept.Item("Combined Total") = cConverter.ToCur(dtRowDept.Item("Labour Total") + dtRowDept.Item("Material Total"), False)
-            If PlannedCost > 0 Then
+            If PlannedCost > 0 AndAlso dtRowDept.Item("Labour Total") > 0 Then
                 ' Labour margin is one minus wages over labour total. For example, wages of 600
                 ' against a labour total of 800 give 1 - 0.75 = 0.25, shown as 25%. With no
-                ' planned cost the margin is set to 0.
+                ' planned cost or no labour total the margin is set to 0.
                 LabourMargin = cConverter.ToCur(((PlannedCost / dtRowDept.Item("Labour Total")) - 1) * -1, False)
             Else
                 LabourMargin = 0
