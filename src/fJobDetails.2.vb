@@ -151,6 +151,7 @@ Partial Public Class fJobDetails
         End If
 
         grdTasks.ReadOnly = False
+        Return True
 
 ErrorHandler:
         cConverter.ShowError(Err, "LoadForm")
@@ -308,6 +309,7 @@ ErrorHandler:
             TaskTable.Columns.Add("TargetHours", GetType(Double))
         Else
             Msg(Translate("There was a problem obtaining task values for this job") & "!" & ContactUsMsg, Translate("Task Values Error"), MsgIcon.Critical)
+            Working = False
             Return
         End If
 
