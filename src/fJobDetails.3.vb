@@ -107,8 +107,8 @@ Partial Public Class fJobDetails
         txtDaysToComplete.Text = cConverter.ToCur(nTotalHoursTarget / mGlobal.TargetHoursPerVehicle, False)
         ' TargetHoursPerVehicle must be non-zero, because Decimal division by zero throws. The
         ' text reads "days / whole days", for example 20 h at 8 per vehicle gives "2.50  /  "
-        ' followed by ToInt(2.5) + 1.
-        txtDaysToComplete.Text = txtDaysToComplete.Text & "  /  " & (cConverter.ToInt(nTotalHoursTarget / mGlobal.TargetHoursPerVehicle) + 1)
+        ' followed by 3, which is 2.5 rounded up.
+        txtDaysToComplete.Text = txtDaysToComplete.Text & "  /  " & cConverter.ToInt(Math.Ceiling(nTotalHoursTarget / mGlobal.TargetHoursPerVehicle))
     End Sub
 
     Private Sub chkDateIn_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkDateIn.CheckedChanged
@@ -386,7 +386,7 @@ ErrorHandler:
     Private Sub grdTasks_CellMouseLeave(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grdTasks.CellMouseLeave
         If e.RowIndex >= 0 Then
             If e.ColumnIndex = grdTasks.Columns("Done").Index Then
-                ToolTip2.Hide(grdTasks)
+                ToolTip2.Hide(Me)
             End If
         End If
     End Sub
