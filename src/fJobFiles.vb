@@ -46,6 +46,7 @@ Public Class fJobFiles
         butFileDelete.Visible = CanEditFiles
 
         RefreshView()
+        Return True
     End Function
 
     Private Sub fJobFiles_Load(sender As Object, e As EventArgs) Handles Me.Load
@@ -125,7 +126,7 @@ Public Class fJobFiles
                 ' in lower case.
                 If Not FilesToIgnore.Contains(GetFileNameOnly(vFiles(i)).ToLower) Then
                     oRow = .NewRow
-                    oRow.Item("Icon") = System.Drawing.Icon.ExtractAssociatedIcon(vFiles(i)).ToBitmap
+                    oRow.Item("Icon") = GetFileIconBitmap(vFiles(i))
                     oRow.Item("FilePath") = vFiles(i)
                     oRow.Item("FileName") = GetFileTitleOnly(vFiles(i))
                     If oGrid Is grdFiles Then
@@ -195,6 +196,15 @@ Public Class fJobFiles
         tmrRefreshInfo.Enabled = True
 
     End Sub
+
+    Private Function GetFileIconBitmap(ByVal sFile As String) As Bitmap
+        Dim oIcon As System.Drawing.Icon = System.Drawing.Icon.ExtractAssociatedIcon(sFile)
+        Try
+            Return oIcon.ToBitmap
+        Finally
+            oIcon.Dispose()
+        End Try
+    End Function
 
     Private Sub SetFilesState()
 
@@ -346,6 +356,10 @@ errHandler:
             End If
         Next
 
+        If sMsg <> "" Then
+            Msg(Translate("Could not delete the following file/s") & ":" & vbCrLf & sMsg, "", MsgIcon.Exclamation)
+        End If
+
         UpdateFilesGrid(grdFiles, JobFilesPath)
 
     End Sub
@@ -444,8 +458,18 @@ errHandler:
                     Else
                         ' RenameFile takes a bare name, so the renamed file stays in the same
                         ' folder.
+                        Err.Clear()
                         My.Computer.FileSystem.RenameFile(sPath, sNewFileName)
-                        grdFiles.CommitEdit(DataGridViewDataErrorContexts.CurrentCellChange)
+                        If Err.Number <> 0 Then
+                            Msg(Translate("Could not rename the file") & ":" & vbCrLf & Err.Description, "", MsgIcon.Exclamation)
+                            Err.Clear()
+                            e.Cancel = True
+                        Else
+                            grdFiles.CommitEdit(DataGridViewDataErrorContexts.CurrentCellChange)
+                            ' Set after CommitEdit, whose second pass must still find no file at the old path, and
+                            ' beside the old path as the folder listing wrote it, so info.xml matches after reload.
+                            grdFiles.Rows(e.RowIndex).Cells("FilePath").Value = sPath.Substring(0, Len(sPath) - Len(GetFileNameOnly(sPath))) & sNewFileName
+                        End If
                     End If
 
                 End If
@@ -462,6 +486,7 @@ errHandler:
 
         If e.ColumnIndex = grdFiles.Columns("FileName").Index Then
             ' A rename reloads the grid from disk so that FilePath holds the new name.
+            SaveGridXML()
             UpdateFilesGrid(grdFiles, JobFilesPath)
         End If
         SaveGridXML()
