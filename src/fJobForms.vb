@@ -28,8 +28,11 @@ Public Class fJobForms
             ' The page is chosen by the client hash and the job ID.
             Dim url As String = NetFunctions.PrepareURL("https://forms.jobportal.example/views/job_view.php?client_hash=" & Client.Hash & "&job_id=" & JobID, Nothing, False)
             Me.JobViewWB.LoadURL(url, "")
+            Return True
 
         End If
+
+        Return False
 
     End Function
 
@@ -58,6 +61,7 @@ Public Class fJobForms
     End Sub
 
     Public Sub RefreshView()
+        If Me.JobViewWB Is Nothing Then Exit Sub
         With Me.JobViewWB
             Browser.ExecuteScript(.WB, "refreshView()")
         End With
