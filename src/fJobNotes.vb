@@ -16,7 +16,7 @@ Public Class fJobNotes
         ParentJobForm = fParent
         JobID = lJobID
         ' Grids are only loaded for a positive JobID; otherwise they stay empty.
-        If JobID > 0 Then RefreshView()
+        If JobID > 0 Then RefreshView() : Return True
     End Function
 
     '//============================================================================================
@@ -214,6 +214,7 @@ Public Class fJobNotes
         SelNoteID = 0
         lstNoteDateTime.Value = Now()
         txtJobNote.Text = ""
+        chkCustomerVisibleNote.Checked = False
         lstNoteDateTime.Select()
     End Sub
 
