@@ -28,11 +28,12 @@ Public Class fJobPhotos
             ParentJobForm = fParent
             JobID = lJobID
             ItemData = DictionaryFromRSRow(DBM.OpenTable("*", "Jobs", "ID=" & lJobID, ""), 0)
-            ImportedJob = XsysConverter.cConverter.ToBool(ItemData("IsLocked"))
             If Not ItemData Is Nothing Then
+                ImportedJob = XsysConverter.cConverter.ToBool(ItemData("IsLocked"))
                 ' Editing is allowed when the job is not locked, or when its origin uses internal
                 ' images.
                 CanEditImages = (Not ImportedJob) Or Sync.UsingInternalImages(ItemData("OriginEMS"))
+                Return True
             End If
         End If
     End Function
@@ -171,8 +172,13 @@ L0:
     ''' LoadImages reads them once the thread has ended.
     ''' </summary>
     Private Sub PreLoadImages()
+        On Error GoTo L0
         ImageTable = New Dictionary(Of Integer, String)
         Images = Sync.GetJobImages(ItemData("OriginEMS"), ItemData("EstNum"), ItemData("JobNum"), JobID, , False)
+        ' Empty entries are dropped, so the thumbnails' positions, tags and ImageTable keys stay in step.
+        For i As Integer = Images.Count To 1 Step -1
+            If Images.Item(i) Is Nothing Then Images.Remove(i)
+        Next
 
         ImageCount = Images.Count
         If ImageCount > 0 Then
@@ -186,6 +192,7 @@ L0:
                 End If
             Next
         End If
+L0:
         ShowError(Err, "LoadImages")
     End Sub
 
@@ -202,6 +209,9 @@ L0:
         Next
 
         picPhoto.Visible = False
+        For iCtl As Integer = panThumbs.Controls.Count - 1 To 0 Step -1
+            panThumbs.Controls(iCtl).Dispose()
+        Next
         panThumbs.Controls.Clear()
         Images = Nothing
         ' These are reset so nothing still points at a disposed thumbnail.
