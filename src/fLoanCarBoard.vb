@@ -234,6 +234,8 @@ L0:
         GC.Collect()
 L0:
         If Err.Number <> 0 Then cConverter.ShowError(Err, "UpdateBoard")
+        panDateNav.Enabled = True
+        Board.Visible = True
     End Sub
 
 #End Region
@@ -243,6 +245,7 @@ L0:
 
     Private Sub CloseTaskInfo()
         tmrClosePopupInfo.Enabled = False
+        tmrCloseTooltip.Enabled = False
         panTaskInfo.Visible = False
     End Sub
 
@@ -341,9 +344,15 @@ L0:
                 ' Each flag gets a 16 x 16 swatch in its Color value, shared by its Top and Bottom
                 ' items.
                 Dim iconImg As Bitmap = New Bitmap(16, 16)
-                With Graphics.FromImage(iconImg)
-                    .FillRectangle(New SolidBrush(ColorTranslator.FromHtml(cConverter.ToStr(dr("Color")))), 0, 0, 16, 16)
-                End With
+                ' An unreadable stored colour leaves the swatch white, as in Manage Flags.
+                Dim flagColor As Color = Color.White
+                Try
+                    flagColor = ColorTranslator.FromHtml(cConverter.ToStr(dr("Color")))
+                Catch ex As Exception
+                End Try
+                Using g As Graphics = Graphics.FromImage(iconImg), br As New SolidBrush(flagColor)
+                    g.FillRectangle(br, 0, 0, 16, 16)
+                End Using
 
                 menuItem = New ToolStripMenuItem(cConverter.ToStr(dr("Label")), iconImg, AddressOf FlagTopSubMenuItem_Click,
                                                  "FlagTopSubMenuItem" & cConverter.ToLng(dr("ID")))
