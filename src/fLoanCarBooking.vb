@@ -160,10 +160,11 @@ Public Class fLoanCarBooking
         FormData("DateTimeReturn") = cConverter.ToDateStr(dtOut, "yyyy-MM-dd HH:mm:ss", "", Nothing)
 
         'save
-        ItemID = DBM.UpdateRSRow("ID=" & ItemID, "LoanCarsBoard", FormData, False, True)
+        Dim lSavedID As Long = DBM.UpdateRSRow("ID=" & ItemID, "LoanCarsBoard", FormData, False, True)
 
         'return and close
-        If ItemID > 0 Then
+        If lSavedID > 0 Then
+            ItemID = lSavedID
             ' If the save gives no positive ID, the form stays open with its entries.
             ReturnID = ItemID
             FormData("ID") = ReturnID
@@ -189,6 +190,7 @@ Public Class fLoanCarBooking
     End Sub
 
     Private Sub grdJobs_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles grdJobs.CellContentClick
+        If e.RowIndex < 0 Then Exit Sub
         UpdateJobDetails(cConverter.ToLng(grdJobs.Rows(e.RowIndex).Cells("ID").Value))
         panJobResults.Visible = False
     End Sub
