@@ -53,6 +53,7 @@ Public Class fLoanCarBooking2
             ItemData = DictionaryFromRSRow(DBM.OpenTable("*", "LoanCarsBoard", "ID=" & ItemID), 0)
             LoadFormData(Me, ItemData, "LoanCarsBoard")
             TaskID = cConverter.ToLng(ItemData.Item("TaskID"))
+            JobID = cConverter.ToLng(ItemData.Item("JobID"))
 
             dtTimePickup.Value = CDate(ItemData.Item("DateTimePickup"))
             dtTimeReturn.Value = CDate(ItemData.Item("DateTimeReturn"))
@@ -62,6 +63,9 @@ Public Class fLoanCarBooking2
             LoadFormData(Me, dDefaultData, "LoanCarsBoard")
             If dDefaultData.ContainsKey("TaskID") Then
                 TaskID = dDefaultData.Item("TaskID")
+            End If
+            If dDefaultData.ContainsKey("JobID") Then
+                JobID = dDefaultData.Item("JobID")
             End If
 
             ' Only when the caller supplies a pickup date is the pickup time reset to the work-day
@@ -154,10 +158,11 @@ Public Class fLoanCarBooking2
                 FormData.Item("TaskID") = TaskID
                 FormData.Item("DateTimePickup") = cConverter.ToDateStr(StartDateTime, "yyyy-MM-dd HH:mm:ss")
                 FormData.Item("DateTimeReturn") = cConverter.ToDateStr(EndDateTime, "yyyy-MM-dd HH:mm:ss")
-                ItemID = DBM.UpdateRSRow("ID=" & ItemID, "LoanCarsBoard", FormData)
+                Dim SavedID As Long = DBM.UpdateRSRow("ID=" & ItemID, "LoanCarsBoard", FormData)
 
                 ' If the save gives no ID, the dialog stays open so the entry is not lost.
-                If ItemID > 0 Then
+                If SavedID > 0 Then
+                    ItemID = SavedID
                     ReturnID = ItemID
                     FormData.Item("ID") = ReturnID
                     Me.Close()
