@@ -293,7 +293,16 @@ Public Class fLoanCars
                 ' the end.
                 butFlagDown.Enabled = (.Index < (FlagsTable.Rows.Count - 1))
                 txtFlagLabel.Text = .Cells("Label").Value.ToString
-                picFlagColor.BackColor = ColorTranslator.FromHtml(.Cells("Color").Value.ToString)
+                ' Empty, "Nothing", "Transparent" and unreadable values leave the swatch white.
+                picFlagColor.BackColor = Color.White
+                Dim sColor As String = .Cells("Color").Value.ToString
+                If sColor <> "" And sColor <> "Nothing" And sColor <> "Transparent" Then
+                    Try
+                        picFlagColor.BackColor = ColorTranslator.FromHtml(sColor)
+                    Catch ex As Exception
+                        picFlagColor.BackColor = Color.White
+                    End Try
+                End If
             End With
         End If
         '
