@@ -476,7 +476,7 @@ Partial Class fManageSublets
         Me.TextBox2.Font = New System.Drawing.Font("Open Sans", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TextBox2.ForeColor = System.Drawing.Color.Black
         Me.TextBox2.Location = New System.Drawing.Point(86, 383)
-        Me.TextBox2.MaxLength = 10
+        Me.TextBox2.MaxLength = 32767
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(161, 24)
         Me.TextBox2.TabIndex = 162
@@ -532,7 +532,7 @@ Partial Class fManageSublets
         Me.txtEmail.Font = New System.Drawing.Font("Open Sans", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtEmail.ForeColor = System.Drawing.Color.Black
         Me.txtEmail.Location = New System.Drawing.Point(86, 353)
-        Me.txtEmail.MaxLength = 10
+        Me.txtEmail.MaxLength = 32767
         Me.txtEmail.Name = "txtEmail"
         Me.txtEmail.Size = New System.Drawing.Size(161, 24)
         Me.txtEmail.TabIndex = 151
