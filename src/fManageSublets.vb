@@ -130,7 +130,7 @@ Public Class fManageSublets
                 FormatColumn(.Item("Employment"), 80, "NONE", DataGridViewContentAlignment.NotSet, -1, Translate("Employment"))
                 FormatColumn(.Item("PaidHoursPerWeek"), 55, "NONE", DataGridViewContentAlignment.NotSet, -1, Translate("Weekly Hours"))
                 FormatColumn(.Item("HourlyRate"), 55, FMTCurrency, DataGridViewContentAlignment.NotSet, -1, Translate("Hourly Rate"))
-                FormatColumn(.Item("BonusHourlyRate"), 5, FMTCurrency, DataGridViewContentAlignment.NotSet, -1, Translate("Bonus Rate"))
+                FormatColumn(.Item("BonusHourlyRate"), 55, FMTCurrency, DataGridViewContentAlignment.NotSet, -1, Translate("Bonus Rate"))
                 FormatColumn(.Item("SuperPercentage"), 55, "0.##;-0.##;#", DataGridViewContentAlignment.NotSet, -1, Translate("Super %"))
                 FormatColumn(.Item("Plannable"), 45, "NONE", DataGridViewContentAlignment.NotSet, -1, Translate("Plan"))
                 FormatColumn(.Item("Active"), 45, "NONE", DataGridViewContentAlignment.NotSet, -1, Translate("Active"))
