@@ -42,6 +42,7 @@ Partial Public Class fManageTasks
         Dim ratio As Decimal = cConverter.ToDec(DBM.ExecuteScalar("SELECT SUM(Ratio) FROM SubTasks WHERE TaskID=" & SelTask2ID & " AND IsGroup=0 AND ID<>" & SelSubTaskID, True, True), -1)
         If ratio > 0 Then ratio *= 100
         numSubTaskPercentage.Maximum = 100 - ratio
+        If numSubTaskPercentage.Maximum < 0 Then numSubTaskPercentage.Maximum = 0
         txtSubTaskName.Select()
     End Sub
 
@@ -102,6 +103,7 @@ Partial Public Class fManageTasks
         ' When the row goes away, the checkbox is re-enabled so that a new group task can be
         ' created.
         If DBM.DeleteRSRow("SubTasks", "ID=" & SelGroupSubTaskID, True, False) Then
+            SelGroupSubTaskID = 0
             panGroupTask.Visible = False
             chkGroupTask.Enabled = True
             chkGroupTask.Checked = False
