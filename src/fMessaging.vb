@@ -554,6 +554,7 @@ Public Class fMessaging
         Return
 
 ErrorHandler:
+        Me.Cursor = Cursors.Default
         cConverter.ShowError(Err, "")
     End Sub
 
