@@ -36,6 +36,7 @@ Public Class fMessenger
         FormLoaded = True
 
         Me.Show()
+        If Me.IsDisposed Then Exit Sub
 
         If Me.WindowState = FormWindowState.Minimized Then
             Me.WindowState = FormWindowState.Normal
@@ -60,7 +61,10 @@ Public Class fMessenger
         UserAccess = "N"
         UserAccess = UA.Messaging
         ' A user with "N" messaging access gets no window.
-        If UserAccess = "N" Then Me.Close()
+        If UserAccess = "N" Then
+            Me.Close()
+            Exit Sub
+        End If
 
         panMessages.Dock = DockStyle.Fill
 
@@ -344,6 +348,12 @@ Public Class fMessenger
         panMessages.SuspendLayout()
 
         If Not bAppendLatest And Not bAppendEarlier Then
+            For n As Integer = panMessages.Controls.Count - 1 To 0 Step -1
+                Dim oCtl As Control = panMessages.Controls(n)
+                Dim oFont As Font = oCtl.Font
+                oCtl.Dispose()
+                oFont.Dispose()
+            Next
             panMessages.Controls.Clear()
             GC.Collect()
             FirstMessageID = 0
@@ -640,10 +650,10 @@ Public Class fMessenger
             End If
         ElseIf e.KeyCode = Keys.Delete Then
             If txtQuickText.Text <> "" AndAlso UA.Messaging = "F" Then
-                sPh = txtQuickText.Text.Replace("'", "''")
+                sPh = txtQuickText.Text.Replace("'", "''").Replace("\", "\\").Replace("[", "\[").Replace("%", "\%").Replace("_", "\_")
                 ' Quotes are doubled for the SQL literal. The first template whose text matches is
                 ' the one deleted.
-                nID = cConverter.ToLng(DBM.GetFieldValue("ID", "MessageTemplates", "MessageType=" & 1 & " AND Message LIKE '" & sPh & "'", ""))
+                nID = cConverter.ToLng(DBM.GetFieldValue("ID", "MessageTemplates", "MessageType=" & 1 & " AND Message LIKE '" & sPh & "' ESCAPE '\'", ""))
                 If nID > 0 Then
                     If Msg(Translate("Delete this entry from the Quick Text Library?") & vbNewLine & vbNewLine & """" & txtQuickText.Text & """",
                            "", MsgIcon.Exclamation, Translate("Yes|No"), 0, True, Nothing, Nothing) = Translate("Yes") Then
@@ -675,7 +685,7 @@ Public Class fMessenger
 
     Private Sub SubmitChatMessage(Optional ByVal bAsOtherUser As Boolean = False)
 
-        If txtMessage.Text = "" Then Exit Sub
+        If txtMessage.Text = "" Or SelUserTiles.Count = 0 Then Exit Sub
 
         If chkSaveToLibrary.Checked Then
             ' Library entries hold at most 255 characters. A longer text aborts the whole send and
