@@ -110,7 +110,9 @@ Public Class fMsgBox
             sngSizeF = New SizeF(lblTitle.Width, 600)
             ' Measuring at the label's width with a height cap of 600 lets long titles wrap
             ' instead of widening the form.
-            sngNewSize = Graphics.FromHwnd(lblTitle.Handle).MeasureString(lblTitle.Text, lblTitle.Font, sngSizeF)
+            Using g As Graphics = Graphics.FromHwnd(lblTitle.Handle)
+                sngNewSize = g.MeasureString(lblTitle.Text, lblTitle.Font, sngSizeF)
+            End Using
             lblTitle.Height = sngNewSize.Height + sngYMargin
             lblTitle.Width = sngNewSize.Width + sngYMargin
 
@@ -121,7 +123,9 @@ Public Class fMsgBox
         'Calculate the required height if we have text 
         If sText <> "" Then
             sngSizeF = New SizeF(lblText.Width, 600)
-            sngNewSize = Graphics.FromHwnd(lblText.Handle).MeasureString(lblText.Text, lblText.Font, sngSizeF)
+            Using g As Graphics = Graphics.FromHwnd(lblText.Handle)
+                sngNewSize = g.MeasureString(lblText.Text, lblText.Font, sngSizeF)
+            End Using
             lblText.Height = sngNewSize.Height + sngYMargin
             lblText.Width = sngNewSize.Width + sngYMargin
         End If
