@@ -680,7 +680,8 @@ L0:
 
         ' Used to keep currency amounts updated in the edit view as changes are made
         Dim decClaimable As Decimal = ToDec(txtLabourClaimed.Text, -1)
-        ' In the edit view, entitlement comes from LabourClaimed alone. A trailing "%" makes the
+        If grdPayroll.SelectedRows.Count = 1 Then decClaimable += ToDec(grdPayroll.SelectedRows(0).Cells("LabourAdjustment").Value, -1)
+        ' In the edit view, entitlement comes from LabourClaimed plus the run's labour adjustment. A trailing "%" makes the
         ' input a percentage of that entitlement; otherwise it is dollars. For example, claimable
         ' 1000 and pay 40% give 400. An input of "10%" adds 40, making the total 440, and super of
         ' 10% on that is 44.
@@ -789,7 +790,7 @@ L0:
     End Sub
 
     Private Sub butPayrollAdd_Click(sender As Object, e As EventArgs) Handles butPayrollAdd.Click
-        Dim lEmployeeID As Long
+        Dim lEmployeeID, lNewPayrollID, lLastPayrollID As Long
         Dim iNumberRunsProcessed As Integer = 0
 
         ' Cycle through rows, and for any that are checked, process their pay - note if they've already been part
@@ -802,13 +803,15 @@ L0:
 
                 ' Each ticked employee is registered separately. A failure shows a message and the
                 ' loop moves on to the next row.
-                If RegisterPay(lEmployeeID, oRow) > 0 Then
+                lNewPayrollID = RegisterPay(lEmployeeID, oRow)
+                If lNewPayrollID > 0 Then
                     iNumberRunsProcessed += 1
+                    lLastPayrollID = lNewPayrollID
                 End If
             End If
         Next
 
-        If iNumberRunsProcessed > 0 Then UpdateGrids(0, lEmployeeID)
+        If iNumberRunsProcessed > 0 Then UpdateGrids(0, lLastPayrollID)
 
     End Sub
 
