@@ -48,8 +48,10 @@ Public Class fPopup
     Private Sub butOk_Click(sender As Object, e As EventArgs) Handles butOk.Click
         Select Case FormLayout
             Case "SubTask"
-                ReturnObject = lstCombo.SelectedValue.ToString
-                WriteReg("PrintExtraSubTaskID", ReturnObject, "Software\BririFen 2", mSystem.RegistryRootTypes.HKCU)
+                If lstCombo.SelectedValue IsNot Nothing Then
+                    ReturnObject = lstCombo.SelectedValue.ToString
+                    WriteReg("PrintExtraSubTaskID", ReturnObject, "Software\BririFen 2", mSystem.RegistryRootTypes.HKCU)
+                End If
             Case "Printer"
                 ReturnObject = lstCombo.Text.ToString
                 WriteReg("DefaultPrinter", ReturnObject, "Software\BririFen 2", mSystem.RegistryRootTypes.HKCU)
