@@ -218,7 +218,6 @@ Public Class fReports
                 butCheckAll.Visible = False
                 butCheckNone.Visible = False
             End If
-            UpdateData()
         End If
 
         ' Each report change clears every option and the grouping list, so a ticked option never
@@ -259,6 +258,8 @@ Public Class fReports
 
         ' This runs after the reset above, so Pay Percentage starts with production data ticked.
         If ClickedReportType Is rbPayPercentage Then chkOption1.Checked = True
+
+        If ClickedReportType.Checked Then UpdateData()
 
     End Sub
 
@@ -553,6 +554,8 @@ Public Class fReports
             Next
 
         End If
+
+        Exit Sub
 
 ErrorHandler:
             ShowError(Err, "UpdateDataGrid")
