@@ -28,9 +28,9 @@ Public Class fSendSMS
 
     Private Sub fSendSMS_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
         If RetrievedJobID > 0 Then
-            txtJobSearch.Focus()
-        Else
             txtMessage.Focus()
+        Else
+            txtJobSearch.Focus()
         End If
     End Sub
 
