@@ -214,7 +214,7 @@ Partial Public Class fSettings
 
         '16. Ints
         If Client.SubscriptionKey = "" Then
-            TabsSetup.TabPages(1).Select()
+            TabsSetup.SelectedTab = TabsSetup.TabPages(1)
         End If
 
     End Sub
