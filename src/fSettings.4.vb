@@ -248,6 +248,9 @@ Error_Handler:
 			For Each iRow As DataGridViewRow In grdFiles.SelectedRows
 				If Not DeleteFile(CStr(iRow.Cells("FilePath").Value)) Then sFilesNotDeleted = CStr(sFilesNotDeleted & iRow.Cells("FilePath").Value & ControlChars.CrLf)
 			Next
+			If sFilesNotDeleted <> "" Then
+				Msg(Translate("Could not delete the following file/s") & ":" & ControlChars.CrLf & sFilesNotDeleted, , MsgIcon.Exclamation)
+			End If
 			UpdateFilesGrid()
 		End If
 	End Sub
