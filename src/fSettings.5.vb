@@ -134,6 +134,8 @@ Partial Public Class fSettings
 
         If mData.ValidEntry(txtClientCode, mTranslate.Translate("Client Code")) Then
 
+            If Not BusinessHoursValid(panOfficeHours) OrElse Not BusinessHoursValid(panProductionHours) Then Exit Sub
+
             ' An unusable sync path only produces a warning. The settings are still saved below.
             If QuotingSoftware <> "" AndAlso Not mGlobal.Sync.DataPathValid(QuotingSoftware, txtDataPath.Text) Then
 
@@ -321,6 +323,22 @@ Partial Public Class fSettings
         Next
 
     End Sub
+
+
+    Private Function BusinessHoursValid(ByVal pPanel As Panel) As Boolean
+        Dim Days As Dictionary(Of String, Boolean) = Nothing
+        Dim FromTimes As Dictionary(Of String, String) = Nothing
+        Dim ToTimes As Dictionary(Of String, String) = Nothing
+        Dim Hours As Dictionary(Of String, Double) = Nothing
+        Dim DayCount As Decimal
+        Dim HourCount As Decimal
+
+        SetBusinessHours(pPanel, Days, FromTimes, ToTimes, Hours, DayCount, HourCount)
+        For Each Key As String In Days.Keys
+            If Days(Key) AndAlso (Not Hours.ContainsKey(Key) OrElse Hours(Key) <= 0) Then Return False
+        Next
+        Return True
+    End Function
 
 
     Private Sub butCancel_Click(sender As Object, e As EventArgs) Handles butCancel.Click
