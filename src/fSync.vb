@@ -15,9 +15,9 @@ Public Class fSync
     '(EVENT:Form - Request to close form)
     Private Sub fSync_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         tmrWait.Enabled = False
-        ' A close is refused only while WantToClose is set. The timer is stopped on every close
+        ' A close is refused only while a sync is in progress. The timer is stopped on every close
         ' attempt, even one that is cancelled.
-        e.Cancel = WantToClose
+        e.Cancel = SyncInProgress
     End Sub
 
     Public Sub StartSync(ByRef fOwner As Form, Optional ByVal bEnableTimers As Boolean = False, Optional ByVal bSyncOpenJobsOnly As Boolean = True)
@@ -35,15 +35,16 @@ Public Class fSync
         Me.Icon = My.Resources.ppicon
 
         'Check that data path is ok
-        If Sync.DataPathValid("", "") = False Then Me.Close()
+        If Sync.DataPathValid("", "") = False Then Me.Close() : Exit Sub
 
         'Is there a sync already going on?
         GetServerMessage()
         If ServerMessage = "SYNC" Then
-            If Msg(Translate("Another sync is in progress") & "! " & Translate("Are you sure you want to continue") & "?", "", MsgIcon.Question, Translate("Yes|No"), 5, True, Nothing, Nothing) = Translate("No") Then Me.Close()
+            If Msg(Translate("Another sync is in progress") & "! " & Translate("Are you sure you want to continue") & "?", "", MsgIcon.Question, Translate("Yes|No"), 5, True, Nothing, Nothing) = Translate("No") Then Me.Close() : Exit Sub
         ElseIf ServerMessage <> "" Then
             Msg(Translate("Cannot sync right now") & "! " & Translate("Server responded with") & " " & ServerMessage, "", MsgIcon.None, "Ok", 0, True, Nothing, Nothing)
             Me.Close()
+            Exit Sub
         End If
 
         Me.Text = " " & Translate("Synchronising with") & " " & QuotingSoftware
@@ -93,6 +94,7 @@ Public Class fSync
         Dim iInserted As Long
         Dim lResult As Long
         Dim lImageResult As Long
+        Dim bStepFailed As Boolean = False
 
 
         Me.Cursor = Cursors.WaitCursor
@@ -107,6 +109,7 @@ Public Class fSync
         HighlightLabel(picStatusJobs, lblUpdateJobs)
         lResult = Sync.SyncJobs(iUpdated, iInserted, True)
         ConfirmLabel(picStatusJobs, lblUpdateJobs, lResult)
+        If lResult = -1 Then bStepFailed = True
         lblUpdateJobs.Text = lblUpdateJobs.Text & "  (" & iUpdated & " " & Translate("updated") & ", " & iInserted & " " & Translate("inserted") & ")"
         ' A close request is only acted on between steps; the step already running always finishes
         ' first.
@@ -116,6 +119,7 @@ Public Class fSync
         HighlightLabel(picStatusNotes, lblUpdateNotes)
         lResult = Sync.SyncNotes(iUpdated, iInserted, True)
         ConfirmLabel(picStatusNotes, lblUpdateNotes, lResult)
+        If lResult = -1 Then bStepFailed = True
         lblUpdateNotes.Text = lblUpdateNotes.Text & "  (" & iUpdated & " " & Translate("updated") & ", " & iInserted & " " & Translate("inserted") & ")"
         If WantToClose = True Then GoTo Finished
 
@@ -139,7 +143,7 @@ Public Class fSync
         Sync.ResetAutoSync()
 
         'Show the timestamp of the sync and put it to our local db
-        If lResult <> -1 And lImageResult <> -1 Then
+        If bStepFailed = False And lResult <> -1 And lImageResult <> -1 Then
             LastSync = cConverter.ToDateStr(Now, "yyyy-MM-dd HH:mm:ss", "", Nothing)
             DBM.Field("LastSync", Nothing, Nothing) = LastSync
             fMain.RefreshLastSync()
