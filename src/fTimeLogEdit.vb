@@ -249,10 +249,11 @@ Public Class fTimeLogEdit
 
 
         'save the record
-        Me.ItemID = DBM.UpdateRSRow("ID=" & Me.ItemID, Me.ActiveTableName, Updates, False, True)
+        Dim lSavedID As Long = DBM.UpdateRSRow("ID=" & Me.ItemID, Me.ActiveTableName, Updates, False, True)
         ' A new record is saved with "ID=0"; a returned ID above 0 means the save worked,
         ' otherwise the dialog stays open.
-        If Me.ItemID > 0 Then
+        If lSavedID > 0 Then
+            Me.ItemID = lSavedID
 
             'update parent task element and job status (if task)
             If (TimeLogType = TimeLogTypes.Tasks) Then
