@@ -1374,9 +1374,9 @@ Partial Class fUsers
         Me.tblForms.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 25.0!))
         Me.tblForms.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 25.0!))
         Me.tblForms.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 25.0!))
-        Me.tblForms.Controls.Add(Me.RadioButton2, 0, 0)
+        Me.tblForms.Controls.Add(Me.RadioButton2, 1, 0)
         Me.tblForms.Controls.Add(Me.RadioButton9, 3, 0)
-        Me.tblForms.Controls.Add(Me.RadioButton11, 1, 0)
+        Me.tblForms.Controls.Add(Me.RadioButton11, 2, 0)
         Me.tblForms.Controls.Add(Me.RadioButton12, 0, 0)
         Me.tblForms.Dock = System.Windows.Forms.DockStyle.Fill
         Me.tblForms.Location = New System.Drawing.Point(115, 78)
