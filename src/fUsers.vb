@@ -67,6 +67,10 @@ Public Class fUsers
 
 		dtUsers = DBM.OpenTable("*", "Users", "IsLocked=0", "Username")
 
+		SelUserTile = Nothing
+		Do While panUsers.Controls.Count > 0
+			panUsers.Controls(0).Dispose()
+		Loop
 		panUsers.Controls.Clear()
 
 		With dtUsers
@@ -121,9 +125,9 @@ Public Class fUsers
 			If SelUserTile IsNot Nothing Then
 				SelUserTile.Selected = False
 			End If
+			SelUserTile = oTile
 			If oTile IsNot Nothing Then
 				SelUserID = oTile.ID
-				SelUserTile = oTile
 				SelUserTile.Selected = True
 			End If
 
