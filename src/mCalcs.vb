@@ -410,7 +410,7 @@ Err:
     Else
       ' Without an explicit list, only non-administrative departments with a plannable employee
       ' are used; an explicit sDeptIDs list is used as given.
-      rDepartments = DBM.OpenTable("*", "Departments [D]", "D.IsAdministrative=0 AND D.ID IN (SELECT DISTINCT E.DeptID FROM Employees [E] WHERE E.ID IN (" & sEmployeeIDs & "))", "")
+      rDepartments = DBM.OpenTable("*", "Departments [D]", "D.IsAdministrative=0 AND D.ID IN (SELECT DISTINCT E.DeptID FROM Employees [E] WHERE E.ID IN (" & IIf(sEmployeeIDs = "", "NULL", sEmployeeIDs) & "))", "")
     End If
     Dim rEmployees As DataTable = GetEmployeeEfficiencies(sEmployeeIDs, dtFrom, dtTo, False, False)
 
@@ -831,9 +831,10 @@ Err:
         dtRounded = tsRounded1
       End If
     End If
-    ' Only the time of day is taken from the rounded value and put on the original date. Rounding
-    ' 23:53 up to the next 00:00 therefore gives 00:00 of the same day.
-    Return New Date(dtDateTime.Year, dtDateTime.Month, dtDateTime.Day, dtRounded.Hour, dtRounded.Minute, dtRounded.Second)
+    ' The time of day is taken from the rounded value and put on the original date, moved by any
+    ' day the rounding crossed. Rounding 23:53 up to the next 00:00 therefore gives 00:00 of the
+    ' next day.
+    Return New Date(dtDateTime.Year, dtDateTime.Month, dtDateTime.Day, dtRounded.Hour, dtRounded.Minute, dtRounded.Second).AddDays((dtRounded.Date - ToDate(dtDateTime, "HH:mm").Date).Days)
   End Function
 
   Public Sub StartMeasuringTime(ByVal sFunctionName As String)
