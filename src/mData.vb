@@ -37,7 +37,7 @@ Module mData
         Next
 
 PROC_EXIT:
-        End
+        Exit Sub
 
 PROC_ERR:
         cConverter.ShowError(Err, "ReadDBF")
@@ -119,6 +119,7 @@ PROC_ERR:
 
             If dtSchema IsNot Nothing Then
                 'Get datatype of field
+                iNoOfChars = 0
                 oCol = dtSchema.Columns(sTag)
                 sDataType = oCol.DataType.ToString
                 iNoOfChars = oCol.MaxLength
