@@ -232,6 +232,7 @@ Module mForms
       For I As Integer = 0 To UBound(sNames)
         dData(sNames(I)) = oKey.GetValue(sNames(I))
       Next
+      oKey.Close()
     End If
 
     Return dData
@@ -547,6 +548,15 @@ LocalError:
       tDateTemplate = DateTemplates(fForm.Name)
       lstDateFrom.Value = tDateTemplate.DateFrom
       lstDateTo.Value = tDateTemplate.DateTo
+      '-THE SAVED ITEM MAY BELONG TO AN EARLIER INSTANCE, SO MATCH IT BY NAME IN THIS FORM'S MENU
+      If tDateTemplate.DateMenuItem IsNot Nothing AndAlso oDefaultMenuItem IsNot Nothing AndAlso oDefaultMenuItem.Owner IsNot Nothing AndAlso tDateTemplate.DateMenuItem.Name <> "" Then
+        Dim oFound() As ToolStripItem = oDefaultMenuItem.Owner.Items.Find(tDateTemplate.DateMenuItem.Name, True)
+        If oFound.Length > 0 AndAlso TypeOf oFound(0) Is ToolStripMenuItem Then
+          tDateTemplate.DateMenuItem = DirectCast(oFound(0), ToolStripMenuItem)
+        Else
+          tDateTemplate.DateMenuItem = oDefaultMenuItem
+        End If
+      End If
     Else  '-NO DATE SELECTION, USE FIRST MENUITEM
       '-SO, FALL BACK POSITION. NEVER PICKED A DATE SO JUST SHOW THE FIRST DATE VALUE
       tDateTemplate.DateMenuItem = oDefaultMenuItem
