@@ -369,7 +369,7 @@ Module mGlobal
         Return ""
     End Function
     Public Function OpenConnection(Optional bConnectionTest As Boolean = False) As String
-        On Error Resume Next
+        On Error GoTo L0
         Dim sResult As String = ""
         If bConnectionTest And DBM.ConnectedOk Then DeRegisterComputer()
         DBM.ServerProvider = SQL.Client
@@ -387,6 +387,7 @@ Module mGlobal
             Return sResult
         End If
         If DBM.ConnectedOk Then
+            RemoveHandler DBM.DataUpdated, AddressOf DatabaseUpdated
             AddHandler DBM.DataUpdated, AddressOf DatabaseUpdated
             DBM.Version = ToDec(DBM.Field("DBVersion"), -1)
             DBMVersion = DBM.Version
@@ -432,6 +433,8 @@ Module mGlobal
         ErrorType = ErrorTypes.ETNone
         DeleteFile(KillFile)
         Return ""
+L0:     ErrorType = ErrorTypes.ETConnection
+        Return Err.Description
     End Function
     Public Sub CloseConnection()
         On Error Resume Next
@@ -681,7 +684,7 @@ L0:     ShowError(Err, "TableFromDictionary")
         Dim rRandom As New Random()
         Dim i As Integer
         Dim sString As String = ""
-        For i = 0 To iLength
+        For i = 0 To iLength - 1
             sString &= Chr(CInt(Int(rRandom.NextDouble() * 26 + 65)))
         Next
         Return sString
