@@ -47,15 +47,17 @@ Module mSystem
 
         On Error GoTo EH
 
+        Dim oKey As RegistryKey = Nothing
+
         If bRoot = RegistryRootTypes.HKCU Then
-            Registry.CurrentUser.OpenSubKey(sPath, True).DeleteValue(sName)
-            Registry.CurrentUser.Close()
+            oKey = Registry.CurrentUser.OpenSubKey(sPath, True)
         Else
-            Registry.LocalMachine.OpenSubKey(sPath, True).DeleteValue(sName)
-            Registry.CurrentUser.Close()
+            oKey = Registry.LocalMachine.OpenSubKey(sPath, True)
         End If
+        oKey.DeleteValue(sName)
 
 EH:
+        If oKey IsNot Nothing Then oKey.Close()
         ' Error 5 is cleared without a message. Any other error is reported.
         If Err.Number = 5 Then
             Err.Clear()
@@ -374,7 +376,7 @@ EH:
             ' ",REFRESH,RELOAD". The NOT LIKE test skips rows that already hold that text, so
             ' sending "REFRESH" twice leaves ",REFRESH" unchanged. Single quotes are doubled to
             ' keep the text inside the SQL literal.
-            DBM.ExecuteNonQuery("UPDATE LoggedOn SET Message=ISNULL(Message,'')+'," & Replace(networkMessage, "'", "''") & "' WHERE " & LocationClause & " AND Message NOT LIKE '%," & Replace(networkMessage, "'", "''") & "%'", True, True)
+            DBM.ExecuteNonQuery("UPDATE LoggedOn SET Message=ISNULL(Message,'')+'," & Replace(networkMessage, "'", "''") & "' WHERE " & LocationClause & " AND ISNULL(Message,'') NOT LIKE '%," & Replace(networkMessage, "'", "''") & "%'", True, True)
         End If
 
     End Sub
