@@ -223,8 +223,8 @@ Module mTranslate
             ' Late binding is used to reach the Items collection.
             With CObj(oContainer)
                 For lLoop = 0 To .Items.Count - 1
-                    ' Separators are skipped because they cannot be cast to ToolStripMenuItem.
-                    If .Items(lLoop).GetType.ToString <> "System.Windows.Forms.ToolStripSeparator" Then
+                    ' Separators and other items are skipped because they cannot be cast to ToolStripMenuItem.
+                    If TypeOf .Items(lLoop) Is ToolStripMenuItem Then
                         oMenuItem = CType(.Items(lLoop), ToolStripMenuItem)
                         With oMenuItem
                             sText = cConverter.ToStr(.Text)
@@ -252,7 +252,7 @@ Module mTranslate
 
                     With CObj(oControl)
                         For lLoop = 0 To .Items.Count - 1
-                            If .Items(lLoop).GetType.ToString <> "System.Windows.Forms.ToolStripSeparator" Then
+                            If TypeOf .Items(lLoop) Is ToolStripMenuItem Then
                                 oMenuItem = CType(.Items(lLoop), ToolStripMenuItem)
                                 With oMenuItem
                                     sText = cConverter.ToStr(.Text)
@@ -328,7 +328,7 @@ Label005:
 
         For lLoop As Integer = 0 To oParentMenuItem.DropDownItems.Count - 1
 
-            If Not (oParentMenuItem.DropDownItems(lLoop).GetType.ToString = "System.Windows.Forms.ToolStripSeparator") Then
+            If TypeOf oParentMenuItem.DropDownItems(lLoop) Is ToolStripMenuItem Then
                 With CType(oParentMenuItem.DropDownItems(lLoop), ToolStripMenuItem)
                     sText = cConverter.ToStr(.Text)
                     If sText <> "" And Not IsNumeric(sText) Then
