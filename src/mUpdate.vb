@@ -646,7 +646,7 @@ Module mUpdate
                     ' matching values get 0 through ISNULL. IsAdministrative was added in this
                     ' step with default 0, so at this point every department counts.
                     DBM.ExecuteNonQuery("UPDATE Jobs SET LabourTotal=ISNULL((SELECT SUM(Amount) FROM TaskValues [TV],Tasks [T],Departments [D] WHERE TV.JobID=Jobs.ID AND TV.TaskID=T.ID AND T.DeptID=D.ID AND D.IsAdministrative=0),0)", True, True)
-                    DBM.ExecuteNonQuery("UPDATE Jobs SET SubletTotal=ISNULL((SELECT SUM(Amount) FROM TaskValues [TV],Tasks [T],Departments [D] WHERE TV.JobID=Jobs.ID AND TV.TaskID=T.ID AND T.Code='SUBLET'),0)", True, True)
+                    DBM.ExecuteNonQuery("UPDATE Jobs SET SubletTotal=ISNULL((SELECT SUM(Amount) FROM TaskValues [TV],Tasks [T] WHERE TV.JobID=Jobs.ID AND TV.TaskID=T.ID AND T.Code='SUBLET'),0)", True, True)
 
                 Case 2.16
                     ' TimeLogMinTime is raised to at least 60. Values that are already 60 or more
