@@ -13,6 +13,21 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Public Sub UpdateRSRowByADateUpdatesWithoutQueuingAnotherRowsID()
+        Dim db As cDatabase = mGlobal.DBM
+        Dim d As New Dictionary(Of String, String) From {{"DateEntry", "2031-02-03"}, {"Reason", "Closed"}, {"IsPaid", "0"}}
+        Dim leaveID As Long = db.UpdateRSRow("", "CompanyLeave", d, False, False)
+        Assert.True(leaveID > 0)
+        db.UpdateRSRow("", "Departments", New Dictionary(Of String, String) From {{"Label", "Glass"}}, False, False)
+        Dim lLastQueued As Long = CLng(db.GetFieldValue("MAX(ID)", "CloudQueue"))
+        ' Blocking the day again updates it by its date, as fSettings does.
+        d("Reason") = "Stocktake"
+        Assert.True(db.UpdateRSRow("DateEntry='2031-02-03'", "CompanyLeave", d, False, False) > 0)
+        Assert.Equal("Stocktake", db.GetFieldValue("Reason", "CompanyLeave", "ID=" & leaveID))
+        Assert.Equal(0, db.RecordCount("CloudQueue", "TableName='CompanyLeave' AND ID>" & lLastQueued & " AND RowID<>'" & leaveID & "'"))
+    End Sub
+
+    <Fact>
     Public Sub ConfigValueReadsAndWrites()
         mGlobal.DBM("BusinessEmail") = "office@example.com"
         Assert.Equal("office@example.com", mGlobal.DBM("businessemail"))

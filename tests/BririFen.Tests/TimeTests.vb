@@ -76,6 +76,12 @@ Public Class TimeTests
     End Sub
 
     <Fact>
+    Public Sub ClockTimeRoundedUpToMidnightFallsOnTheNextDay()
+        ' 23:53 on a 15 minute step (7 down) rounds up to the midnight that follows it.
+        Assert.Equal(New Date(2024, 3, 5, 0, 0, 0), mCalcs.RoundTime(New Date(2024, 3, 4, 23, 53, 0), 15, 7))
+    End Sub
+
+    <Fact>
     Public Sub TaskClockOnThenOffWritesOneTaskLog()
         Dim lEmp As Long = AddEmployee("Clock Task", "H")
         Dim lTask As Long = DBM.UpdateRSRow("ID=0", "NCTasks", New Dictionary(Of String, String) From {{"Label", "Workshop cleaning"}, {"Color", "#FF0000"}}, False, True)
