@@ -120,6 +120,40 @@ Public Class SyncTests
     End Sub
 
     <Fact>
+    Public Sub PanelNPaintSkipsAQuoteFileWithoutItsDetailAndImportsTheOthers()
+        Dim sFolder As String = Path.Combine(Fx.Folder, "PanelNPaintPartial")
+        Directory.CreateDirectory(sFolder)
+        File.WriteAllText(Path.Combine(sFolder, "7311.xml"), "<Quote><QuoteDetail><EstNum>7311</EstNum><JobNum>7311</JobNum><Status>O</Status><Customer>Tama Rewi</Customer></QuoteDetail>" &
+                          "<QuoteItemsDetail><TaskCode>REF</TaskCode><Amount>150</Amount></QuoteItemsDetail></Quote>")
+        ' a file the estimating system left half written: item lines but no detail
+        File.WriteAllText(Path.Combine(sFolder, "7312.xml"), "<Quote><QuoteItemsDetail><TaskCode>REF</TaskCode><Amount>90</Amount></QuoteItemsDetail></Quote>")
+        Configure("PanelNPaint", sFolder)
+        Dim boxes = Synchronise()
+        Assert.DoesNotContain(boxes, Function(b) b.Contains("rror"))
+        Dim j As DataRow = Job("7311", "PNP")
+        Assert.Equal("Tama Rewi", j("Customer"))
+        Assert.Equal({"REF=150"}, Figures(j("ID")))
+    End Sub
+
+    <Fact>
+    Public Sub PanelNPaintTakesAnEditedNoteWhoseNewTextHoldsAPercentSign()
+        Dim sFolder As String = Path.Combine(Fx.Folder, "PanelNPaintEdited")
+        Directory.CreateDirectory(sFolder)
+        Dim sQuote As String = "<Quote><QuoteDetail><EstNum>7321</EstNum><JobNum>7321</JobNum><Status>O</Status><Customer>Lee Wong</Customer></QuoteDetail>" &
+                               "<QuoteNotesDetail><EstNum>7321</EstNum><Created>2024-05-07 10:00:00</Created><Details>{0}</Details></QuoteNotesDetail></Quote>"
+        File.WriteAllText(Path.Combine(sFolder, "7321.xml"), String.Format(sQuote, "Discount 10% pending approval"))
+        Configure("PanelNPaint", sFolder)
+        Synchronise()
+        Dim j As DataRow = Job("7321", "PNP")
+        Assert.Equal("Discount 10% pending approval", DBM.GetFieldValue("Details", "Notes", "JobID=" & j("ID")))
+        ' the estimator shortens the note in the estimating system
+        File.WriteAllText(Path.Combine(sFolder, "7321.xml"), String.Format(sQuote, "Discount 10%"))
+        Dim boxes = Synchronise()
+        Assert.DoesNotContain(boxes, Function(b) b.Contains("rror"))
+        Assert.Equal("Discount 10%", DBM.GetFieldValue("Details", "Notes", "JobID=" & j("ID")))
+    End Sub
+
+    <Fact>
     Public Sub SyncWithAnUnusablePathReturnsAndImportsNothing()
         Configure("PanelNPaint", "")
         Dim nJobs As Integer = DBM.RecordCount("Jobs")
