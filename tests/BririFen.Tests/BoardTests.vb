@@ -113,6 +113,56 @@ Public Class BoardTests
         CloseBoard(board)
     End Sub
 
+    ''' <summary>A task given to an employee of weighting 0 (as fEmployee's Weighting box allows) with Auto Size Task on lands on the board at its charged hours.</summary>
+    <Fact>
+    Public Sub AutoSizedTaskOfAnEmployeeWithZeroWeightingIsAddedToTheBoard()
+        Dim lEmp, lBoardID As Long
+        Dim board As fBoard = Fx.BoardWithTask("BW0", 2D, lEmp, lBoardID)
+        DBM.ExecuteNonQuery("UPDATE Employees SET Weighting=0 WHERE ID=" & lEmp, True, True)
+        Dim r As DataRow = DBM.SelectFirstRow(DBM.OpenTable("*", "Board", "ID=" & lBoardID, ""))
+        Dim te As PPControls.TaskElement = PBFunc.CreateTaskElementManually(0, CLng(r("TaskID")), CLng(r("SubTaskID")), CLng(r("JobID")), 3, 3, 0, False, "BW0", "Spray", Drawing.Color.Orange, False)
+        te.ParentID = lEmp : te.DayDate = board.Board.RowByID(lEmp).Column(1).DayDate
+        Dim bAutoSize As Boolean = PB.Settings.AutoSizeTask
+        PB.Settings.AutoSizeTask = True
+        Dim lID As Long
+        Try
+            lID = Fx.WithBoxesClosed(Function() PBFunc.AddTaskToBoard(0, te, 0D))
+        Finally
+            PB.Settings.AutoSizeTask = bAutoSize
+        End Try
+        Assert.True(lID > 0)
+        Assert.Equal(3D, CDec(DBM.GetFieldValue("ExpectedHours", "Board", "ID=" & lID)))
+        CloseBoard(board)
+    End Sub
+
+    ''' <summary>Splitting half-way a task with completed hours but none claimed (as Shrink to Recorded Time leaves one) writes no negative claimed or entitled hours.</summary>
+    <Fact>
+    Public Sub SplittingACompletedUnclaimedTaskWritesNoNegativeClaimedHours()
+        Dim lEmp, lBoardID As Long
+        Dim board As fBoard = Fx.BoardWithTask("BS1", 6D, lEmp, lBoardID)
+        Dim lJob As Long = CLng(DBM.GetFieldValue("JobID", "Board", "ID=" & lBoardID))
+        DBM.ExecuteNonQuery("UPDATE Board SET CompletedHours=5 WHERE ID=" & lBoardID, True, True)
+        Dim tmr As New Timer With {.Interval = 250}
+        AddHandler tmr.Tick, Sub()
+                                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                     If f.Name = "fBoardTaskSplit" Then CType(ProgramFixture.Find(f, "butOk"), Button).PerformClick()
+                                     If f.Name = "fMsgBox" Then CType(If(ProgramFixture.Find(f, "btnNo"), ProgramFixture.Find(f, "btnOk")), Button).PerformClick()
+                                 Next
+                             End Sub
+        tmr.Start()
+        board.Board_Task_MouseDown(board.Board.RowByID(lEmp).Column(1).TaskByID(lBoardID), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        board.SplitMenuItem.PerformClick()
+        tmr.Stop()
+
+        Dim dt As DataTable = DBM.OpenTable("ClaimedHours,EntitledHours", "Board", "JobID=" & lJob, "ID")
+        Assert.Equal(2, dt.Rows.Count)
+        For Each r As DataRow In dt.Rows
+            Assert.Equal(0D, CDec(r("ClaimedHours")))
+            Assert.Equal(0D, CDec(r("EntitledHours")))
+        Next
+        CloseBoard(board)
+    End Sub
+
     <Fact>
     Public Sub EmployeeFormSaveWritesTheEmployeeRow()
         Dim main As fMain = Fx.LogIn()
@@ -201,6 +251,27 @@ Public Class BoardTests
         GetType(Label).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(tmc, {EventArgs.Empty})
         Dim lJob As Long = CLng(DBM.GetFieldValue("ID", "Jobs", "JobNum='B500'"))
         Assert.Contains(jb.Rows, Function(r) CLng(r.ID) = lJob)
+        CloseBoard(board)
+    End Sub
+
+    ''' <summary>The Job Overview of a task's menu, sorted by a click on its Date / Time header, lists the later task first.</summary>
+    <Fact>
+    Public Sub JobOverviewSortedByDateListsTheLaterTaskFirst()
+        Dim lEmp, lBoardID As Long
+        Dim board As fBoard = Fx.BoardWithTask("BO1", 2D, lEmp, lBoardID)
+        Dim r As DataRow = DBM.SelectFirstRow(DBM.OpenTable("*", "Board", "ID=" & lBoardID, ""))
+        Dim te As PPControls.TaskElement = PBFunc.CreateTaskElementManually(0, CLng(r("TaskID")), CLng(r("SubTaskID")), CLng(r("JobID")), 2, 2, 0, False, "BO1", "Spray", Drawing.Color.Orange, False)
+        te.ParentID = lEmp : te.DayDate = CDate(r("DateEntry")).AddDays(1)
+        Dim lLater As Long = Fx.WithBoxesClosed(Function() PBFunc.AddTaskToBoard(0, te, 0D))
+        board.Board_Task_MouseDown(board.Board.RowByID(lEmp).Column(1).TaskByID(lBoardID), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        Fx.WithBoxesClosed(Function()
+                               board.JobOverviewMenuItem.PerformClick()
+                               Return 0
+                           End Function)
+        Dim jb As PPControls.JobBoard = Global.BririFen.My.MyProject.Forms.fBoardJobOverview.JobBoard
+        Assert.Equal({lBoardID, lLater}, jb.Rows.Select(Function(x) CLng(x.ID)).ToArray())
+        GetType(Label).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(jb.GetLabelByKey("DateEntry"), {EventArgs.Empty})
+        Assert.Equal({lLater, lBoardID}, jb.Rows.Select(Function(x) CLng(x.ID)).ToArray())
         CloseBoard(board)
     End Sub
 
