@@ -168,6 +168,22 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub NoteAddedAfterACustomerVisibleNoteIsNotCustomerVisible()
+        Dim lJob As Long = NewJob("9213")
+        Insert("INSERT INTO Notes (JobID,Created,Details,ForCustomer) VALUES (" & lJob & ",GETDATE(),'Ready Friday',1)")
+        AsUser(AddressOf Main.JobNotesMenuItem.PerformClick, Sub(f)
+                                                                 Dim n As fJobNotes = Tab(Of fJobNotes)(f)
+                                                                 ' The customer-visible note selected first.
+                                                                 n.grdJobNotes.Rows(0).Selected = True
+                                                                 Assert.True(n.chkCustomerVisibleNote.Checked)
+                                                                 n.butNoteAdd.PerformClick()
+                                                                 n.txtJobNote.Text = "Parts ordered"
+                                                                 n.butNoteEditSave.PerformClick()
+                                                             End Sub)
+        Assert.Equal(1, Count("Notes", "JobID=" & lJob & " AND Details='Parts ordered' AND ForCustomer=0"))
+    End Sub
+
+    <Fact>
     Public Sub CommLogEntryIsStoredAgainstTheJob()
         Dim lJob As Long = NewJob("9216")
         AsUser(AddressOf Main.JobNotesMenuItem.PerformClick, Sub(f)
@@ -214,6 +230,31 @@ Public Class JobTests
                                                              End Sub)
         Assert.DoesNotContain(Fx.Boxes.Skip(n), Function(s) s.Contains("already exists"))
         Assert.Equal("quote", File.ReadAllText(Path.Combine(Fx.Folder, "Files", "Jobs", CStr(lJob), "quote v2.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub RenamedFileKeepsItsComments()
+        Dim lJob As Long = NewJob("9227")
+        Dim sFile As String = Path.Combine(Fx.Folder, "estimate.txt")
+        File.WriteAllText(sFile, "estimate")
+        PickFile = sFile
+        Dim comments() As String = {}
+        AsUser(AddressOf Main.JobFilesMenuItem.PerformClick, Sub(f)
+                                                                 Dim fl As fJobFiles = Tab(Of fJobFiles)(f)
+                                                                 fl.butFileAdd.PerformClick()
+                                                                 ' A comment typed in the grid, as its double-click begins the edit.
+                                                                 fl.grdFiles.CurrentCell = fl.grdFiles.Rows(0).Cells("Comments")
+                                                                 GetType(fJobFiles).GetMethod("grdFiles_CellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(fl, {fl.grdFiles, New DataGridViewCellEventArgs(fl.grdFiles.Columns("Comments").Index, 0)})
+                                                                 fl.grdFiles.EditingControl.Text = "Insurer's copy"
+                                                                 fl.grdFiles.EndEdit()
+                                                                 fl.grdFiles.Rows(0).Selected = True
+                                                                 fl.butFileRename.PerformClick()
+                                                                 fl.grdFiles.EditingControl.Text = "estimate v2"
+                                                                 fl.grdFiles.EndEdit()
+                                                                 comments = fl.grdFiles.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("FileName").Value) & ": " & Convert.ToString(r.Cells("Comments").Value)).ToArray
+                                                             End Sub)
+        Assert.Equal({"estimate v2: Insurer's copy"}, comments)
+        Assert.Contains("Insurer's copy", File.ReadAllText(Path.Combine(Fx.Folder, "Files", "Jobs", CStr(lJob), "info.xml")))
     End Sub
 
     <Fact>
