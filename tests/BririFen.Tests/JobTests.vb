@@ -118,6 +118,19 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub DaysToCompleteShowsTheTargetHoursInWholeDaysRoundedUp()
+        Dim lJob As Long = NewJob("9205")
+        ' 640 of labour at 80 an hour is 8 target hours (ratio 1): 2 days at the 4 hours a vehicle of a new database.
+        Dim lDept As Long = mGlobal.DBM.UpdateRSRow("ID=0", "Departments", New Dictionary(Of String, String) From {{"Label", "9205 Dept"}, {"LabourRate", "80"}}, False, True)
+        Dim lTask As Long = mGlobal.DBM.UpdateRSRow("ID=0", "Tasks", New Dictionary(Of String, String) From {{"Code", "D9205"}, {"Label", "9205 Panel"}, {"DeptID", lDept}}, False, True)
+        Insert("INSERT INTO SubTasks (TaskID,Label,Color,Ratio) VALUES (" & lTask & ",'Beat','#E08030',1)",
+               "INSERT INTO TaskValues (JobID,TaskID,TaskCode,Amount,SyncAmount) VALUES (" & lJob & "," & lTask & ",'D9205',640,640)")
+        Dim sDays As String = ""
+        AsUser(AddressOf Main.butJobEdit.PerformClick, Sub(f) sDays = Tab(Of fJobDetails)(f).txtDaysToComplete.Text)
+        Assert.Equal("2  /  2", sDays)
+    End Sub
+
+    <Fact>
     Public Sub PayrollFinalisedDateIsNullUntilTickedThenToday()
         Insert("INSERT INTO Employees (Label,PayType,IsActive,IsDeleted) VALUES ('Job Payroll','P',1,0)")
         Dim lJob As Long = NewJob("9203")
