@@ -234,6 +234,33 @@ Public Class TimeTests
     End Sub
 
     ''' <summary>
+    ''' A night shift clocked on yesterday at 20:00 and off after midnight belongs to yesterday: a second
+    ''' import onto yesterday adds its 5 hours to the 4 already imported, and marks it imported.
+    ''' </summary>
+    <Fact>
+    Public Sub NightShiftIsImportedOntoTheDayItStarted()
+        Dim lEmp As Long = AddEmployee("Clock Night", "H")
+        Dim s As String = Today.AddDays(-1).ToString("yyyy-MM-dd")
+        Dim lLog As Long
+        Dim f As New fAttendance
+        f.Show()
+        For Each aLog In {({s & " 08:00:00", s & " 12:00:00", "4"}), ({s & " 20:00:00", Today.ToString("yyyy-MM-dd") & " 01:00:00", "5"})}
+            lLog = DBM.UpdateRSRow("ID=0", "TimeLogAttendance", New Dictionary(Of String, String) From {
+                {"EmployeeID", lEmp}, {"DateStart", s}, {"DateTimeStart", aLog(0)}, {"RoundedDateTimeStart", aLog(0)},
+                {"DateEnd", aLog(1).Substring(0, 10)}, {"DateTimeEnd", aLog(1)}, {"RoundedDateTimeEnd", aLog(1)}, {"Hours", aLog(2)}, {"RoundedHours", aLog(2)}}, False, True)
+            f.butYesterday.PerformClick()
+            Fx.WithBoxesClosed(Function()
+                                   f.butAttendanceImport.PerformClick()
+                                   Return 0
+                               End Function, "Yes")
+        Next
+        f.Close()
+        Dim r As DataRow = DBM.OpenTable("*", "Attendance", "EmployeeID=" & lEmp).Rows(0)
+        Assert.Equal(9.0, CDbl(r("RegularHours")) + CDbl(r("OvertimeHours")))
+        Assert.True(CBool(DBM.GetFieldValue("IsImported", "TimeLogAttendance", "ID=" & lLog)))
+    End Sub
+
+    ''' <summary>
     ''' An employee's attendance notes (the board's row title → fBoardEmployeeStats) are one a day:
     ''' the note is stored on the day, and a second one on the same day is refused.
     ''' </summary>
@@ -298,5 +325,38 @@ Public Class TimeTests
         Assert.Equal(400.0, CDbl(p("LabourAdjustment")))
         Assert.Equal(200.0, CDbl(p("PaidAmount")))
         Assert.Equal(CLng(p("ID")), CLng(DBM.GetFieldValue("PayrollID", "Board", "ID=" & lBoard)))
+    End Sub
+
+    ''' <summary>
+    ''' The run just registered (100 claimed, 400 adjustment, 40%) is the one selected after the add;
+    ''' opened with Edit and saved unchanged it keeps its pay of 200, worked on claimed plus adjustment.
+    ''' </summary>
+    <Fact>
+    Public Sub PercentagePayRunSavedUnchangedKeepsItsPay()
+        Dim lEmp As Long = AddEmployee("Clock Resave", "P")
+        Dim sToday As String = Today.ToString("yyyy-MM-dd")
+        Dim lJob As Long = DBM.UpdateRSRow("ID=0", "Jobs", New Dictionary(Of String, String) From {{"JobNum", "CLK2"}, {"EstNum", "CLK2"}, {"Status", "C"}, {"Customer", "C"}, {"PayrollFinalised", "0"}, {"DateInvoiced", sToday}}, False, True)
+        Dim lTask As Long = DBM.UpdateRSRow("ID=0", "Tasks", New Dictionary(Of String, String) From {{"Code", "CLK2"}, {"Label", "Clock 2"}}, False, True)
+        DBM.ExecuteNonQuery("INSERT INTO TaskValues (JobID,TaskID,TaskCode,Amount,Hours,SyncAmount) VALUES (" & lJob & "," & lTask & ",'CLK2',500,10,0)")
+        DBM.UpdateRSRow("ID=0", "Board", New Dictionary(Of String, String) From {{"JobID", lJob}, {"TaskID", lTask}, {"SubTaskID", "0"}, {"EmployeeID", lEmp},
+            {"DateEntry", sToday}, {"ChargedHours", "2"}, {"EntitledHours", "2"}, {"IsCompleted", "1"}, {"PayrollID", "0"}}, False, True)
+        Dim lSelected As Long
+        Fx.WithBoxesClosed(Function()
+                               Dim f As New fPayrollPercentage
+                               f.Show()
+                               For Each r As DataGridViewRow In f.grdStaff.Rows
+                                   r.Cells("Check").Value = (CLng(r.Cells("ID").Value) = lEmp)
+                               Next
+                               f.butPayrollAdd.PerformClick()
+                               lSelected = If(f.grdPayroll.SelectedRows.Count = 1, CLng(f.grdPayroll.SelectedRows(0).Cells("ID").Value), 0)
+                               f.butPayrollEdit.PerformClick()
+                               f.butPayrollSave.PerformClick()
+                               f.Close()
+                               Return 0
+                           End Function)
+        Dim p As DataRow = DBM.OpenTable("*", "PayrollPercentage", "EmployeeID=" & lEmp).Rows(0)
+        Assert.Equal(CLng(p("ID")), lSelected)
+        Assert.Equal(200.0, CDbl(p("PayEntitlement")))
+        Assert.Equal(200.0, CDbl(p("PaidAmount")))
     End Sub
 End Class
