@@ -126,6 +126,23 @@ Public Class ManageTests
     End Sub
 
     <Fact>
+    Public Sub FormsAccessPickedUnderTheLimitedHeadingIsStoredAsLimited()
+        Dim lID As Long = DBM.UpdateRSRow("ID=0", "Users", New Dictionary(Of String, String) From {{"Username", "rae"}, {"Password", BCryptHash("pw1")}, {"UserType", "U"}, {"FullName", "Rae Lim"}, {"Initials", "RL"}}, False, True)
+        InForm(Of fUsers)(Sub() Main.UsersToolStripMenuItem.PerformClick(),
+                          Sub(f)
+                              Dim tile As PPControls.UserTile = f.panUsers.Controls.OfType(Of PPControls.UserTile).First(Function(t) t.ID = lID)
+                              tile.Focus() : Application.DoEvents()
+                              f.butUserEdit.PerformClick()
+                              ' The Forms row's button that stands under the heading "Limited".
+                              Dim x As Integer = f.Label26.PointToScreen(New Drawing.Point(f.Label26.Width \ 2, 0)).X
+                              Dim rb As RadioButton = f.tblForms.Controls.OfType(Of RadioButton).First(Function(b) b.RectangleToScreen(b.ClientRectangle).Left <= x AndAlso x < b.RectangleToScreen(b.ClientRectangle).Right)
+                              rb.PerformClick()
+                              f.butUserSave.PerformClick()
+                          End Sub)
+        Assert.Equal("L", Row("Users", "ID=" & lID)("Forms"))
+    End Sub
+
+    <Fact>
     Public Sub ActiveUsersKickOffRemovesTheSelectedSession()
         Dim lID As Long = DBM.NextID("LoggedOn")
         DBM.UpdateRSRow("ID=0", "LoggedOn", New Dictionary(Of String, String) From {{"ID", lID}, {"UserID", "1"}, {"Username", "admin"}, {"ComputerUsername", "sam"}, {"ComputerName", "FRONT-DESK"}, {"DateLoggedOn", Now.ToString("yyyy-MM-dd HH:mm:ss")}, {"Message", ""}})
@@ -209,6 +226,26 @@ Public Class ManageTests
         Assert.Equal("Prime", st("Label"))
         Assert.Equal(0.4, CDbl(st("Ratio")), 3)
         Assert.True(CBool(st("IsPlannable")))
+    End Sub
+
+    <Fact>
+    Public Sub GroupTaskDeletedAndMadeAgainIsStored()
+        Dim lTask As Long = DBM.UpdateRSRow("ID=0", "Tasks", New Dictionary(Of String, String) From {{"Code", "GRP"}, {"Label", "Grouped"}}, False, True)
+        DBM.UpdateRSRow("ID=0", "SubTasks", New Dictionary(Of String, String) From {{"TaskID", lTask}, {"Label", "Old group"}, {"Ratio", "1"}, {"Color", "#FFFFFF"}, {"IsGroup", "1"}, {"GroupLabourMaxValue", "5"}}, False, True)
+        InForm(Of fManageTasks)(Sub() Main.TasksFlagsMenuItem.PerformClick(),
+            Sub(f)
+                f.TabsManage.SelectedTab = f.tabSubTasks
+                Dim gr As DataGridViewRow = f.grdTasks2.Rows.Cast(Of DataGridViewRow).First(Function(x) CStr(x.Cells("Task Name").Value) = "Grouped")
+                f.grdTasks2.ClearSelection() : gr.Selected = True
+                f.butGroupTaskDelete.PerformClick()
+                f.chkGroupTask.Checked = True
+                f.txtGroupedTaskName.Text = "New group" : f.numGroupTaskPercentage.Value = 50
+                f.butGroupTaskSave.PerformClick()
+            End Sub)
+        Dim st As DataRow = Row("SubTasks", "TaskID=" & lTask & " AND IsGroup=1")
+        Assert.NotNull(st)
+        Assert.Equal("New group", st("Label"))
+        Assert.Equal(0.5, CDbl(st("Ratio")), 3)
     End Sub
 
     <Fact>

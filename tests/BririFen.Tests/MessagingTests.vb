@@ -76,6 +76,27 @@ Public Class MessagingTests
     End Sub
 
     <Fact>
+    Public Sub QuickTextDeletedInTheMessengerIsTheOneTypedNotAnotherItsUnderscoreMatches()
+        Dim d As New Dictionary(Of String, String) From {{"MessageType", "1"}, {"Message", "Bay21 free"}}
+        Dim lOther As Long = mGlobal.DBM.UpdateRSRow("ID=0", "MessageTemplates", d, False, True)
+        d("Message") = "Bay_1 free"
+        Dim lTyped As Long = mGlobal.DBM.UpdateRSRow("ID=0", "MessageTemplates", d, False, True)
+        Main.butMessenger.PerformClick()
+        Dim f As fMessenger = Global.BririFen.My.MyProject.Forms.fMessenger
+        Try
+            f.txtQuickText.Text = "Bay_1 free"
+            Fx.WithBoxesClosed(Function()
+                                   Raise(f.txtQuickText, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+                                   Return 0
+                               End Function, "Yes")
+        Finally
+            f.Close()
+        End Try
+        Assert.Equal("", CStr(mGlobal.DBM.GetFieldValue("Message", "MessageTemplates", "ID=" & lTyped, "")))
+        Assert.Equal("Bay21 free", CStr(mGlobal.DBM.GetFieldValue("Message", "MessageTemplates", "ID=" & lOther, "")))
+    End Sub
+
+    <Fact>
     Public Sub InboundMessageAndSmsAreNotifiedListedAndMarkedRead()
         Dim lBob As Long = OtherUser(), lMe As Long = mGlobal.UserID
         mGlobal.UserID = lBob
