@@ -354,10 +354,11 @@ Public Class fBoardTaskDetails
         End If
 
         ' A result of 0 or less keeps the dialog open and leaves ReturnID at 0.
-        ItemID = DBM.UpdateRSRow("ID=" & ItemID, "Board", FormData, False, True)
+        Dim lSavedID As Long = DBM.UpdateRSRow("ID=" & ItemID, "Board", FormData, False, True)
 
-        If ItemID > 0 Then
+        If lSavedID > 0 Then
 
+            ItemID = lSavedID
             ReturnID = ItemID
 
             ' These keys are added after the update and only go back to the caller.
