@@ -264,8 +264,9 @@ Partial Public Class fEmployee
 
         ' With ItemID 0 this creates the record. The form closes only when a positive ID comes
         ' back; otherwise it stays open.
-        ItemID = DBM.UpdateRSRow("ID=" & ItemID, "Employees", RecordData, False, True)
-        If ItemID > 0 Then
+        Dim lSavedID As Long = DBM.UpdateRSRow("ID=" & ItemID, "Employees", RecordData, False, True)
+        If lSavedID > 0 Then
+            ItemID = lSavedID
             ReturnID = ItemID
             Me.Close()
         End If
