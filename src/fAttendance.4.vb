@@ -91,12 +91,14 @@ Partial Public Class fAttendance
                 If bEmployeeBreakType = 2 AndAlso lEmployeeID > 0 Then
 
                     Dim sMinClockedDateTimeIn As String = ToStr(DBM.GetFieldValue("MIN(RoundedDateTimeStart)", "TimeLogAttendance", "EmployeeID=" & lEmployeeID & " AND DateStart='" & SelDate & "'"))
-                    Dim sMaxClockedDateTimeOut As String = ToStr(DBM.GetFieldValue("MAX(RoundedDateTimeEnd)", "TimeLogAttendance", "EmployeeID=" & lEmployeeID & " AND DateEnd='" & SelDate & "'"))
+                    Dim sMaxClockedDateTimeOut As String = ToStr(DBM.GetFieldValue("MAX(RoundedDateTimeEnd)", "TimeLogAttendance", "EmployeeID=" & lEmployeeID & " AND DateStart='" & SelDate & "'"))
                     If sMinClockedDateTimeIn <> "" And sMaxClockedDateTimeOut <> "" Then
 
                         dtStart = CDate(sMinClockedDateTimeIn)
                         dtEnd = CDate(sMaxClockedDateTimeOut)
                         tsActual = TimeDifference(dtStart, dtEnd, True)
+                        ' A clock-out after midnight gives a negative span, as for the roster above.
+                        If tsActual.Ticks < 0 Then tsActual = tsActual.Add(TimeSpan.FromDays(1))
 
                         dBreakHours = tsActual.TotalHours - dGrossClockedHours
 
