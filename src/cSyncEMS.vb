@@ -141,11 +141,11 @@ Public Class cSyncEMS
 
         Return mGlobal.Sync.ProcessJobs(JobMap, lUpdated, lInserted, bHandleError, True)
 
-' Only reached through an error, since the Return above leaves first. When bHandleError is False
-' the error is swallowed and the result is 0, not -1.
+' Only reached through an error, since the Return above leaves first. An error returns -1; it is
+' only shown when bHandleError is True.
 ErrorHandler:
-        If bHandleError And Err.Number <> 0 Then
-            ShowError(Err, "SyncJobs")
+        If Err.Number <> 0 Then
+            If bHandleError Then ShowError(Err, "SyncJobs")
             SyncJobs = -1
         End If
     End Function
@@ -165,8 +165,8 @@ ErrorHandler:
         Return mGlobal.Sync.ProcessNotes(NotesMap, lUpdated, lInserted, bHandleError, True)
 
 ErrorHandler:
-        If bHandleError And Err.Number <> 0 Then
-            ShowError(Err, "SyncNotes")
+        If Err.Number <> 0 Then
+            If bHandleError Then ShowError(Err, "SyncNotes")
             SyncNotes = -1
         End If
     End Function
@@ -179,8 +179,8 @@ ErrorHandler:
         Return mGlobal.Sync.ProcessFigures(FiguresMap, EMSDB & ".TaskValues", lUpdated, lInserted, bHandleError, True)
 
 ErrorHandler:
-        If bHandleError And Err.Number <> 0 Then
-            ShowError(Err, "SyncFigures")
+        If Err.Number <> 0 Then
+            If bHandleError Then ShowError(Err, "SyncFigures")
             SyncFigures = -1
         End If
     End Function
