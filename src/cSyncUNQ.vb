@@ -413,8 +413,8 @@ Err_:
             Resume Next
         End If
 
-        If bHandleError And Err.Number <> 0 Then
-            cConverter.ShowError(Err, "SyncJobs")
+        If Err.Number <> 0 Then
+            If bHandleError Then cConverter.ShowError(Err, "SyncJobs")
             SyncJobs = -1
         End If
     End Function
@@ -479,8 +479,8 @@ Exit_:
         Exit Function
 
 Err_:
-        If bHandleError And Err.Number <> 0 Then
-            cConverter.ShowError(Err, "SyncNotes")
+        If Err.Number <> 0 Then
+            If bHandleError Then cConverter.ShowError(Err, "SyncNotes")
             SyncNotes = -1
         End If
     End Function
@@ -565,8 +565,8 @@ Exit_:
         Exit Function
 
 Err_:
-        If bHandleError And Err.Number <> 0 Then
-            cConverter.ShowError(Err, "SyncFigures")
+        If Err.Number <> 0 Then
+            If bHandleError Then cConverter.ShowError(Err, "SyncFigures")
             SyncFigures = -1
         End If
     End Function
@@ -643,10 +643,12 @@ Exit_:
         Exit Function
 
 Err_:
-        If bHandleError And Err.Number <> 0 Then
-            cConverter.ShowError(Err, "SyncImages")
-            ' The path shows which image failed.
-            If sFile <> "" Then Msg(sFile)
+        If Err.Number <> 0 Then
+            If bHandleError Then
+                cConverter.ShowError(Err, "SyncImages")
+                ' The path shows which image failed.
+                If sFile <> "" Then Msg(sFile)
+            End If
             QuoteList = Nothing
             SyncImages = -1
         End If
