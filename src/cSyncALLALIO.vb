@@ -283,9 +283,9 @@ SyncJobsErr:
             Msg(Err.Description, Translate("Quote") & " " & dr("EstNum"), MsgIcon.Exclamation, "Ok", 0, True, Nothing, Nothing)
             Resume Next
         End If
-        ' With bHandleError False the function returns 0, the Long default, rather than -1.
-        If bHandleError And Err.Number Then
-            cConverter.ShowError(Err, "SyncJobs")
+        ' An error returns -1. It is only shown when bHandleError is True.
+        If Err.Number Then
+            If bHandleError Then cConverter.ShowError(Err, "SyncJobs")
             Return (-1)
         End If
     End Function
@@ -343,8 +343,8 @@ SyncJobsErr:
         End If
         Return (Sync.ProcessNotes(Map, lUpdated, lInserted, bHandleError, False))
 SyncNotesErr:
-        If bHandleError And Err.Number Then
-            cConverter.ShowError(Err, "SyncNotes")
+        If Err.Number Then
+            If bHandleError Then cConverter.ShowError(Err, "SyncNotes")
             Return (-1)
         End If
     End Function
@@ -416,8 +416,8 @@ SyncNotesErr:
         Return (Sync.ProcessFigures(Map, "SyncTemp", lUpdated, lInserted, bHandleError, False))
 
 SyncDetailsErr:
-        If bHandleError And Err.Number Then
-            cConverter.ShowError(Err, "SyncFigures")
+        If Err.Number Then
+            If bHandleError Then cConverter.ShowError(Err, "SyncFigures")
             Return (-1)
         End If
     End Function
