@@ -108,9 +108,9 @@ Public Class cSyncQCQ
 
         Return mGlobal.Sync.ProcessJobs(JobMap, lUpdated, lInserted, bHandleError)
         Exit Function
-' When bHandleError is False, an error ends the function with the default return of 0, not -1.
-L0:        If bHandleError And Err.Number <> 0 Then mXsys.ShowError(Err, "SyncJobs") : Return -1
-        Exit Function
+' An error returns -1. It is only shown when bHandleError is True.
+L0:        If bHandleError And Err.Number <> 0 Then mXsys.ShowError(Err, "SyncJobs")
+        Return -1
     End Function
 
     Public Function SyncNotes(Optional ByRef lUpdated As Long = 0, Optional ByRef lInserted As Long = 0, Optional bHandleError As Boolean = True, Optional bOnlyOpenJobs As Boolean = True) As Long
@@ -190,7 +190,7 @@ L0:        If bHandleError And Err.Number <> 0 Then mXsys.ShowError(Err, "SyncJo
         Return mGlobal.Sync.ProcessFigures(Map, "SyncTemp", lUpdated, lInserted, bHandleError)
         Exit Function
 
-L0:        If bHandleError And Err.Number <> 0 Then mXsys.ShowError(Err, "SyncFigures") : Return -1
-        Exit Function
+L0:        If bHandleError And Err.Number <> 0 Then mXsys.ShowError(Err, "SyncFigures")
+        Return -1
     End Function
 End Class
