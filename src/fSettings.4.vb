@@ -123,7 +123,7 @@ Partial Public Class fSettings
 		For iFileCount As Integer = 0 To UBound(aFilesList)
 			If Not FilesToIgnore.Contains(aFilesList(iFileCount).ToLower) Then
 				iRow = grdFiles.Rows(grdFiles.Rows.Add)
-				iRow.Cells("Icon").Value = System.Drawing.Icon.ExtractAssociatedIcon(aFilesList(iFileCount)).ToBitmap
+				iRow.Cells("Icon").Value = GetFileIconBitmap(aFilesList(iFileCount))
 				iRow.Cells("FilePath").Value = aFilesList(iFileCount)
 				iRow.Cells("FileName").Value = GetFileNameOnly(aFilesList(iFileCount))
 			End If
@@ -134,6 +134,15 @@ Partial Public Class fSettings
 		SetFilesState(False)
 		UpdateFilesSelection()
 	End Sub
+
+	Private Function GetFileIconBitmap(ByVal sFile As String) As Bitmap
+		Dim oIcon As System.Drawing.Icon = System.Drawing.Icon.ExtractAssociatedIcon(sFile)
+		Try
+			Return oIcon.ToBitmap
+		Finally
+			oIcon.Dispose()
+		End Try
+	End Function
 
 
 	Private Sub UpdateFilesSelection()
