@@ -261,6 +261,32 @@ Public Class TimeTests
     End Sub
 
     ''' <summary>
+    ''' Break type 2 takes the break as the span from the first clock-in to the last clock-out less the
+    ''' clocked hours: 18:00 to 22:00 and 22:30 to 02:30 after midnight are 8 clocked in 8.5, a break of 0.5.
+    ''' </summary>
+    <Fact>
+    Public Sub NightShiftBreakIsTheGapBeforeMidnight()
+        Dim lEmp As Long = AddEmployee("Clock Night Break", "H")
+        DBM.ExecuteNonQuery("UPDATE Employees SET BreakType=2 WHERE ID=" & lEmp)
+        Dim s As String = Today.AddDays(-1).ToString("yyyy-MM-dd")
+        For Each aLog In {({s & " 18:00:00", s & " 22:00:00"}), ({s & " 22:30:00", Today.ToString("yyyy-MM-dd") & " 02:30:00"})}
+            DBM.UpdateRSRow("ID=0", "TimeLogAttendance", New Dictionary(Of String, String) From {
+                {"EmployeeID", lEmp}, {"DateStart", s}, {"DateTimeStart", aLog(0)}, {"RoundedDateTimeStart", aLog(0)},
+                {"DateEnd", aLog(1).Substring(0, 10)}, {"DateTimeEnd", aLog(1)}, {"RoundedDateTimeEnd", aLog(1)}, {"Hours", "4"}, {"RoundedHours", "4"}}, False, True)
+        Next
+        Dim f As New fAttendance
+        f.Show()
+        f.butYesterday.PerformClick()
+        Fx.WithBoxesClosed(Function()
+                               f.butAttendanceImport.PerformClick()
+                               Return 0
+                           End Function, "Yes")
+        f.Close()
+        Dim r As DataRow = DBM.OpenTable("*", "Attendance", "EmployeeID=" & lEmp).Rows(0)
+        Assert.Equal(0.5, CDbl(r("BreakHours")))
+    End Sub
+
+    ''' <summary>
     ''' An employee's attendance notes (the board's row title → fBoardEmployeeStats) are one a day:
     ''' the note is stored on the day, and a second one on the same day is refused.
     ''' </summary>
