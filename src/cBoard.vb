@@ -2038,7 +2038,7 @@ ErrorHandler:
                     Dim dt As DataTable = DBM.OpenTable("Board." & sTitle & ",Flags.*", "Board INNER JOIN Flags ON Board.Flag" & bPosition & "ID=Flags.ID", "Board.ID=" & oTaskElement.ID)
                     If dt.Rows.Count = 1 Then
                         oTaskElement.FlagID(bPosition) = lFlagID
-                        oTaskElement.FlagColor(bPosition) = ColorTranslator.FromHtml(ToStr(dt.Rows(0)("Color")))
+                        oTaskElement.FlagColor(bPosition) = PBFunc.GetFlagColour(ToStr(dt.Rows(0)("Color")))
                         oTaskElement.FlagText(bPosition) = ToStr(dt.Rows(0)("Label"))
                         oTaskElement.FlagDateTime(bPosition) = ToDate(dt.Rows(0)(sTitle))
                     End If
