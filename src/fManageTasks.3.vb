@@ -274,7 +274,10 @@ Partial Public Class fManageTasks
                 butFlagUp.Enabled = .Index > 0
                 butFlagDown.Enabled = .Index < FlagsTable.Rows.Count - 1
                 txtFlagLabel.Text = .Cells("Label").Value.ToString
-                picFlagColor.BackColor = System.Drawing.ColorTranslator.FromHtml(.Cells("Color").Value.ToString)
+                ' Empty, "Nothing" and "Transparent" values leave the swatch white.
+                picFlagColor.BackColor = Color.White
+                Dim sColor As String = .Cells("Color").Value.ToString
+                If sColor <> "" And sColor <> "Nothing" And sColor <> "Transparent" Then picFlagColor.BackColor = PBFunc.GetFlagColour(sColor)
                 ' TaskID takes precedence over SubTaskID. When both are 0, the flag applies to all
                 ' tasks.
                 If cConverter.ToLng(.Cells("TaskID").Value) > 0 Then
