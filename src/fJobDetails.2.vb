@@ -167,7 +167,7 @@ ErrorHandler:
         UpdateGridTextColours()
     End Sub
 
-    Private Sub fJob_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub fJobDetails_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim sShowTasks As String
 
         Loading = True
@@ -205,7 +205,7 @@ ErrorHandler:
 
     End Sub
 
-    Private Sub fJob_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub fJobDetails_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         Dispose()
 
     End Sub
