@@ -1,4 +1,4 @@
-Imports XSYSConverter
+Imports XsysConverter
 
 Public Class fBrowser
     Public WithEvents WB As New Gecko.GeckoWebBrowser
