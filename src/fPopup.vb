@@ -53,7 +53,7 @@ Public Class fPopup
                     WriteReg("PrintExtraSubTaskID", ReturnObject, "Software\BririFen 2", mSystem.RegistryRootTypes.HKCU)
                 End If
             Case "Printer"
-                ReturnObject = lstCombo.Text.ToString
+                ReturnObject = lstCombo.Text
                 WriteReg("DefaultPrinter", ReturnObject, "Software\BririFen 2", mSystem.RegistryRootTypes.HKCU)
         End Select
         ' 1 is DialogResult.OK and 2 is Cancel. Setting it ends ShowDialog.

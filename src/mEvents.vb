@@ -57,7 +57,7 @@ Module mEvents
         ' no time part, so messages from the cutoff day itself are kept.
         Dim sDate As String = ToDateStr(Now.AddDays(-1 * MessageRetentionDays), "yyyy-MM-dd", "", Nothing)
         DBM.ExecuteNonQuery("DELETE FROM Messages WHERE SendDate<'" & sDate & "'", False, True)
-        HourlyTimer.Change(3600000, 3600000)
+        HourlyTimer.Change(TimerDurations.HourlyTimerInterval, TimerDurations.HourlyTimerInterval)
     End Sub
     Private Sub MsgTimerTick(state As Object)
         On Error Resume Next
