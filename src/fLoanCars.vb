@@ -350,7 +350,7 @@ Public Class fLoanCars
 
     Private Sub grdFlags_CellPainting(sender As Object, e As DataGridViewCellPaintingEventArgs) Handles grdFlags.CellPainting
         On Error Resume Next
-        'Added "On Error Resume Next" because it's throwing errors #592 - colours are invalid or in wrong format
+        'Added "On Error Resume Next" because it's throwing errors - colours are invalid or in wrong format
         If e.ColumnIndex = grdFlags.Columns("Colour").Index Then
             e.CellStyle.BackColor = Color.White
             e.CellStyle.SelectionBackColor = Color.Transparent
