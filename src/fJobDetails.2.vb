@@ -180,7 +180,7 @@ ErrorHandler:
 
         ' A missing setting reads as "ALL", and any value other than ADMIN or PRODUCTIVE also
         ' shows all tasks.
-        sShowTasks = ReadReg("ShowTasks", "ALL", "Software\BririFen 2", RegistryRootTypes.HKCU)
+        sShowTasks = ReadReg("ShowTasks", "ALL", REGMainPath, RegistryRootTypes.HKCU)
         If sShowTasks = "ADMIN" Then
             rbShowAdminTasks.Checked = True
         ElseIf sShowTasks = "PRODUCTIVE" Then

@@ -416,7 +416,7 @@ ErrorHandler:
 
         If sChoice <> "" Then
             ' The choice is kept per user in HKCU and reused next time.
-            WriteReg("ShowTasks", sChoice, "Software\BririFen 2", RegistryRootTypes.HKCU)
+            WriteReg("ShowTasks", sChoice, REGMainPath, RegistryRootTypes.HKCU)
             UpdateGridView()
         End If
     End Sub

@@ -84,10 +84,10 @@ Partial Public Class fMain
         If LastAppVersion <> AppVersion Then
 
             ' ### Save current version as previous
-            WriteReg("PreviousVersion", LastAppVersion, "Software\BririFen 2", RegistryRootTypes.HKCU)
+            WriteReg("PreviousVersion", LastAppVersion, REGMainPath, RegistryRootTypes.HKCU)
 
             ' ### Save newer version as last
-            WriteReg("LastVersion", AppVersion, "Software\BririFen 2", RegistryRootTypes.HKCU)
+            WriteReg("LastVersion", AppVersion, REGMainPath, RegistryRootTypes.HKCU)
 
             If LastAppVersion > 0 Then
                 If Msg(Translate("Previous version") & ": " & LastAppVersion, Translate("BririFen has been updated to version") & " " & AppVersion,

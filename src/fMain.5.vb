@@ -93,7 +93,7 @@ Partial Public Class fMain
         tmrChecker.Stop()
         Dim sFilePath = DBM.RestoreDatabase("", True)
         If sFilePath <> "" Then
-            WriteReg("LastRestorePath", GetPathOnly(sFilePath), "Software\BririFen 2")
+            WriteReg("LastRestorePath", GetPathOnly(sFilePath), REGMainPath)
             RefreshSettings()
             UpdateJobsGrid(0)
         End If

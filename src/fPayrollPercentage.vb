@@ -88,7 +88,7 @@ Public Class fPayrollPercentage
         ' Setting Text raises TextChanged, which calls UpdateGrids directly before FormLoaded is
         ' set. UpdateData below then loads the grids again. The value is kept as the displayed,
         ' translated text.
-        lstFinaliseCriteria.Text = ToStr(ReadReg("FinaliseJobCriteria", Translate("Invoiced Jobs"), "Software\BririFen 2", RegistryRootTypes.HKCU))
+        lstFinaliseCriteria.Text = ToStr(ReadReg("FinaliseJobCriteria", Translate("Invoiced Jobs"), REGMainPath, RegistryRootTypes.HKCU))
 
         FormLoaded = True
         UpdateData()
@@ -99,7 +99,7 @@ Public Class fPayrollPercentage
 
         SaveFormPos(Me, True)
         SaveFormSplitterPos(Me)
-        WriteReg("FinaliseJobCriteria", lstFinaliseCriteria.Text, "Software\BririFen 2", RegistryRootTypes.HKCU)
+        WriteReg("FinaliseJobCriteria", lstFinaliseCriteria.Text, REGMainPath, RegistryRootTypes.HKCU)
 
     End Sub
 

@@ -29,14 +29,14 @@ Public Class fPopup
                 Dim dt As DataTable = DBM.OpenTable("SubTasks.ID,Tasks.Label+' '+SubTasks.Label AS [TaskName]", "SubTasks LEFT JOIN Tasks ON SubTasks.TaskID=Tasks.ID", "", "Tasks.Pos DESC")
                 FillList(lstCombo, dt, "TaskName", "ID", False)
                 ' -1 is used when no ID has been stored yet.
-                lstCombo.SelectedValue = ToInt(ReadReg("PrintExtraSubTaskID", -1, "Software\BririFen 2", mSystem.RegistryRootTypes.HKCU))
+                lstCombo.SelectedValue = ToInt(ReadReg("PrintExtraSubTaskID", -1, REGMainPath, mSystem.RegistryRootTypes.HKCU))
                 ReturnObject = 0
             Case "Printer"
                 lblTitle.Text = Translate("Choose Printer")
                 For Each sPrinter As String In PrinterSettings.InstalledPrinters
                     lstCombo.Items.Add(sPrinter)
                 Next
-                lstCombo.Text = ReadReg("DefaultPrinter", "", "Software\BririFen 2", mSystem.RegistryRootTypes.HKCU)
+                lstCombo.Text = ReadReg("DefaultPrinter", "", REGMainPath, mSystem.RegistryRootTypes.HKCU)
                 ReturnObject = ""
         End Select
         ShowDialog()
@@ -50,11 +50,11 @@ Public Class fPopup
             Case "SubTask"
                 If lstCombo.SelectedValue IsNot Nothing Then
                     ReturnObject = lstCombo.SelectedValue.ToString
-                    WriteReg("PrintExtraSubTaskID", ReturnObject, "Software\BririFen 2", mSystem.RegistryRootTypes.HKCU)
+                    WriteReg("PrintExtraSubTaskID", ReturnObject, REGMainPath, mSystem.RegistryRootTypes.HKCU)
                 End If
             Case "Printer"
                 ReturnObject = lstCombo.Text
-                WriteReg("DefaultPrinter", ReturnObject, "Software\BririFen 2", mSystem.RegistryRootTypes.HKCU)
+                WriteReg("DefaultPrinter", ReturnObject, REGMainPath, mSystem.RegistryRootTypes.HKCU)
         End Select
         ' 1 is DialogResult.OK and 2 is Cancel. Setting it ends ShowDialog.
         DialogResult = 1

@@ -76,7 +76,7 @@ Partial Public Class fSettings
 		Dim sFilePath = DBM.RestoreDatabase("", True)
 		' An empty path means nothing was restored, so nothing is saved or reloaded.
 		If sFilePath <> "" Then
-			WriteReg("LastRestorePath", GetPathOnly(sFilePath), "Software\BririFen 2")
+			WriteReg("LastRestorePath", GetPathOnly(sFilePath), REGMainPath)
 			RefreshDynamicSettings()
 		End If
 		If AppLoaded Then fMain.tmrChecker.Start()
@@ -213,7 +213,7 @@ Partial Public Class fSettings
 
 	Private Sub butFileAdd_Click(sender As Object, e As EventArgs) Handles butFileAdd.Click
 		On Error GoTo Error_Handler
-		Dim sSelFile As String = GetFilePath(OpenFileDialog, ReadReg("LastFileImportPath", , "Software\BririFen 2"), , "All Files|*.*", True)
+		Dim sSelFile As String = GetFilePath(OpenFileDialog, ReadReg("LastFileImportPath", , REGMainPath), , "All Files|*.*", True)
 		If sSelFile = "" Then Exit Sub
 
 		' With multiple selection the chosen paths come back joined by ";".

@@ -211,8 +211,8 @@ Partial Public Class fSettings
             Next
 
 
-            mSystem.WriteReg("AutoUpdates", mGlobal.AutoUpdates, "Software\BririFen 2")
-            mSystem.WriteReg("SynchroniseInterval", mGlobal.SyncInterval, "Software\BririFen 2")
+            mSystem.WriteReg("AutoUpdates", mGlobal.AutoUpdates, REGMainPath)
+            mSystem.WriteReg("SynchroniseInterval", mGlobal.SyncInterval, REGMainPath)
 
             ' Database settings are written only while connected. Otherwise only the in-memory
             ' values and the two registry keys are updated.

@@ -138,7 +138,7 @@ badcode:
     End Function
     Public Sub CheckForUpdate()
         On Error GoTo badcode
-        Dim sLastCheck As String = ReadReg("LastUpdateCheck", Now.AddDays(-1), "Software\BririFen 2", RegistryRootTypes.HKCU)
+        Dim sLastCheck As String = ReadReg("LastUpdateCheck", Now.AddDays(-1), REGMainPath, RegistryRootTypes.HKCU)
         ' Only calendar days are compared, so this runs at most once per day. The registry default
         ' of yesterday makes the first run check.
         If DateDiff(DateInterval.Day, ToDate(sLastCheck, "yyyy-MM-dd"), ToDate(Now, "yyyy-MM-dd")) > 0 Then
@@ -147,7 +147,7 @@ badcode:
             UpdateAvailable = (AppLatestVersion > AppVersion Or DBLatestVersion > DBMVersion)
             DBM("AppLatestVersion", Nothing, Nothing) = AppLatestVersion
             DBM("DBLatestVersion", Nothing, Nothing) = DBLatestVersion
-            WriteReg("LastUpdateCheck", ToDateStr(Now, "yyyy-MM-dd HH:mm:ss", "", Nothing), "Software\BririFen 2", RegistryRootTypes.HKCU)
+            WriteReg("LastUpdateCheck", ToDateStr(Now, "yyyy-MM-dd HH:mm:ss", "", Nothing), REGMainPath, RegistryRootTypes.HKCU)
         End If
         SoftwareUpdateThread.Abort()
         SoftwareUpdateThread = Nothing
@@ -207,7 +207,7 @@ badcode:
     End Function
     Public Function CheckForUpdateTranslation() As Boolean
         On Error GoTo badcode
-        Dim sLastCheck As String = ReadReg("LastTranslationUpdateCheck", Now.AddDays(-1), "Software\BririFen 2", RegistryRootTypes.HKCU)
+        Dim sLastCheck As String = ReadReg("LastTranslationUpdateCheck", Now.AddDays(-1), REGMainPath, RegistryRootTypes.HKCU)
         If DateDiff(DateInterval.Day, ToDate(sLastCheck, "yyyy-MM-dd"), ToDate(Now, "yyyy-MM-dd")) >= 1 Then
             Dim oReqParams As New Dictionary(Of String, String)
             oReqParams.Add("action", "getdate")
@@ -215,7 +215,7 @@ badcode:
             Dim sResp As String = NetFunctions.GetResponseFromURL(My.Settings.OnlineServiceURL & "?request=getTranslation", False, oReqParams, Nothing, Nothing)
             ' The check time is written before the response is validated, so a failed check is not
             ' retried until the next day.
-            WriteReg("LastTranslationUpdateCheck", ToDateStr(Now, "yyyy-MM-dd HH:mm:ss", "", Nothing), "Software\BririFen 2", RegistryRootTypes.HKCU)
+            WriteReg("LastTranslationUpdateCheck", ToDateStr(Now, "yyyy-MM-dd HH:mm:ss", "", Nothing), REGMainPath, RegistryRootTypes.HKCU)
             If IsDate(sResp) Then
                 Dim dUpdate As Date = ToDate(sResp, "yyyy-MM-dd"), dLastUpdate As Date = ToDate(DBM("TranslationUpdated", Now.AddYears(-1), Nothing), "yyyy-MM-dd")
                 ' True only when the server date is later than the local one. With no

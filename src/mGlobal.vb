@@ -209,9 +209,9 @@ Module mGlobal
         Else
             If FileExists(AppPath & "dev") Then DevEnvironment = True
         End If
-        AutoUpdates = ToBool(ReadReg("AutoUpdates", True, "Software\BririFen 2", RegistryRootTypes.HKCU))
-        LastAppVersion = ToDec(ReadReg("LastVersion", 0, "Software\BririFen 2", RegistryRootTypes.HKCU), -1)
-        SSLType = ReadReg("SSLType", "TLS", "Software\BririFen 2", RegistryRootTypes.HKCU)
+        AutoUpdates = ToBool(ReadReg("AutoUpdates", True, REGMainPath, RegistryRootTypes.HKCU))
+        LastAppVersion = ToDec(ReadReg("LastVersion", 0, REGMainPath, RegistryRootTypes.HKCU), -1)
+        SSLType = ReadReg("SSLType", "TLS", REGMainPath, RegistryRootTypes.HKCU)
         If SSLType = "SSL3" Then
             ServicePointManager.SecurityProtocol = SecurityProtocolType.Ssl3
         Else
@@ -225,8 +225,8 @@ Module mGlobal
         ComputerUsername = System.Environment.UserName
         HScrollBarSize = SystemInformation.HorizontalScrollBarHeight
         VScrollBarSize = SystemInformation.VerticalScrollBarWidth
-        WriteReg("AppPath", AppPath, "Software\BririFen 2", RegistryRootTypes.HKCU)
-        WriteReg("AppVersion", AppVersion, "Software\BririFen 2", RegistryRootTypes.HKCU)
+        WriteReg("AppPath", AppPath, REGMainPath, RegistryRootTypes.HKCU)
+        WriteReg("AppVersion", AppVersion, REGMainPath, RegistryRootTypes.HKCU)
         Dim dData As Dictionary(Of String, String) = ReadXMLFile(SQLConnectionFile)
         If dData.Count > 0 Then
             SQL.Address = ""
@@ -284,8 +284,8 @@ Module mGlobal
             InsurerMaterialException = ToStr(DBM.Field("InsurerMaterialException", , rConfig))
             SyncParameter1 = ToStr(DBM.Field("SyncParameter1", "50|80", rConfig))
         End If
-        SyncInterval = ToInt(ReadReg("SynchroniseInterval", 0, "Software\BririFen 2", RegistryRootTypes.HKCU))
-        QuickSync = ToBool(ReadReg("QuickSync", False, "Software\BririFen 2", RegistryRootTypes.HKCU))
+        SyncInterval = ToInt(ReadReg("SynchroniseInterval", 0, REGMainPath, RegistryRootTypes.HKCU))
+        QuickSync = ToBool(ReadReg("QuickSync", False, REGMainPath, RegistryRootTypes.HKCU))
         If Sync.IsBigThree() Then SyncPath = IIf(DevEnvironment, "..\..\EMS Sync\bin\ems.exe", AppPath & "ems.exe")
         QSIcon = My.Resources.sync
         SyncEnabled = (QuotingSoftware <> "")
