@@ -1,5 +1,5 @@
 ' Replaces PPControls.Board from the maker's own control library (not available): WORKING REPLACEMENT.
-' Written from the program's calls only (cBoard, cBoardFunctions, fBoard.3/4/5/6/7, fBoard.5.Designer,
+' Written from the program's calls only (cBoard, cBoardFunctions, fBoard, fBoard.InitializeComponent.Designer,
 ' cLoanCarsBoard, fLoanCarBoard(.Designer), fBoardEmployeeStats, fTimeClock).
 '
 ' The planning board: rows (employees or loan cars, Row) by columns (days, RowColumn) with the task

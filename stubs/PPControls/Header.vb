@@ -1,6 +1,6 @@
 ' Replaces PPControls.Header from the maker's own control library (not available): WORKING REPLACEMENT.
 ' Written from the program's calls only (cBoard.InitBoard / RefreshHeader / RefreshRows / RefreshTasks /
-' RefreshDailyStats, fBoard.3/4, fBoard.5.Designer, cLoanCarsBoard, fLoanCarBoard(.Designer)).
+' RefreshDailyStats, fBoard, fBoard.InitializeComponent.Designer, cLoanCarsBoard, fLoanCarBoard(.Designer)).
 '
 ' The date header above the board: the title (month) at the left (TitleLabel, as wide as the board's row
 ' titles) and one HeaderColumn per day with the day's title, due in / due out links and an hour scale.

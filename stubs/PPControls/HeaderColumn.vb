@@ -1,5 +1,5 @@
 ' Replaces PPControls.HeaderColumn from the maker's own control library (not available): WORKING REPLACEMENT.
-' Written from the program's calls only (cBoard.RefreshHeader, fBoard.4 Header_Column_DueInClick /
+' Written from the program's calls only (cBoard.RefreshHeader, fBoard Header_Column_DueInClick /
 ' Header_Column_DueOutClick).
 '
 ' One day of the board's Header: the day's title ("Mon, 3 Jun"), the links with the number of jobs due in

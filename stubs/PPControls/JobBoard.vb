@@ -1,6 +1,6 @@
 ' Replaces PPControls.JobBoard from the maker's own control library (not available): WORKING REPLACEMENT.
 ' Written from the program's calls only (fBoardJobs, fBoardTracker, fBoardJobOverview, fBoardDock and their
-' designers, fBoard.3/7 and cBoard.SetJobInfo / ShowUnplannedTaskMenu / SplitUnplannedTask (the job info
+' designers, fBoard and cBoard.SetJobInfo / ShowUnplannedTaskMenu / SplitUnplannedTask (the job info
 ' panel's JobTasks)).
 '
 ' A list of jobs (or of a job's tasks): a header line of column titles (AddTitle: key, text, width,

@@ -1,7 +1,7 @@
 ' Replaces PPControls.JobRowColumn from the maker's own control library (not available): WORKING REPLACEMENT.
 ' Written from the program's calls only (cBoard.SetJobInfo / SplitUnplannedTask / ReverseSplitUnplannedTask
 ' / RemoveTask / ValidDrop, cBoardFunctions.CreateJobInfoRow, fBoardJobs.RefreshJobRow, fBoardDock,
-' fBoardJobOverview, fBoard.4/5 drop handlers).
+' fBoardJobOverview, fBoard drop handlers).
 '
 ' The task cell of a JobRow (TaskPanel, TaskPanel2): it holds task elements (planned, docked or unplanned
 ' tasks of the job) side by side, each as wide as its hours (shrunk together when they don't fit), and

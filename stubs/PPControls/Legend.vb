@@ -1,5 +1,5 @@
 ' Replaces PPControls.Legend from the maker's own control library (not available): WORKING REPLACEMENT.
-' Written from the program's calls only (cBoard.RefreshLegend, fBoard.3/4/5/6/7 (Legend_ToggleClick,
+' Written from the program's calls only (cBoard.RefreshLegend, fBoard (Legend_ToggleClick,
 ' HighlightItem, SmallMode, Height), fBoardJobs, cLoanCarsBoard.RefreshLegend, fLoanCarBoard(.Designer)).
 '
 ' The colour key under the board: AddLegend(sub task ID, colour, label) adds an item to its LegendHolder,

@@ -1,6 +1,6 @@
 ' Replaces PPControls.Row from the maker's own control library (not available): WORKING REPLACEMENT.
 ' Written from the program's calls only (cBoardFunctions.CreateRow, cBoard.RefreshRows / RefreshRow /
-' ClockOnNCTask / ClockOffNCTask, cLoanCarsBoard.RefreshRows, fBoard.4/5, fTimeClock, fLoanCarBoard).
+' ClockOnNCTask / ClockOffNCTask, cLoanCarsBoard.RefreshRows, fBoard, fTimeClock, fLoanCarBoard).
 '
 ' One board row: an employee (or a loan car). The title area at the left shows TitleText (bold while the
 ' employee is clocked on, TitleBold) and SubTitleText (department), and the colour of a running

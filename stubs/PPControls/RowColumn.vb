@@ -1,6 +1,6 @@
 ' Replaces PPControls.RowColumn from the maker's own control library (not available): WORKING REPLACEMENT.
 ' Written from the program's calls only (cBoard.RefreshRowColumn / RefreshTasks / ValidDrop / Remove...,
-' cLoanCarsBoard.RefreshRows / RefreshRowColumn, fBoard.4/5 drop handlers, fLoanCarBoard).
+' cLoanCarsBoard.RefreshRows / RefreshRowColumn, fBoard drop handlers, fLoanCarBoard).
 '
 ' One day cell of a board row (an employee's or loan car's day). Board.SetColumns makes them from the
 ' header's columns: DayDate, the working Hours of that day for the row, its StartTime, and BlockDay when

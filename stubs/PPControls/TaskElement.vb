@@ -1,5 +1,5 @@
 ' Replaces PPControls.TaskElement from the maker's own control library (not available): WORKING REPLACEMENT.
-' Written from the program's calls only (cBoard, cBoardFunctions.CreateTaskElement(Manually), fBoard.4/5/6/7,
+' Written from the program's calls only (cBoard, cBoardFunctions.CreateTaskElement(Manually), fBoard,
 ' fBoardDock, fBoardJobs, fBoardJobOverview, cLoanCarsBoard, fLoanCarBoard, fBoardTaskDetails.Designer).
 '
 ' One block of planned work. It sits in a board cell (RowColumn), in a job list cell (JobRowColumn) or

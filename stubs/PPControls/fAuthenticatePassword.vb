@@ -1,5 +1,5 @@
 ' Replaces PPControls.fAuthenticatePassword from the maker's own control library (not available): WORKING
-' REPLACEMENT. The program only imports the type (fSettings.5.vb: Imports PPControls.fAuthenticatePassword) and
+' REPLACEMENT. The program only imports the type (fSettings.PathsLicenceAndSave.vb: Imports PPControls.fAuthenticatePassword) and
 ' calls none of its members, so the form is declared for that import and has no members.
 Namespace PPControls
 
