@@ -1,5 +1,5 @@
 ' Stands in for Windows Explorer, which the program starts with Shell("explorer.exe <path>") to open a
-' job's file or a folder (fJobFiles, fSettings.4, cDatabase): PLAIN STAND-IN (a host program). It shows
+' job's file or a folder (fJobFiles, fSettings, cDatabase): PLAIN STAND-IN (a host program). It shows
 ' nothing: it says what it opens, a line "time<TAB>path" on its output and appended to explorer.log in
 ' the temp folder (/tmp/explorer.log). A path that isn't there is told on its error output (exit 1).
 ' Shell finds it in the current folder or on PATH (README: the start puts the program's folder on PATH).
