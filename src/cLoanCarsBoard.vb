@@ -543,7 +543,7 @@ PROC_ERR:
                 For i = 1 To 2
                     If ToStr(rDataRow("F" & i & "Label")) <> "" Then
                         .FlagID(i) = ToLng(rDataRow("Flag" & i & "ID"))
-                        .FlagColor(i) = GetFlagColour(ToStr(rDataRow("F" & i & "Color")))
+                        .FlagColor(i) = PBFunc.GetFlagColour(ToStr(rDataRow("F" & i & "Color")))
                         .FlagText(i) = ToStr(rDataRow("F" & i & "Label"))
                         .FlagDateTime(i) = ToDate(rDataRow("Flag" & i & "DateTime"))
                     End If
@@ -569,15 +569,6 @@ PROC_ERR:
             ' Unknown task IDs fall back to the same colour and label as task 4.
             GetTaskColour = Color.Silver 'THIS IS THE UNAVAILABLE TASK
         End If
-    End Function
-    '
-    Private Function GetFlagColour(sColor As String) As Color
-        ' An unreadable stored colour leaves the flag white, as in Manage Flags.
-        Try
-            Return ColorTranslator.FromHtml(sColor)
-        Catch ex As Exception
-            Return Color.White
-        End Try
     End Function
     '
     Public Function GetTaskLabel(lTaskID As Long) As String
@@ -779,7 +770,7 @@ PROC_ERR:
                     Dim tblFlags As DataTable = DBM.OpenTable("B.Flag" & bPosition & "DateTime,F.*", "LoanCarsBoard [B] INNER JOIN LoanCarsFlags [F] ON B.Flag" & bPosition & "ID=F.ID", "B.ID=" & o.ID)
                     If tblFlags.Rows.Count = 1 Then
                         o.FlagID(bPosition) = iFlagID
-                        o.FlagColor(bPosition) = GetFlagColour(ToStr(tblFlags.Rows(0)("Color")))
+                        o.FlagColor(bPosition) = PBFunc.GetFlagColour(ToStr(tblFlags.Rows(0)("Color")))
                         o.FlagText(bPosition) = ToStr(tblFlags.Rows(0)("Label"))
                         o.FlagDateTime(bPosition) = ToDate(tblFlags.Rows(0)("Flag" & bPosition & "DateTime"))
                     End If

@@ -197,15 +197,6 @@ Public Class fJobFiles
 
     End Sub
 
-    Private Function GetFileIconBitmap(ByVal sFile As String) As Bitmap
-        Dim oIcon As System.Drawing.Icon = System.Drawing.Icon.ExtractAssociatedIcon(sFile)
-        Try
-            Return oIcon.ToBitmap
-        Finally
-            oIcon.Dispose()
-        End Try
-    End Function
-
     Private Sub SetFilesState()
 
         butFileEdit.Enabled = grdFiles.SelectedRows.Count = 1

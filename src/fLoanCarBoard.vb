@@ -344,13 +344,7 @@ L0:
                 ' Each flag gets a 16 x 16 swatch in its Color value, shared by its Top and Bottom
                 ' items.
                 Dim iconImg As Bitmap = New Bitmap(16, 16)
-                ' An unreadable stored colour leaves the swatch white, as in Manage Flags.
-                Dim flagColor As Color = Color.White
-                Try
-                    flagColor = ColorTranslator.FromHtml(cConverter.ToStr(dr("Color")))
-                Catch ex As Exception
-                End Try
-                Using g As Graphics = Graphics.FromImage(iconImg), br As New SolidBrush(flagColor)
+                Using g As Graphics = Graphics.FromImage(iconImg), br As New SolidBrush(PBFunc.GetFlagColour(cConverter.ToStr(dr("Color"))))
                     g.FillRectangle(br, 0, 0, 16, 16)
                 End Using
 

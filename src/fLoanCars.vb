@@ -296,13 +296,7 @@ Public Class fLoanCars
                 ' Empty, "Nothing", "Transparent" and unreadable values leave the swatch white.
                 picFlagColor.BackColor = Color.White
                 Dim sColor As String = .Cells("Color").Value.ToString
-                If sColor <> "" And sColor <> "Nothing" And sColor <> "Transparent" Then
-                    Try
-                        picFlagColor.BackColor = ColorTranslator.FromHtml(sColor)
-                    Catch ex As Exception
-                        picFlagColor.BackColor = Color.White
-                    End Try
-                End If
+                If sColor <> "" And sColor <> "Nothing" And sColor <> "Transparent" Then picFlagColor.BackColor = PBFunc.GetFlagColour(sColor)
             End With
         End If
         '

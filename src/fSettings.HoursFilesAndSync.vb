@@ -135,15 +135,6 @@ Partial Public Class fSettings
 		UpdateFilesSelection()
 	End Sub
 
-	Private Function GetFileIconBitmap(ByVal sFile As String) As Bitmap
-		Dim oIcon As System.Drawing.Icon = System.Drawing.Icon.ExtractAssociatedIcon(sFile)
-		Try
-			Return oIcon.ToBitmap
-		Finally
-			oIcon.Dispose()
-		End Try
-	End Function
-
 
 	Private Sub UpdateFilesSelection()
 		If Not (Loading Or Working) Then

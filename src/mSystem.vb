@@ -179,6 +179,16 @@ EH:
 
     End Function
 
+    Public Function GetFileIconBitmap(ByVal sFile As String) As Bitmap
+        ' The file's associated icon as a bitmap; the icon itself is released.
+        Dim oIcon As System.Drawing.Icon = System.Drawing.Icon.ExtractAssociatedIcon(sFile)
+        Try
+            Return oIcon.ToBitmap
+        Finally
+            oIcon.Dispose()
+        End Try
+    End Function
+
     Public Function GetFileTitleOnly(sFilePath As String) As String
 
         Dim i As Integer
