@@ -253,8 +253,8 @@ Err_:
             Msg(Err.Description, Translate("Quote") & " " & dRow("EstNum"), MsgIcon.Exclamation)
             Resume Next
         End If
-        If bHandleError = True And Err.Number <> 0 Then
-            ShowError(, "SyncJobs")
+        If Err.Number <> 0 Then
+            If bHandleError = True Then ShowError(, "SyncJobs")
             Return -1
         End If
     End Function
@@ -373,8 +373,8 @@ Err_:
         Return Sync.ProcessFigures(Map, "SyncTemp", lUpdated, lInserted, bHandleError, False)
 
 Err_:
-        If bHandleError = True And Err.Number <> 0 Then
-            ShowError(, "SyncFigures")
+        If Err.Number <> 0 Then
+            If bHandleError = True Then ShowError(, "SyncFigures")
             QuoteList = Nothing
             Return -1
         End If
