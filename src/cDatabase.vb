@@ -685,17 +685,17 @@ End Function
 
 Public Sub DeleteAllData()
     If mForms.Msg(mTranslate.Translate("Are you sure you want to delete ALL DATA in the database") & "?", mTranslate.Translate("DELETE ALL DATA"), MsgIcon.Critical, mTranslate.Translate("Yes|No")) = mTranslate.Translate("Yes") Then
-        Execute("TRUNCATE TABLE Attendance")
-        Execute("TRUNCATE TABLE Board")
-        Execute("TRUNCATE TABLE CommLog")
-        Execute("TRUNCATE TABLE CommRules")
-        Execute("TRUNCATE TABLE EventStatus")
-        Execute("TRUNCATE TABLE Jobs")
-        Execute("TRUNCATE TABLE Messages")
-        Execute("TRUNCATE TABLE Notes")
-        Execute("TRUNCATE TABLE TaskValues")
-        Execute("TRUNCATE TABLE TimeLogAttendance")
-        Execute("TRUNCATE TABLE TimeLogTasks")
+        ExecuteNonQuery("TRUNCATE TABLE Attendance")
+        ExecuteNonQuery("TRUNCATE TABLE Board")
+        ExecuteNonQuery("TRUNCATE TABLE CommLog")
+        ExecuteNonQuery("TRUNCATE TABLE CommRules")
+        ExecuteNonQuery("TRUNCATE TABLE EventStatus")
+        ExecuteNonQuery("TRUNCATE TABLE Jobs")
+        ExecuteNonQuery("TRUNCATE TABLE Messages")
+        ExecuteNonQuery("TRUNCATE TABLE Notes")
+        ExecuteNonQuery("TRUNCATE TABLE TaskValues")
+        ExecuteNonQuery("TRUNCATE TABLE TimeLogAttendance")
+        ExecuteNonQuery("TRUNCATE TABLE TimeLogTasks")
     End If
 End Sub
 End Class
