@@ -524,11 +524,15 @@ Public Class fTimeLog
     Private Sub butTimeLogDelete_Click(sender As Object, e As EventArgs) Handles butTimeLogDelete.Click
 
         Dim sRowIDs As String = mGrid.SelRowsText(grdTimeLog, "ID", ",")
+        ' The boards of the selected task logs are read before the delete, so their flags can be
+        ' recomputed after it. Non-chargeable task logs have no board.
+        Dim sBoardIDs As String = ""
+        If GridMode = TimeLogTypes.Tasks Then sBoardIDs = mGlobal.StringFromColumn(DBM.OpenTable("BoardID", SelTimeLogTable, "ID IN (" & sRowIDs & ") AND BoardID>0"), "BoardID", ",")
         If DBM.DeleteRSRow(SelTimeLogTable, "ID IN (" & sRowIDs & ")") Then
             'Update task count
-            If GridMode = TimeLogTypes.Tasks Then
-                DBM.ExecuteNonQuery("UPDATE Board SET IsRecording=(CASE WHEN (SELECT COUNT(*) From TimeLogTasks WHERE BoardID=Board.ID AND DateTimeEnd IS NULL)>0 THEN '1' ELSE '0' END) WHERE ID IN (" & sRowIDs & ")")
-                DBM.ExecuteNonQuery("UPDATE Board SET IsRecorded=(CASE WHEN (SELECT COUNT(*) FROM TimeLogTasks WHERE BoardID=Board.ID)>0 THEN '1' ELSE '0' END) WHERE ID IN (" & sRowIDs & ")")
+            If GridMode = TimeLogTypes.Tasks And sBoardIDs <> "" Then
+                DBM.ExecuteNonQuery("UPDATE Board SET IsRecording=(CASE WHEN (SELECT COUNT(*) From TimeLogTasks WHERE BoardID=Board.ID AND DateTimeEnd IS NULL)>0 THEN '1' ELSE '0' END) WHERE ID IN (" & sBoardIDs & ")")
+                DBM.ExecuteNonQuery("UPDATE Board SET IsRecorded=(CASE WHEN (SELECT COUNT(*) FROM TimeLogTasks WHERE BoardID=Board.ID)>0 THEN '1' ELSE '0' END) WHERE ID IN (" & sBoardIDs & ")")
             End If
             'Working
             Working = True

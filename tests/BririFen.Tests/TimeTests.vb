@@ -167,6 +167,38 @@ Public Class TimeTests
     End Sub
 
     ''' <summary>
+    ''' Deleting a board task's open log in fTimeLog's Tasks tab clears that board's recording flags.
+    ''' </summary>
+    <Fact>
+    Public Sub DeletedTaskLogClearsItsBoardsRecordingFlags()
+        mGlobal.TimeLogEnabled = True
+        Dim lEmp As Long = AddEmployee("Clock Delete", "H")
+        Dim lBoard As Long
+        For i As Integer = 1 To 2 ' the board's ID is not the log's: another task is on the board first
+            lBoard = DBM.UpdateRSRow("ID=0", "Board", New Dictionary(Of String, String) From {{"JobID", "0"}, {"TaskID", "0"}, {"SubTaskID", "0"}, {"EmployeeID", lEmp}, {"DateEntry", Today.ToString("yyyy-MM-dd")}}, False, True)
+        Next
+        ' As TimeLogTask clocks the board's task on, and the board's status is then refreshed.
+        Dim lLog As Long = DBM.UpdateRSRow("ID=0", "TimeLogTasks", New Dictionary(Of String, String) From {{"JobID", "0"}, {"EmployeeID", lEmp}, {"BoardID", lBoard}, {"TaskID", "0"}, {"SubTaskID", "0"},
+            {"DateStart", Today.ToString("yyyy-MM-dd")}, {"DateTimeStart", Now.ToString("yyyy-MM-dd HH:mm:ss")}, {"Description", "Job"}}, False, True)
+        PBFunc.UpdateTaskElementStatus(lBoard, Nothing)
+        Dim tl As New fTimeLog
+        tl.Show()
+        tl.butTabTasks.PerformClick()
+        tl.lstDateFrom.Value = Today : tl.lstDateTo.Value = Today.AddDays(1)
+        For Each r As DataGridViewRow In tl.grdTimeLog.Rows
+            r.Selected = (CLng(r.Cells("ID").Value) = lLog)
+        Next
+        Fx.WithBoxesClosed(Function()
+                               tl.butTimeLogDelete.PerformClick()
+                               Return 0
+                           End Function, "Yes")
+        tl.Close()
+        Dim b As DataRow = DBM.OpenTable("IsRecording,IsRecorded", "Board", "ID=" & lBoard).Rows(0)
+        Assert.Equal(0, DBM.RecordCount("TimeLogTasks", "ID=" & lLog, True))
+        Assert.False(CBool(b("IsRecording")) Or CBool(b("IsRecorded")))
+    End Sub
+
+    ''' <summary>
     ''' fAttendance's import, on the day picked with Yesterday (the picker keeps the time of day),
     ''' turns the day's clocked hours into the employee's attendance and pay, and a day of leave
     ''' into the leave's paid hours.
