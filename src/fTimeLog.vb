@@ -122,7 +122,7 @@ Public Class fTimeLog
         ' A record is invalid if it ends before it starts, logs more than InvalidLogHours, or is
         ' still open and started more than InvalidLogHours hours before now. With a limit of 12, a
         ' record clocked on 13 hours ago and never clocked off counts as invalid.
-        Dim sWhere As String = "(DateEnd<DateStart) OR ([Hours]>" & InvalidLogHours & ") OR (DateEnd IS NULL AND DATEDIFF(HOUR,DateStart,'" & cConverter.ToDateStr(Now()) & "')>" & InvalidLogHours & ")"
+        Dim sWhere As String = "(DateEnd<DateStart) OR ([Hours]>" & InvalidLogHours & ") OR (DateEnd IS NULL AND DATEDIFF(HOUR,DateTimeStart,'" & cConverter.ToDateStr(Now()) & "')>" & InvalidLogHours & ")"
         InvalidTable = DBM.OpenTable("*", SelTimeLogTable, sWhere, "DateStart")
     End Sub
     Private Sub butInvalidRecords_Click(sender As Object, e As EventArgs) Handles butInvalidRecords.Click

@@ -199,6 +199,39 @@ Public Class TimeTests
     End Sub
 
     ''' <summary>
+    ''' With a limit of 1 hour, an attendance log clocked on just now is not among fTimeLog's invalid
+    ''' records, however long after midnight; left open 2 hours it is.
+    ''' </summary>
+    <Fact>
+    Public Sub OpenLogIsInvalidByTheHoursSinceItsClockOn()
+        mGlobal.TimeLogEnabled = True
+        Dim lEmp As Long = AddEmployee("Clock Open", "H")
+        Dim InvalidCount = Function() As Integer
+                               Dim tl As New fTimeLog
+                               tl.Show()
+                               Dim n As Integer = If(tl.lblInvalidRecords.Visible, CInt(tl.lblInvalidRecords.Text.Split(" "c)(0)), 0)
+                               tl.Close()
+                               Return n
+                           End Function
+        Dim iLimit As Integer = mGlobal.InvalidLogHours
+        mGlobal.InvalidLogHours = 1
+        Try
+            Dim iBefore As Integer = InvalidCount()
+            Fx.WithBoxesClosed(Function()
+                                   Dim f As fTimeClock = OpenTimeClock(lEmp)
+                                   f.butClockOnAttendance.PerformClick()
+                                   f.Close()
+                                   Return 0
+                               End Function)
+            Assert.Equal(iBefore, InvalidCount())
+            StartedAgo("TimeLogAttendance", lEmp, TimeSpan.FromHours(2))
+            Assert.Equal(iBefore + 1, InvalidCount())
+        Finally
+            mGlobal.InvalidLogHours = iLimit
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' fAttendance's import, on the day picked with Yesterday (the picker keeps the time of day),
     ''' turns the day's clocked hours into the employee's attendance and pay, and a day of leave
     ''' into the leave's paid hours.
