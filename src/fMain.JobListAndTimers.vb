@@ -267,17 +267,17 @@ Partial Public Class fMain
 
 
             ' A log is invalid if it ends before it starts, if its Hours exceed InvalidLogHours,
-            ' or if it is still open and more than InvalidLogHours have passed from DateStart to
-            ' today's midnight. For example, with a limit of 12, an open log started yesterday at
-            ' 08:00 gives 16 and is counted.
-            lbAttendCount = DBM.RecordCount("TimeLogAttendance", "(DateEnd<DateStart) Or ([Hours]>" & InvalidLogHours & ") Or (DateEnd Is NULL And DATEDIFF(HOUR,DateStart,'" & ToDateStr(Now, "yyyy-MM-dd", "", Nothing) & "')>" & InvalidLogHours & ")", True)
+            ' or if it is still open and more than InvalidLogHours have passed from its clock-on
+            ' time to now. For example, with a limit of 12, an open log clocked on yesterday at
+            ' 20:00 gives 12 at 08:00 today and is not counted; at 09:00 it gives 13 and is.
+            lbAttendCount = DBM.RecordCount("TimeLogAttendance", "(DateEnd<DateStart) Or ([Hours]>" & InvalidLogHours & ") Or (DateEnd Is NULL And DATEDIFF(HOUR,DateTimeStart,'" & ToDateStr(Now, "yyyy-MM-dd HH:mm:ss", "", Nothing) & "')>" & InvalidLogHours & ")", True)
             If (lbAttendCount > 0) Then lnkInvalidAttendanceLogs.Text = lbAttendCount & " " & Translate("Invalid Attendance Logs")
 
         End If
 
         If (UA.TimeLog = "F") Then
 
-            lbTaskCount = DBM.RecordCount("TimeLogTasks", "(DateEnd<DateStart) Or ([Hours]>" & InvalidLogHours & ") Or (DateEnd Is NULL And DATEDIFF(HOUR,DateStart,'" & ToDateStr(Now, "yyyy-MM-dd", "", Nothing) & "')>" & InvalidLogHours & ")", True)
+            lbTaskCount = DBM.RecordCount("TimeLogTasks", "(DateEnd<DateStart) Or ([Hours]>" & InvalidLogHours & ") Or (DateEnd Is NULL And DATEDIFF(HOUR,DateTimeStart,'" & ToDateStr(Now, "yyyy-MM-dd HH:mm:ss", "", Nothing) & "')>" & InvalidLogHours & ")", True)
             If (lbTaskCount > 0) Then lnkInvalidTaskLogs.Text = lbTaskCount & " " & Translate("Invalid Task Logs")
 
         End If

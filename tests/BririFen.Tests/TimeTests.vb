@@ -200,32 +200,34 @@ Public Class TimeTests
 
     ''' <summary>
     ''' With a limit of 1 hour, an attendance log clocked on just now is not among fTimeLog's invalid
-    ''' records, however long after midnight; left open 2 hours it is.
+    ''' records nor counted by fMain's link, however long after midnight; left open 2 hours it is in both.
     ''' </summary>
     <Fact>
     Public Sub OpenLogIsInvalidByTheHoursSinceItsClockOn()
         mGlobal.TimeLogEnabled = True
         Dim lEmp As Long = AddEmployee("Clock Open", "H")
-        Dim InvalidCount = Function() As Integer
-                               Dim tl As New fTimeLog
-                               tl.Show()
-                               Dim n As Integer = If(tl.lblInvalidRecords.Visible, CInt(tl.lblInvalidRecords.Text.Split(" "c)(0)), 0)
-                               tl.Close()
-                               Return n
-                           End Function
+        Dim main As fMain = Global.BririFen.My.MyProject.Forms.fMain
+        Dim InvalidCounts = Function() As Integer()
+                                Dim tl As New fTimeLog
+                                tl.Show()
+                                Dim n As Integer = If(tl.lblInvalidRecords.Visible, CInt(tl.lblInvalidRecords.Text.Split(" "c)(0)), 0)
+                                tl.Close()
+                                main.RefreshInvalidLogButtons()
+                                Return {n, If(main.lnkInvalidAttendanceLogs.Visible, CInt(main.lnkInvalidAttendanceLogs.Text.Split(" "c)(0)), 0)}
+                            End Function
         Dim iLimit As Integer = mGlobal.InvalidLogHours
         mGlobal.InvalidLogHours = 1
         Try
-            Dim iBefore As Integer = InvalidCount()
+            Dim aBefore As Integer() = InvalidCounts()
             Fx.WithBoxesClosed(Function()
                                    Dim f As fTimeClock = OpenTimeClock(lEmp)
                                    f.butClockOnAttendance.PerformClick()
                                    f.Close()
                                    Return 0
                                End Function)
-            Assert.Equal(iBefore, InvalidCount())
+            Assert.Equal(aBefore, InvalidCounts())
             StartedAgo("TimeLogAttendance", lEmp, TimeSpan.FromHours(2))
-            Assert.Equal(iBefore + 1, InvalidCount())
+            Assert.Equal({aBefore(0) + 1, aBefore(1) + 1}, InvalidCounts())
         Finally
             mGlobal.InvalidLogHours = iLimit
         End Try
