@@ -122,7 +122,7 @@ Public Class fTimeLog
         ' A record is invalid if it ends before it starts, logs more than InvalidLogHours, or is
         ' still open and started more than InvalidLogHours hours before now. With a limit of 12, a
         ' record clocked on 13 hours ago and never clocked off counts as invalid.
-        Dim sWhere As String = "(DateEnd<DateStart) OR ([Hours]>" & InvalidLogHours & ") OR (DateEnd IS NULL AND DATEDIFF(HOUR,DateStart,'" & cConverter.ToDateStr(Now()) & "')>" & InvalidLogHours & ")"
+        Dim sWhere As String = "(DateEnd<DateStart) OR ([Hours]>" & InvalidLogHours & ") OR (DateEnd IS NULL AND DATEDIFF(HOUR,DateTimeStart,'" & cConverter.ToDateStr(Now()) & "')>" & InvalidLogHours & ")"
         InvalidTable = DBM.OpenTable("*", SelTimeLogTable, sWhere, "DateStart")
     End Sub
     Private Sub butInvalidRecords_Click(sender As Object, e As EventArgs) Handles butInvalidRecords.Click
@@ -524,11 +524,15 @@ Public Class fTimeLog
     Private Sub butTimeLogDelete_Click(sender As Object, e As EventArgs) Handles butTimeLogDelete.Click
 
         Dim sRowIDs As String = mGrid.SelRowsText(grdTimeLog, "ID", ",")
+        ' The boards of the selected task logs are read before the delete, so their flags can be
+        ' recomputed after it. Non-chargeable task logs have no board.
+        Dim sBoardIDs As String = ""
+        If GridMode = TimeLogTypes.Tasks Then sBoardIDs = mGlobal.StringFromColumn(DBM.OpenTable("BoardID", SelTimeLogTable, "ID IN (" & sRowIDs & ") AND BoardID>0"), "BoardID", ",")
         If DBM.DeleteRSRow(SelTimeLogTable, "ID IN (" & sRowIDs & ")") Then
             'Update task count
-            If GridMode = TimeLogTypes.Tasks Then
-                DBM.ExecuteNonQuery("UPDATE Board SET IsRecording=(CASE WHEN (SELECT COUNT(*) From TimeLogTasks WHERE BoardID=Board.ID AND DateTimeEnd IS NULL)>0 THEN '1' ELSE '0' END) WHERE ID IN (" & sRowIDs & ")")
-                DBM.ExecuteNonQuery("UPDATE Board SET IsRecorded=(CASE WHEN (SELECT COUNT(*) FROM TimeLogTasks WHERE BoardID=Board.ID)>0 THEN '1' ELSE '0' END) WHERE ID IN (" & sRowIDs & ")")
+            If GridMode = TimeLogTypes.Tasks And sBoardIDs <> "" Then
+                DBM.ExecuteNonQuery("UPDATE Board SET IsRecording=(CASE WHEN (SELECT COUNT(*) From TimeLogTasks WHERE BoardID=Board.ID AND DateTimeEnd IS NULL)>0 THEN '1' ELSE '0' END) WHERE ID IN (" & sBoardIDs & ")")
+                DBM.ExecuteNonQuery("UPDATE Board SET IsRecorded=(CASE WHEN (SELECT COUNT(*) FROM TimeLogTasks WHERE BoardID=Board.ID)>0 THEN '1' ELSE '0' END) WHERE ID IN (" & sBoardIDs & ")")
             End If
             'Working
             Working = True
