@@ -1405,7 +1405,8 @@ ErrorHandler:
                 If Not cJobs.Contains(lJobID) Then cJobs.Add(lJobID, lJobID)
             ElseIf PB.PanelOpened And PB.PanelForm Is fBoardDock Then
                 cDockRows.Add(lBoardID, lBoardID)
-                cDockJobs.Add(lJobID, lJobID)
+                ' One job entry per row, in step with cDockRows; a job's ID is its key only once.
+                If Not cDockJobs.Contains(lJobID) Then cDockJobs.Add(lJobID, lJobID) Else cDockJobs.Add(lJobID)
             End If
 
             ' Refresh is deferred, so each row, column and job is refreshed once after all

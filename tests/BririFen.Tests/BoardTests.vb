@@ -306,6 +306,33 @@ Public Class BoardTests
         CloseBoard(board)
     End Sub
 
+    ''' <summary>With the Dock panel open, Delete Selected Tasks on two tasks of one job removes both.</summary>
+    <Fact>
+    Public Sub DeleteSelectedTasksOfOneJobWithTheDockOpenRemovesBoth()
+        Dim lEmp, lBoardID As Long
+        Dim board As fBoard = Fx.BoardWithTask("BD4", 2D, lEmp, lBoardID)
+        Dim r As DataRow = DBM.SelectFirstRow(DBM.OpenTable("*", "Board", "ID=" & lBoardID, ""))
+        Dim te As PPControls.TaskElement = PBFunc.CreateTaskElementManually(0, CLng(r("TaskID")), CLng(r("SubTaskID")), CLng(r("JobID")), 2, 2, 0, False, "BD4", "Spray", Drawing.Color.Orange, False)
+        te.ParentID = lEmp : te.DayDate = CDate(r("DateEntry")).AddDays(1)
+        Fx.WithBoxesClosed(Function() PBFunc.AddTaskToBoard(0, te, 0D))
+        Fx.WithBoxesClosed(Function()
+                               board.butRefresh.PerformClick()
+                               Return 0
+                           End Function)
+        board.butPanel.PerformClick()
+        board.butTabDock.PerformClick()
+        ' The first task is clicked and the second added as a Ctrl+click adds it.
+        board.Board_Task_MouseDown(board.Board.RowByID(lEmp).Column(1).TaskByID(lBoardID), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        Dim te2 As PPControls.TaskElement = board.Board.GetTasksByID(-1, CLng(r("JobID"))).Cast(Of PPControls.TaskElement).First(Function(x) x.ID <> lBoardID)
+        te2.Bordered = True : PB.SelectedTasks.Add(te2) : PB.SelectedTaskElement = te2
+        Fx.WithBoxesClosed(Function()
+                               board.DeleteSelectedTasksMenuItem.PerformClick()
+                               Return 0
+                           End Function, "Yes")
+        Assert.Equal(0, DBM.RecordCount("Board", "JobID=" & CLng(r("JobID"))))
+        CloseBoard(board)
+    End Sub
+
     ''' <summary>Closes the board, answering any box its closing shows.</summary>
     Private Sub CloseBoard(ByVal board As fBoard)
         Fx.WithBoxesClosed(Function()
