@@ -805,7 +805,7 @@ ErrorHandler:
                 dr = DBM.SelectFirstRow(DBM.OpenTable("B.ID [BoardID],B.DateTimePickup,B.DateTimeReturn,LC.*", "LoanCarsBoard [B] LEFT JOIN LoanCars [LC] ON B.LoanCarID=LC.ID", "JobID=" & lJobID, ""))
                 If dr IsNot Nothing Then
                     .picJobInfoLoanCar.Image = My.Resources.car2
-                    .picJobInfoLoanCar.Visible = False
+                    .picJobInfoLoanCar.Visible = True
                     .TooltipControls.SetToolTip(.picJobInfoLoanCar, Translate("Pickup") & "  " & ToDateStr(dr("DateTimePickup"), "dd MMM yyyy, h:mm:ss tt") & vbNewLine & Translate("Return") & "  " & ToDateStr(dr("DateTimeReturn"), "dd MMM yyyy, h:mm:ss tt") & vbNewLine & ToStr(dr("BuildYear")) & " " & ToStr(dr("MakeModel")) & ", " & ToStr(dr("Colour")) & ", " & ToStr(dr("Rego")))
                     .picJobInfoLoanCar.Tag = ToLng(dr("BoardID"))
                 Else

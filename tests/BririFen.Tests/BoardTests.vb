@@ -333,6 +333,24 @@ Public Class BoardTests
         CloseBoard(board)
     End Sub
 
+    ''' <summary>A job with a booked loan car shows the loan car icon in the job info panel.</summary>
+    <Fact>
+    Public Sub ClickedTaskOfAJobWithABookedLoanCarShowsTheLoanCarIcon()
+        Dim lEmp, lBoardID As Long
+        Dim board As fBoard = Fx.BoardWithTask("BL13", 2D, lEmp, lBoardID)
+        Dim lCar As Long = DBM.UpdateRSRow("ID=0", "LoanCars", New Dictionary(Of String, String) From {{"MakeModel", "Corolla"}, {"BuildYear", "2019"}, {"Colour", "White"}, {"Rego", "LC13"}}, False, True)
+        Dim sDay As String = Now.ToString("yyyy-MM-dd")
+        DBM.UpdateRSRow("ID=0", "LoanCarsBoard", New Dictionary(Of String, String) From {{"TaskID", "1"}, {"LoanCarID", lCar}, {"JobID", DBM.GetFieldValue("JobID", "Board", "ID=" & lBoardID)},
+            {"DateTimePickup", sDay & " 09:00:00"}, {"DatePickup", sDay}, {"DateTimeReturn", sDay & " 15:00:00"}, {"DateReturn", sDay}}, False, True)
+        PB.Settings.ShowJobInfoPanel = True
+        Dim te As PPControls.TaskElement = board.Board.RowByID(lEmp).Column(1).TaskByID(lBoardID)
+        Fx.WithBoxesClosed(Function() GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(te, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)}))
+
+        Assert.Equal("BL13", board.lblJobInfoJobNum.Text)
+        Assert.True(board.picJobInfoLoanCar.Visible)
+        CloseBoard(board)
+    End Sub
+
     ''' <summary>Closes the board, answering any box its closing shows.</summary>
     Private Sub CloseBoard(ByVal board As fBoard)
         Fx.WithBoxesClosed(Function()
