@@ -1485,7 +1485,8 @@ ErrorHandler:
 
     Public Sub RemoveTasksForThisDay()
         Dim rc As RowColumn = PB.SelectedTaskElement.Parent
-        Dim iCount As Integer = rc.TaskCount
+        ' Overhang pieces belong to an earlier day, so they are neither counted nor deleted here.
+        Dim iCount As Integer = rc.Tasks.Cast(Of TaskElement).Count(Function(t) Not t.Overhang)
         If iCount <= 0 Then Exit Sub
 
         Dim sEmployee As String = DBM.GetFieldValue("Label", "Employees", "ID=" & rc.ParentID)
@@ -1496,6 +1497,7 @@ ErrorHandler:
         Dim bRefreshJobInfo As Boolean
         ' Each entry is deleted without confirmation. The column is refreshed once after the loop.
         For Each oTaskElement In rc.Tasks
+            If oTaskElement.Overhang Then Continue For
             sDeleteIDs &= oTaskElement.ID & ","
             PBFunc.DeleteTaskFromBoard(oTaskElement, False)
             If PB.PanelOpened And PB.PanelForm Is fBoardJobs Then

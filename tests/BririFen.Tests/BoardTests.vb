@@ -351,6 +351,31 @@ Public Class BoardTests
         CloseBoard(board)
     End Sub
 
+    ''' <summary>Delete All Tasks for This Day on a day that holds the overhang of an earlier day's long task keeps that task.</summary>
+    <Fact>
+    Public Sub DeletingTheTasksOfADayKeepsTheEarlierDaysTaskThatOverhangsIt()
+        Dim lEmp, lLong As Long
+        Dim board As fBoard = Fx.BoardWithTask("BH15", 12D, lEmp, lLong)
+        Dim r As DataRow = DBM.SelectFirstRow(DBM.OpenTable("*", "Board", "ID=" & lLong, ""))
+        Dim te As PPControls.TaskElement = PBFunc.CreateTaskElementManually(0, CLng(r("TaskID")), CLng(r("SubTaskID")), CLng(r("JobID")), 1, 1, 0, False, "BH15", "Spray", Drawing.Color.Orange, False)
+        te.ParentID = lEmp : te.DayDate = CDate(r("DateEntry")).AddDays(1)
+        Dim lNext As Long = Fx.WithBoxesClosed(Function() PBFunc.AddTaskToBoard(0, te, 0.9D))
+        Fx.WithBoxesClosed(Function()
+                               board.butRefresh.PerformClick()
+                               Return 0
+                           End Function)
+        Dim rc As PPControls.RowColumn = board.Board.RowByID(lEmp).Column(2)
+        Assert.True(rc.TaskByID(lLong).Overhang)
+        board.Board_Task_MouseDown(rc.TaskByID(lNext), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        Fx.WithBoxesClosed(Function()
+                               board.DeleteTasksForThisDayMenuItem.PerformClick()
+                               Return 0
+                           End Function, "Yes")
+        Assert.Equal(0, DBM.RecordCount("Board", "ID=" & lNext))
+        Assert.Equal(1, DBM.RecordCount("Board", "ID=" & lLong))
+        CloseBoard(board)
+    End Sub
+
     ''' <summary>Closes the board, answering any box its closing shows.</summary>
     Private Sub CloseBoard(ByVal board As fBoard)
         Fx.WithBoxesClosed(Function()
