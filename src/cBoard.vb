@@ -1660,7 +1660,7 @@ ErrorHandler:
         If sResult = Translate("Yes") Then
             If SourceTaskElement.Completed <> TargetTaskElement.Completed Then
                 sResult = Msg(Translate("One of the tasks Is marked completed whilst the other isn't.") & vbNewLine & Translate("What status would you like to make the merged task") & "?", Translate("Merged Task Status"), MsgIcon.Question, Translate("Completed") & "|" & Translate("Incomplete") & "|" & Translate("Cancel"))
-                If sResult = Translate("Cancel") Then Return False
+                If sResult = Translate("Cancel") Then Return "Cancel"
             End If
 
             ' The target goes first because MergeSelectedTasks keeps the first selected entry and

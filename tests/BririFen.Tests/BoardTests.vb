@@ -376,6 +376,35 @@ Public Class BoardTests
         CloseBoard(board)
     End Sub
 
+    ''' <summary>Cancel at the merged status question (one task completed, the other not) answers Cancel and merges nothing.</summary>
+    <Fact>
+    Public Sub CancelAtTheMergedStatusQuestionAnswersCancel()
+        Dim lEmp, lBoardID As Long
+        Dim board As fBoard = Fx.BoardWithTask("BM17", 2D, lEmp, lBoardID)
+        Dim r As DataRow = DBM.SelectFirstRow(DBM.OpenTable("*", "Board", "ID=" & lBoardID, ""))
+        Dim te As PPControls.TaskElement = PBFunc.CreateTaskElementManually(0, CLng(r("TaskID")), CLng(r("SubTaskID")), CLng(r("JobID")), 2, 2, 0, False, "BM17", "Spray", Drawing.Color.Orange, False)
+        te.ParentID = lEmp : te.DayDate = CDate(r("DateEntry")).AddDays(1)
+        Dim lOther As Long = Fx.WithBoxesClosed(Function() PBFunc.AddTaskToBoard(0, te, 0D))
+        DBM.ExecuteNonQuery("UPDATE Board SET IsCompleted=1,CompletedHours=2 WHERE ID=" & lOther, True, True)
+        Fx.WithBoxesClosed(Function()
+                               board.butRefresh.PerformClick()
+                               Return 0
+                           End Function)
+        ' The merge question is answered Yes, the status question Cancel.
+        Dim tmr As New Timer With {.Interval = 250}
+        AddHandler tmr.Tick, Sub()
+                                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                     If f.Name = "fMsgBox" Then CType(ProgramFixture.Find(f, If(ProgramFixture.Texts(f).Contains("merge these tasks"), "btnYes", "btnCancel")), Button).PerformClick()
+                                 Next
+                             End Sub
+        tmr.Start()
+        Dim sResult As String = PB.WantToMergeTasks(board.Board.GetTasksByID(lOther)(1), board.Board.GetTasksByID(lBoardID)(1))
+        tmr.Stop()
+        Assert.Equal("Cancel", sResult)
+        Assert.Equal(2, DBM.RecordCount("Board", "JobID=" & CLng(r("JobID"))))
+        CloseBoard(board)
+    End Sub
+
     ''' <summary>Closes the board, answering any box its closing shows.</summary>
     Private Sub CloseBoard(ByVal board As fBoard)
         Fx.WithBoxesClosed(Function()
