@@ -214,7 +214,7 @@ ErrorHandler:
 
             ' TLAID is an open attendance record (no DateEnd) and makes the name bold. TLTID is an
             ' open time log with no BoardID, treated here as a running non-chargeable task.
-            SQLSelect = "E.*,D.Label AS [Department],E.Class,(SELECT TOP 1 TLA.ID From TimeLogAttendance [TLA] WHERE TLA.EmployeeID=E.ID AND DateEnd IS NULL) AS [TLAID],(SELECT ID FROM TimeLogTasks [TLT] WHERE TLT.EmployeeID=E.ID AND TLT.DateEnd IS NULL AND TLT.BoardID IS NULL) [TLTID]"
+            SQLSelect = "E.*,D.Label AS [Department],E.Class,(SELECT TOP 1 TLA.ID From TimeLogAttendance [TLA] WHERE TLA.EmployeeID=E.ID AND DateEnd IS NULL) AS [TLAID],(SELECT TOP 1 ID FROM TimeLogTasks [TLT] WHERE TLT.EmployeeID=E.ID AND TLT.DateEnd IS NULL AND TLT.BoardID IS NULL) [TLTID]"
             ' HideEmployees is a comma-separated list of employee IDs placed directly into NOT IN.
             ' An empty value adds no filter.
             If Settings.HideEmployees <> "" Then
