@@ -214,7 +214,7 @@ ErrorHandler:
 
             ' TLAID is an open attendance record (no DateEnd) and makes the name bold. TLTID is an
             ' open time log with no BoardID, treated here as a running non-chargeable task.
-            SQLSelect = "E.*,D.Label AS [Department],E.Class,(SELECT TOP 1 TLA.ID From TimeLogAttendance [TLA] WHERE TLA.EmployeeID=E.ID AND DateEnd IS NULL) AS [TLAID],(SELECT ID FROM TimeLogTasks [TLT] WHERE TLT.EmployeeID=E.ID AND TLT.DateEnd IS NULL AND TLT.BoardID IS NULL) [TLTID]"
+            SQLSelect = "E.*,D.Label AS [Department],E.Class,(SELECT TOP 1 TLA.ID From TimeLogAttendance [TLA] WHERE TLA.EmployeeID=E.ID AND DateEnd IS NULL) AS [TLAID],(SELECT TOP 1 ID FROM TimeLogTasks [TLT] WHERE TLT.EmployeeID=E.ID AND TLT.DateEnd IS NULL AND TLT.BoardID IS NULL) [TLTID]"
             ' HideEmployees is a comma-separated list of employee IDs placed directly into NOT IN.
             ' An empty value adds no filter.
             If Settings.HideEmployees <> "" Then
@@ -805,7 +805,7 @@ ErrorHandler:
                 dr = DBM.SelectFirstRow(DBM.OpenTable("B.ID [BoardID],B.DateTimePickup,B.DateTimeReturn,LC.*", "LoanCarsBoard [B] LEFT JOIN LoanCars [LC] ON B.LoanCarID=LC.ID", "JobID=" & lJobID, ""))
                 If dr IsNot Nothing Then
                     .picJobInfoLoanCar.Image = My.Resources.car2
-                    .picJobInfoLoanCar.Visible = False
+                    .picJobInfoLoanCar.Visible = True
                     .TooltipControls.SetToolTip(.picJobInfoLoanCar, Translate("Pickup") & "  " & ToDateStr(dr("DateTimePickup"), "dd MMM yyyy, h:mm:ss tt") & vbNewLine & Translate("Return") & "  " & ToDateStr(dr("DateTimeReturn"), "dd MMM yyyy, h:mm:ss tt") & vbNewLine & ToStr(dr("BuildYear")) & " " & ToStr(dr("MakeModel")) & ", " & ToStr(dr("Colour")) & ", " & ToStr(dr("Rego")))
                     .picJobInfoLoanCar.Tag = ToLng(dr("BoardID"))
                 Else
@@ -1405,7 +1405,8 @@ ErrorHandler:
                 If Not cJobs.Contains(lJobID) Then cJobs.Add(lJobID, lJobID)
             ElseIf PB.PanelOpened And PB.PanelForm Is fBoardDock Then
                 cDockRows.Add(lBoardID, lBoardID)
-                cDockJobs.Add(lJobID, lJobID)
+                ' One job entry per row, in step with cDockRows; a job's ID is its key only once.
+                If Not cDockJobs.Contains(lJobID) Then cDockJobs.Add(lJobID, lJobID) Else cDockJobs.Add(lJobID)
             End If
 
             ' Refresh is deferred, so each row, column and job is refreshed once after all
@@ -1484,7 +1485,8 @@ ErrorHandler:
 
     Public Sub RemoveTasksForThisDay()
         Dim rc As RowColumn = PB.SelectedTaskElement.Parent
-        Dim iCount As Integer = rc.TaskCount
+        ' Overhang pieces belong to an earlier day, so they are neither counted nor deleted here.
+        Dim iCount As Integer = rc.Tasks.Cast(Of TaskElement).Count(Function(t) Not t.Overhang)
         If iCount <= 0 Then Exit Sub
 
         Dim sEmployee As String = DBM.GetFieldValue("Label", "Employees", "ID=" & rc.ParentID)
@@ -1495,6 +1497,7 @@ ErrorHandler:
         Dim bRefreshJobInfo As Boolean
         ' Each entry is deleted without confirmation. The column is refreshed once after the loop.
         For Each oTaskElement In rc.Tasks
+            If oTaskElement.Overhang Then Continue For
             sDeleteIDs &= oTaskElement.ID & ","
             PBFunc.DeleteTaskFromBoard(oTaskElement, False)
             If PB.PanelOpened And PB.PanelForm Is fBoardJobs Then
@@ -1657,7 +1660,7 @@ ErrorHandler:
         If sResult = Translate("Yes") Then
             If SourceTaskElement.Completed <> TargetTaskElement.Completed Then
                 sResult = Msg(Translate("One of the tasks Is marked completed whilst the other isn't.") & vbNewLine & Translate("What status would you like to make the merged task") & "?", Translate("Merged Task Status"), MsgIcon.Question, Translate("Completed") & "|" & Translate("Incomplete") & "|" & Translate("Cancel"))
-                If sResult = Translate("Cancel") Then Return False
+                If sResult = Translate("Cancel") Then Return "Cancel"
             End If
 
             ' The target goes first because MergeSelectedTasks keeps the first selected entry and

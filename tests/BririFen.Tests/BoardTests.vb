@@ -306,6 +306,105 @@ Public Class BoardTests
         CloseBoard(board)
     End Sub
 
+    ''' <summary>With the Dock panel open, Delete Selected Tasks on two tasks of one job removes both.</summary>
+    <Fact>
+    Public Sub DeleteSelectedTasksOfOneJobWithTheDockOpenRemovesBoth()
+        Dim lEmp, lBoardID As Long
+        Dim board As fBoard = Fx.BoardWithTask("BD4", 2D, lEmp, lBoardID)
+        Dim r As DataRow = DBM.SelectFirstRow(DBM.OpenTable("*", "Board", "ID=" & lBoardID, ""))
+        Dim te As PPControls.TaskElement = PBFunc.CreateTaskElementManually(0, CLng(r("TaskID")), CLng(r("SubTaskID")), CLng(r("JobID")), 2, 2, 0, False, "BD4", "Spray", Drawing.Color.Orange, False)
+        te.ParentID = lEmp : te.DayDate = CDate(r("DateEntry")).AddDays(1)
+        Fx.WithBoxesClosed(Function() PBFunc.AddTaskToBoard(0, te, 0D))
+        Fx.WithBoxesClosed(Function()
+                               board.butRefresh.PerformClick()
+                               Return 0
+                           End Function)
+        board.butPanel.PerformClick()
+        board.butTabDock.PerformClick()
+        ' The first task is clicked and the second added as a Ctrl+click adds it.
+        board.Board_Task_MouseDown(board.Board.RowByID(lEmp).Column(1).TaskByID(lBoardID), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        Dim te2 As PPControls.TaskElement = board.Board.GetTasksByID(-1, CLng(r("JobID"))).Cast(Of PPControls.TaskElement).First(Function(x) x.ID <> lBoardID)
+        te2.Bordered = True : PB.SelectedTasks.Add(te2) : PB.SelectedTaskElement = te2
+        Fx.WithBoxesClosed(Function()
+                               board.DeleteSelectedTasksMenuItem.PerformClick()
+                               Return 0
+                           End Function, "Yes")
+        Assert.Equal(0, DBM.RecordCount("Board", "JobID=" & CLng(r("JobID"))))
+        CloseBoard(board)
+    End Sub
+
+    ''' <summary>A job with a booked loan car shows the loan car icon in the job info panel.</summary>
+    <Fact>
+    Public Sub ClickedTaskOfAJobWithABookedLoanCarShowsTheLoanCarIcon()
+        Dim lEmp, lBoardID As Long
+        Dim board As fBoard = Fx.BoardWithTask("BL13", 2D, lEmp, lBoardID)
+        Dim lCar As Long = DBM.UpdateRSRow("ID=0", "LoanCars", New Dictionary(Of String, String) From {{"MakeModel", "Corolla"}, {"BuildYear", "2019"}, {"Colour", "White"}, {"Rego", "LC13"}}, False, True)
+        Dim sDay As String = Now.ToString("yyyy-MM-dd")
+        DBM.UpdateRSRow("ID=0", "LoanCarsBoard", New Dictionary(Of String, String) From {{"TaskID", "1"}, {"LoanCarID", lCar}, {"JobID", DBM.GetFieldValue("JobID", "Board", "ID=" & lBoardID)},
+            {"DateTimePickup", sDay & " 09:00:00"}, {"DatePickup", sDay}, {"DateTimeReturn", sDay & " 15:00:00"}, {"DateReturn", sDay}}, False, True)
+        PB.Settings.ShowJobInfoPanel = True
+        Dim te As PPControls.TaskElement = board.Board.RowByID(lEmp).Column(1).TaskByID(lBoardID)
+        Fx.WithBoxesClosed(Function() GetType(Control).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(te, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)}))
+
+        Assert.Equal("BL13", board.lblJobInfoJobNum.Text)
+        Assert.True(board.picJobInfoLoanCar.Visible)
+        CloseBoard(board)
+    End Sub
+
+    ''' <summary>Delete All Tasks for This Day on a day that holds the overhang of an earlier day's long task keeps that task.</summary>
+    <Fact>
+    Public Sub DeletingTheTasksOfADayKeepsTheEarlierDaysTaskThatOverhangsIt()
+        Dim lEmp, lLong As Long
+        Dim board As fBoard = Fx.BoardWithTask("BH15", 12D, lEmp, lLong)
+        Dim r As DataRow = DBM.SelectFirstRow(DBM.OpenTable("*", "Board", "ID=" & lLong, ""))
+        Dim te As PPControls.TaskElement = PBFunc.CreateTaskElementManually(0, CLng(r("TaskID")), CLng(r("SubTaskID")), CLng(r("JobID")), 1, 1, 0, False, "BH15", "Spray", Drawing.Color.Orange, False)
+        te.ParentID = lEmp : te.DayDate = CDate(r("DateEntry")).AddDays(1)
+        Dim lNext As Long = Fx.WithBoxesClosed(Function() PBFunc.AddTaskToBoard(0, te, 0.9D))
+        Fx.WithBoxesClosed(Function()
+                               board.butRefresh.PerformClick()
+                               Return 0
+                           End Function)
+        Dim rc As PPControls.RowColumn = board.Board.RowByID(lEmp).Column(2)
+        Assert.True(rc.TaskByID(lLong).Overhang)
+        board.Board_Task_MouseDown(rc.TaskByID(lNext), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        Fx.WithBoxesClosed(Function()
+                               board.DeleteTasksForThisDayMenuItem.PerformClick()
+                               Return 0
+                           End Function, "Yes")
+        Assert.Equal(0, DBM.RecordCount("Board", "ID=" & lNext))
+        Assert.Equal(1, DBM.RecordCount("Board", "ID=" & lLong))
+        CloseBoard(board)
+    End Sub
+
+    ''' <summary>Cancel at the merged status question (one task completed, the other not) answers Cancel and merges nothing.</summary>
+    <Fact>
+    Public Sub CancelAtTheMergedStatusQuestionAnswersCancel()
+        Dim lEmp, lBoardID As Long
+        Dim board As fBoard = Fx.BoardWithTask("BM17", 2D, lEmp, lBoardID)
+        Dim r As DataRow = DBM.SelectFirstRow(DBM.OpenTable("*", "Board", "ID=" & lBoardID, ""))
+        Dim te As PPControls.TaskElement = PBFunc.CreateTaskElementManually(0, CLng(r("TaskID")), CLng(r("SubTaskID")), CLng(r("JobID")), 2, 2, 0, False, "BM17", "Spray", Drawing.Color.Orange, False)
+        te.ParentID = lEmp : te.DayDate = CDate(r("DateEntry")).AddDays(1)
+        Dim lOther As Long = Fx.WithBoxesClosed(Function() PBFunc.AddTaskToBoard(0, te, 0D))
+        DBM.ExecuteNonQuery("UPDATE Board SET IsCompleted=1,CompletedHours=2 WHERE ID=" & lOther, True, True)
+        Fx.WithBoxesClosed(Function()
+                               board.butRefresh.PerformClick()
+                               Return 0
+                           End Function)
+        ' The merge question is answered Yes, the status question Cancel.
+        Dim tmr As New Timer With {.Interval = 250}
+        AddHandler tmr.Tick, Sub()
+                                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                     If f.Name = "fMsgBox" Then CType(ProgramFixture.Find(f, If(ProgramFixture.Texts(f).Contains("merge these tasks"), "btnYes", "btnCancel")), Button).PerformClick()
+                                 Next
+                             End Sub
+        tmr.Start()
+        Dim sResult As String = PB.WantToMergeTasks(board.Board.GetTasksByID(lOther)(1), board.Board.GetTasksByID(lBoardID)(1))
+        tmr.Stop()
+        Assert.Equal("Cancel", sResult)
+        Assert.Equal(2, DBM.RecordCount("Board", "JobID=" & CLng(r("JobID"))))
+        CloseBoard(board)
+    End Sub
+
     ''' <summary>Closes the board, answering any box its closing shows.</summary>
     Private Sub CloseBoard(ByVal board As fBoard)
         Fx.WithBoxesClosed(Function()
