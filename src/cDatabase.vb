@@ -76,6 +76,7 @@ End Sub
 Default Public Property Field(ByVal sName As String, Optional ByVal oDefaultValue As Object = Nothing, Optional ByVal rConfigTable As DataTable = Nothing) As String
     Get
         Dim sValue As String = ""
+        If Not IsOpen() Then Connect(True)
         If IsOpen() Then
             Dim rConfigRow As DataRow = Nothing
             If rConfigTable Is Nothing Then

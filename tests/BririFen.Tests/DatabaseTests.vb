@@ -34,6 +34,14 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Public Sub ConfigValueIsReadAfterTheCheckerTimerClosedTheConnection()
+        mGlobal.DBM("BusinessEmail") = "office@example.com"
+        ' fMain's tmrChecker ends each tick with this.
+        mGlobal.DBM.Disconnect()
+        Assert.Equal("office@example.com", mGlobal.DBM("BusinessEmail"))
+    End Sub
+
+    <Fact>
     Public Sub OpenSchemaReportsSqlServerTypes()
         Dim t As DataTable = mGlobal.DBM.OpenSchema("SELECT TOP 1 * FROM Jobs")
         Assert.Equal(GetType(Boolean), t.Columns("IsLocked").DataType)
