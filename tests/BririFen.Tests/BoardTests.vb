@@ -37,10 +37,7 @@ Public Class BoardTests
         Dim te As PPControls.TaskElement = PBFunc.CreateTaskElementManually(0, lTask, lSubTask, lJob, 3, 3, 0, False, "B100", "Panel", Drawing.Color.Blue, False)
         te.ParentID = lEmp : te.DayDate = oCell.DayDate
         Dim lBoardID As Long = Fx.WithBoxesClosed(Function() PBFunc.AddTaskToBoard(0, te, 0.25D))
-        Fx.WithBoxesClosed(Function()
-                               board.butRefresh.PerformClick()
-                               Return 0
-                           End Function)
+        RefreshBoard(board)
 
         Dim oTask As PPControls.TaskElement = board.Board.RowByID(lEmp).Column(1).TaskByID(lBoardID)
         Assert.NotNull(oTask)
@@ -259,10 +256,7 @@ Public Class BoardTests
     Public Sub JobOverviewSortedByDateListsTheLaterTaskFirst()
         Dim lEmp, lBoardID As Long
         Dim board As fBoard = Fx.BoardWithTask("BO1", 2D, lEmp, lBoardID)
-        Dim r As DataRow = DBM.SelectFirstRow(DBM.OpenTable("*", "Board", "ID=" & lBoardID, ""))
-        Dim te As PPControls.TaskElement = PBFunc.CreateTaskElementManually(0, CLng(r("TaskID")), CLng(r("SubTaskID")), CLng(r("JobID")), 2, 2, 0, False, "BO1", "Spray", Drawing.Color.Orange, False)
-        te.ParentID = lEmp : te.DayDate = CDate(r("DateEntry")).AddDays(1)
-        Dim lLater As Long = Fx.WithBoxesClosed(Function() PBFunc.AddTaskToBoard(0, te, 0D))
+        Dim lLater As Long = AddNextDayTask(lEmp, lBoardID, 2D)
         board.Board_Task_MouseDown(board.Board.RowByID(lEmp).Column(1).TaskByID(lBoardID), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
         Fx.WithBoxesClosed(Function()
                                board.JobOverviewMenuItem.PerformClick()
@@ -311,25 +305,20 @@ Public Class BoardTests
     Public Sub DeleteSelectedTasksOfOneJobWithTheDockOpenRemovesBoth()
         Dim lEmp, lBoardID As Long
         Dim board As fBoard = Fx.BoardWithTask("BD4", 2D, lEmp, lBoardID)
-        Dim r As DataRow = DBM.SelectFirstRow(DBM.OpenTable("*", "Board", "ID=" & lBoardID, ""))
-        Dim te As PPControls.TaskElement = PBFunc.CreateTaskElementManually(0, CLng(r("TaskID")), CLng(r("SubTaskID")), CLng(r("JobID")), 2, 2, 0, False, "BD4", "Spray", Drawing.Color.Orange, False)
-        te.ParentID = lEmp : te.DayDate = CDate(r("DateEntry")).AddDays(1)
-        Fx.WithBoxesClosed(Function() PBFunc.AddTaskToBoard(0, te, 0D))
-        Fx.WithBoxesClosed(Function()
-                               board.butRefresh.PerformClick()
-                               Return 0
-                           End Function)
+        Dim lJob As Long = CLng(DBM.GetFieldValue("JobID", "Board", "ID=" & lBoardID))
+        AddNextDayTask(lEmp, lBoardID, 2D)
+        RefreshBoard(board)
         board.butPanel.PerformClick()
         board.butTabDock.PerformClick()
         ' The first task is clicked and the second added as a Ctrl+click adds it.
         board.Board_Task_MouseDown(board.Board.RowByID(lEmp).Column(1).TaskByID(lBoardID), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
-        Dim te2 As PPControls.TaskElement = board.Board.GetTasksByID(-1, CLng(r("JobID"))).Cast(Of PPControls.TaskElement).First(Function(x) x.ID <> lBoardID)
+        Dim te2 As PPControls.TaskElement = board.Board.GetTasksByID(-1, lJob).Cast(Of PPControls.TaskElement).First(Function(x) x.ID <> lBoardID)
         te2.Bordered = True : PB.SelectedTasks.Add(te2) : PB.SelectedTaskElement = te2
         Fx.WithBoxesClosed(Function()
                                board.DeleteSelectedTasksMenuItem.PerformClick()
                                Return 0
                            End Function, "Yes")
-        Assert.Equal(0, DBM.RecordCount("Board", "JobID=" & CLng(r("JobID"))))
+        Assert.Equal(0, DBM.RecordCount("Board", "JobID=" & lJob))
         CloseBoard(board)
     End Sub
 
@@ -356,14 +345,8 @@ Public Class BoardTests
     Public Sub DeletingTheTasksOfADayKeepsTheEarlierDaysTaskThatOverhangsIt()
         Dim lEmp, lLong As Long
         Dim board As fBoard = Fx.BoardWithTask("BH15", 12D, lEmp, lLong)
-        Dim r As DataRow = DBM.SelectFirstRow(DBM.OpenTable("*", "Board", "ID=" & lLong, ""))
-        Dim te As PPControls.TaskElement = PBFunc.CreateTaskElementManually(0, CLng(r("TaskID")), CLng(r("SubTaskID")), CLng(r("JobID")), 1, 1, 0, False, "BH15", "Spray", Drawing.Color.Orange, False)
-        te.ParentID = lEmp : te.DayDate = CDate(r("DateEntry")).AddDays(1)
-        Dim lNext As Long = Fx.WithBoxesClosed(Function() PBFunc.AddTaskToBoard(0, te, 0.9D))
-        Fx.WithBoxesClosed(Function()
-                               board.butRefresh.PerformClick()
-                               Return 0
-                           End Function)
+        Dim lNext As Long = AddNextDayTask(lEmp, lLong, 1D, 0.9D)
+        RefreshBoard(board)
         Dim rc As PPControls.RowColumn = board.Board.RowByID(lEmp).Column(2)
         Assert.True(rc.TaskByID(lLong).Overhang)
         board.Board_Task_MouseDown(rc.TaskByID(lNext), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
@@ -381,15 +364,10 @@ Public Class BoardTests
     Public Sub CancelAtTheMergedStatusQuestionAnswersCancel()
         Dim lEmp, lBoardID As Long
         Dim board As fBoard = Fx.BoardWithTask("BM17", 2D, lEmp, lBoardID)
-        Dim r As DataRow = DBM.SelectFirstRow(DBM.OpenTable("*", "Board", "ID=" & lBoardID, ""))
-        Dim te As PPControls.TaskElement = PBFunc.CreateTaskElementManually(0, CLng(r("TaskID")), CLng(r("SubTaskID")), CLng(r("JobID")), 2, 2, 0, False, "BM17", "Spray", Drawing.Color.Orange, False)
-        te.ParentID = lEmp : te.DayDate = CDate(r("DateEntry")).AddDays(1)
-        Dim lOther As Long = Fx.WithBoxesClosed(Function() PBFunc.AddTaskToBoard(0, te, 0D))
+        Dim lJob As Long = CLng(DBM.GetFieldValue("JobID", "Board", "ID=" & lBoardID))
+        Dim lOther As Long = AddNextDayTask(lEmp, lBoardID, 2D)
         DBM.ExecuteNonQuery("UPDATE Board SET IsCompleted=1,CompletedHours=2 WHERE ID=" & lOther, True, True)
-        Fx.WithBoxesClosed(Function()
-                               board.butRefresh.PerformClick()
-                               Return 0
-                           End Function)
+        RefreshBoard(board)
         ' The merge question is answered Yes, the status question Cancel.
         Dim tmr As New Timer With {.Interval = 250}
         AddHandler tmr.Tick, Sub()
@@ -401,8 +379,25 @@ Public Class BoardTests
         Dim sResult As String = PB.WantToMergeTasks(board.Board.GetTasksByID(lOther)(1), board.Board.GetTasksByID(lBoardID)(1))
         tmr.Stop()
         Assert.Equal("Cancel", sResult)
-        Assert.Equal(2, DBM.RecordCount("Board", "JobID=" & CLng(r("JobID"))))
+        Assert.Equal(2, DBM.RecordCount("Board", "JobID=" & lJob))
         CloseBoard(board)
+    End Sub
+
+    ''' <summary>Adds a task of dHours of lBoardID's job and subtask, starting dStart hours into the next day of the
+    ''' employee's row; returns its Board ID.</summary>
+    Private Function AddNextDayTask(ByVal lEmp As Long, ByVal lBoardID As Long, ByVal dHours As Decimal, Optional ByVal dStart As Decimal = 0D) As Long
+        Dim r As DataRow = DBM.SelectFirstRow(DBM.OpenTable("*", "Board", "ID=" & lBoardID, ""))
+        Dim te As PPControls.TaskElement = PBFunc.CreateTaskElementManually(0, CLng(r("TaskID")), CLng(r("SubTaskID")), CLng(r("JobID")), dHours, dHours, 0, False, DBM.GetFieldValue("JobNum", "Jobs", "ID=" & r("JobID")), "Spray", Drawing.Color.Orange, False)
+        te.ParentID = lEmp : te.DayDate = CDate(r("DateEntry")).AddDays(1)
+        Return Fx.WithBoxesClosed(Function() PBFunc.AddTaskToBoard(0, te, dStart))
+    End Function
+
+    ''' <summary>Clicks the board's Refresh, answering any box it shows.</summary>
+    Private Sub RefreshBoard(ByVal board As fBoard)
+        Fx.WithBoxesClosed(Function()
+                               board.butRefresh.PerformClick()
+                               Return 0
+                           End Function)
     End Sub
 
     ''' <summary>Closes the board, answering any box its closing shows.</summary>
